@@ -1,0 +1,35 @@
+Imports System.Web
+Imports System.Web.Security
+Imports System.Web.UI
+Imports System.Web.UI.WebControls
+Imports System.Web.UI.WebControls.WebParts
+Imports System.Web.UI.HtmlControls
+Imports System.Web.Configuration
+
+Partial Class LogOut
+    Inherits System.Web.UI.Page
+
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Response.AddHeader("Pragma", "no-cache")
+        Response.CacheControl = "no-cache"
+        Response.Cache.SetAllowResponseInBrowserHistory(False)
+        Response.Cache.SetCacheability(HttpCacheability.NoCache)
+        Response.Cache.SetNoStore()
+        Response.Expires = -1
+
+        Session.Abandon()
+        Session.Clear()
+        Session.RemoveAll()
+
+        ClientScript.RegisterClientScriptBlock(Me.GetType(), "signout", "DisableHistory()", True)
+        If Not (Request.Cookies("ASP.NET_SessionId") Is Nothing) Then
+            Response.Cookies("ASP.NET_SessionId").Value = String.Empty
+            Response.Cookies("ASP.NET_SessionId").Expires = DateTime.Now.AddMonths(-20)
+        End If
+        If Not (Request.Cookies("AuthToken") Is Nothing) Then
+            Response.Cookies("AuthToken").Value = String.Empty
+            Response.Cookies("AuthToken").Expires = DateTime.Now.AddMonths(-20)
+        End If
+
+    End Sub
+End Class

@@ -1,0 +1,27 @@
+Imports Microsoft.VisualBasic
+
+Public Class Message
+
+    Shared mError As String
+    Shared mErrorStack As String
+
+    Public Shared Property strError() As String
+        Get
+            If IsDBNull(mError) Then mError = ""
+            Return mError
+        End Get
+        Set(ByVal value As String)
+            mError = value
+        End Set
+    End Property
+
+    Public Shared Property strErrorStack() As String
+        Get
+            If IsDBNull(mErrorStack) Then mErrorStack = ""
+            Return mErrorStack
+        End Get
+        Set(ByVal value As String)
+            mErrorStack = value
+        End Set
+    End Property
+End Class
