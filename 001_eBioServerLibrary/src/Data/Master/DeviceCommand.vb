@@ -36,10 +36,7 @@ Public Class DeviceCommand
             mType = Value
         End Set
     End Property
-    ''' <summary>
-    ''' Reads and writes mDeviceCommand, whose name does not match this property.
-    ''' </summary>
-    Public Property Command() As String
+    Public Property DeviceCommand() As String
         Get
             Return mDeviceCommand
         End Get
