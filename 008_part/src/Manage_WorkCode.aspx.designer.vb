@@ -1,4 +1,4 @@
-Partial Public Class Manage_WorkCode
+Partial Public Class Manage_DeviceGreeting
 
     '''<summary>
     '''Head1 control.

@@ -12,7 +12,7 @@ Imports eBioServerLibrary.Data.Common
 Imports eBioServerLibrary.Data.Master
 Imports eBioServerLibrary.Data.Admin
 
-Partial Public Class Manage_WorkCode
+Partial Public Class Manage_DeviceGreeting
     Inherits System.Web.UI.Page
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
