@@ -108,7 +108,7 @@ Public Class cdata
                     Dim byteView As Byte() = New [Byte](buf_len) {}
                     Dim nBytesRead As Integer = 0
                     While (nBytesRead < buf_len)
-                        nBytesRead += Request.InputStream.Read(byteView, nBytesRead, 2048)
+                        nBytesRead += Request.InputStream.Read(byteView, nBytesRead, Math.Min(2048, buf_len - nBytesRead))
                     End While
                     Dim ContentLength As Integer = Request.ContentLength
 

@@ -27,7 +27,7 @@ Partial Class devicecmd
             Dim arrayPos As Integer = 0
             ' Read from the input stream.
             While arrayPos < requestFromLength
-                arrayPos = arrayPos + requestFromStream.Read(requestFromByteArray, arrayPos, 2048)
+                arrayPos = arrayPos + requestFromStream.Read(requestFromByteArray, arrayPos, Math.Min(2048, requestFromLength - arrayPos))
             End While
             strPost = System.Text.Encoding.ASCII.GetString(requestFromByteArray)
             Dim objErr As New eBioServerLibrary.Data.Common.ErrorObj

@@ -49,7 +49,7 @@ Public Class global_asax
             Dim strUserImagesFolder As String = ""
             Try
                 Dim strWebFolderPath As String = AppDomain.CurrentDomain.BaseDirectory
-                strWebFolderPath = strWebFolderPath.Substring(1, strWebFolderPath.LastIndexOf("\"))
+                strWebFolderPath = strWebFolderPath.Substring(1, strWebFolderPath.LastIndexOf(Path.DirectorySeparatorChar))
                 strUserImagesFolder = AppDomain.CurrentDomain.BaseDirectory & ""
                 ProcessDeviceLogs(strUserImagesFolder)
             Catch ex As Exception
