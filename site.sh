@@ -85,7 +85,8 @@ EOF
     nginx -p "$RUN" -c "$RUN/nginx.conf" > "$RUN/nginx.log" 2>&1 < /dev/null &
     echo $! > "$RUN/nginx.pid"
     for _ in $(seq 1 60); do
-        if curl -s -o /dev/null "http://127.0.0.1:$SITE_PORT/"; then
+        # Any answer from ASP.NET (a 404 for "/") means the application has started.
+        if curl -s -I "http://127.0.0.1:$SITE_PORT/" | grep -qi '^X-AspNet-Version'; then
             echo "site running on http://127.0.0.1:$SITE_PORT/ (folder $SITE)"; return 0
         fi
         sleep 1

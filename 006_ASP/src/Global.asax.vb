@@ -30,9 +30,13 @@ Public Class global_asax
        ' A present entry means the loop is already scheduled, so it is not registered twice.
        If HttpContext.Current.Cache(eBioCacheItemKey) IsNot Nothing Then Return False
 
-        ' Nothing reads this entry, so it expires 10 seconds after start-up and the removal
-        ' callback starts the import loop. The entry is never added again.
-        HttpContext.Current.Cache.Add(eBioCacheItemKey, "eBioService", Nothing, DateTime.MaxValue, TimeSpan.FromSeconds(10), System.Web.Caching.CacheItemPriority.Normal, New CacheItemRemovedCallback(AddressOf CacheItemRemovedCallback))
+        ' Nothing reads this entry; it expires 10 seconds after start-up and is never added again.
+        ' A one-shot timer, not the entry's removal, starts the import loop at that time on a pool
+        ' thread: Mono's cache does not reliably raise expiry callbacks and raises them inside its lock.
+        HttpContext.Current.Cache.Add(eBioCacheItemKey, "eBioService", Nothing, DateTime.MaxValue, TimeSpan.FromSeconds(10), System.Web.Caching.CacheItemPriority.Normal, Nothing)
+        timer = New Timers.Timer(10000) With {.AutoReset = False}
+        AddHandler timer.Elapsed, Sub() CacheItemRemovedCallback(eBioCacheItemKey, "eBioService", CacheItemRemovedReason.Expired)
+        timer.Start()
 
         Return True
     End Function
