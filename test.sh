@@ -1,0 +1,20 @@
+#!/usr/bin/env bash
+# Builds everything, runs the tests under Mono and ends with one line: "N passed, N failed".
+set -uo pipefail
+cd "$(dirname "$0")"
+bash build.sh || { echo "0 passed, 1 failed"; exit 1; }
+export MONO_IOMAP=all
+mkdir -p out
+packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: *//')
+mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/net48/Tests.dll \
+    -noshadow -parallel none -xml out/tests.xml
+python3 - <<'PY'
+import sys, xml.etree.ElementTree as ET
+try:
+    a = ET.parse('out/tests.xml').getroot().find('assembly')
+    total, failed = int(a.get('total')), int(a.get('failed')) + int(a.get('errors'))
+except Exception:
+    total, failed = 1, 1
+print(f"{total - failed} passed, {failed} failed")
+sys.exit(1 if failed else 0)
+PY
