@@ -62,7 +62,9 @@ Namespace Global.System.Data.OleDb
             End If
             Inner = New SqliteConnection("Data Source=" & strFile)
             Inner.Open()
-            Using objPragma As New SqliteCommand("PRAGMA busy_timeout=30000", Inner)
+            ' The web requests, the import loop and the service each hold their own connections:
+            ' writers wait for each other, and readers do not block them (write-ahead log).
+            Using objPragma As New SqliteCommand("PRAGMA busy_timeout=30000; PRAGMA journal_mode=WAL", Inner)
                 objPragma.ExecuteNonQuery()
             End Using
         End Sub
