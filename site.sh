@@ -11,10 +11,11 @@
 #
 # The site folder (site/ beside this script, ignored by git) holds: the markup of parts 003-009 at its
 # virtual path (a file's path under <part>/src), bin/ (App.dll, the library, App_global.asax.compiled),
-# web.config, Settings.txt, PrecompiledApp.config, and App_Data/ (run files of nginx and the FastCGI server).
+# web.config, Settings.txt, PrecompiledApp.config, and App_Data/ (the database, and run files of nginx and
+# the FastCGI server).
 # Global.asax.vb declares ASP.global_asax itself, so it is loaded as a precompiled application class
 # (PrecompiledApp.config + bin/App_global.asax.compiled) instead of from a Global.asax file.
-# Needs: dotnet, mono (6.8), mono-fastcgi-server4, nginx-light.
+# Needs: dotnet, mono (6.8), mono-fastcgi-server4, nginx-light, sqlite3.
 set -e
 ROOT="$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)"
 SITE="$ROOT/site"
@@ -22,8 +23,12 @@ RUN="$SITE/App_Data/run"
 SITE_PORT="${SITE_PORT:-8080}"
 FASTCGI_PORT="${FASTCGI_PORT:-$((SITE_PORT + 1))}"
 
-# The database the site uses, as written to Settings.txt (provider, server, database, authentication, user, password).
+# The database, in one place: what Settings.txt says (provider, server, database, authentication, user,
+# password); the SQL Server stand-in (stubs/OleDb) keeps database <name> as the SQLite file <name>.db in
+# its data folder (EBIO_SQL_DATA, default the site's App_Data); it is created from the shipped schema if absent.
 DB_SETTINGS=("MS SQL Server" "localhost" "eBio" "Windows Authentication" "" "")
+DB_SCHEMA="$ROOT/001_eBioServerLibrary/Database/eBioServer.sql"
+DB_FILE="${EBIO_SQL_DATA:-$SITE/App_Data}/${DB_SETTINGS[2]}.db"
 
 build() {
     dotnet build "$ROOT/006_ASP/src/App.vbproj" -c Release -nologo -v q -clp:ErrorsOnly
@@ -43,6 +48,11 @@ layout() {
         > "$SITE/bin/App_global.asax.compiled"
     # Settings.txt is kept once written: the application's own settings code may rewrite it.
     [ -f "$SITE/Settings.txt" ] || printf '%s\r\n' "${DB_SETTINGS[@]}" > "$SITE/Settings.txt"
+    if [ ! -f "$DB_FILE" ] && [ -f "$DB_SCHEMA" ]; then
+        mkdir -p "$(dirname "$DB_FILE")"
+        rm -f "$DB_FILE.new"
+        sqlite3 -bail "$DB_FILE.new" < "$DB_SCHEMA" && mv "$DB_FILE.new" "$DB_FILE"
+    fi
 }
 
 running() { [ -f "$RUN/$1.pid" ] && kill -0 "$(cat "$RUN/$1.pid")" 2>/dev/null; }
