@@ -60,7 +60,7 @@ Namespace Global.System.Data.OleDb
             If strDatabase = "" OrElse Not File.Exists(strFile) Then
                 Throw New InvalidOperationException("Cannot open database """ & strDatabase & """ requested by the login. The login failed.")
             End If
-            Inner = New SqliteConnection("Data Source=" & strFile)
+            Inner = New SqliteConnection("Data Source=" & strFile & ";Journal Mode=WAL")
             Inner.Open()
             ' The web requests, the import loop and the service each hold their own connections:
             ' writers wait for each other, and readers do not block them (write-ahead log).
