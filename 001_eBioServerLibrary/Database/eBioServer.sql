@@ -1,10 +1,12 @@
 -- eBioServer database: schema and first data, for SQLite.
 --
 -- The library talks "MS SQL Server" through System.Data.OleDb; on this platform the OleDb
--- stand-in hands every command on to one SQLite file. Create that file once with
+-- stand-in (stubs/OleDb) hands every command on to one SQLite file. Create that file once with
 --
 --     sqlite3 <data dir>/<DatabaseName>.db < eBioServer.sql
 --
+-- where <data dir> is the stand-in's data folder (EBIO_SQL_DATA, else App_Data beside the
+-- application) and <DatabaseName> the database line of Settings.txt.
 -- Tables and column names are those the library's SQL uses. Identity columns are
 -- INTEGER PRIMARY KEY AUTOINCREMENT, other integers INT, dates DATETIME, and text
 -- NVARCHAR(n) COLLATE NOCASE, since SQL Server compares text ignoring case. Flags hold
