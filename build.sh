@@ -4,6 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 for project in \
     001_eBioServerLibrary/src/eBioServerLibrary.vbproj \
+    002_eTimeTrackWebService/src/eTimeTrackWebService.vbproj \
     tests/Tests.vbproj; do
     dotnet build "$project" -nologo -v q -clp:ErrorsOnly
 done

@@ -1,10 +1,10 @@
 Imports System.Text
 
-Imports eTimeTrackLiteLibrary.Data
-Imports eTimeTrackLiteLibrary.Data.Common
-Imports eTimeTrackLiteLibrary.Data.Master
+Imports eBioServerLibrary.Data
+Imports eBioServerLibrary.Data.Common
+Imports eBioServerLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Libraries
-Imports eTimeTrackLiteLibrary.Manage
+Imports eBioServerLibrary.Manage
 Imports eTimeTrackLiteLibrary.Trace
 Imports System.IO
 Imports System.Threading
@@ -368,7 +368,7 @@ Public Class eTrackService
     Public Function AddMonthwiseDeviceLogs(DeviceId As Integer, strData As String, ByRef isDirty As Boolean, ByRef IsErrorOccured As Boolean, SerialNo As String, sSource As String, DirPath As String) As Boolean
         Dim objErrorObj As New ErrorObj()
         Dim rowsAffected As Integer = 0
-        ServiceManagement.AddDeviceLogsForWebMonthwise(DeviceId, strData, isDirty, objErrorObj, oParallelDatabaseDetails, sSource)
+        ServiceManagement.AddDeviceLogsForWebMonthwise(DeviceId, strData, isDirty, objErrorObj, oParallelDatabaseDetails, sSource, SerialNo)
         ' This overrides whatever the library set, so isDirty is True on every True return. The
         ' caller's isDirty check therefore always passes when it is reached.
         isDirty = True
@@ -500,10 +500,10 @@ Public Class eTrackService
                     Catch ex As Exception
                     End Try
                     Dim EmployeeId As Integer = 0
-                    eTimeTrackLiteLibrary.Manage.ServiceManagement.getEmployeeIdbyDeviceCodeForWeb(sSource, Employee.DeviceCode, 1, EmployeeId, objErrorObj)
+                    eBioServerLibrary.Manage.ServiceManagement.getEmployeeIdbyDeviceCodeForWeb(sSource, Employee.DeviceCode, 1, EmployeeId, objErrorObj)
                     ' Replacing the error object means only errors from the save are reported.
                     objErrorObj = New ErrorObj()
-                    eTimeTrackLiteLibrary.Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, Employee.EmployeeName, Passwd, Card, Grp, userList, validPIN, TimeZone, objErrorObj)
+                    eBioServerLibrary.Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, Employee.EmployeeName, Passwd, Card, Grp, userList, validPIN, TimeZone, objErrorObj)
                     ErrorOccured(objErrorObj, UserRow(i) & "/" & strData, SerialNo, sSource, "AddUsers", DirPath)
                 End If
                 i += 1
@@ -560,12 +560,12 @@ Public Class eTrackService
                     TMP_1 = UserField(4).Replace("TMP=", "")
                     userList.Add(TMP_1)
                     Dim EmployeeId As Integer = 0
-                    eTimeTrackLiteLibrary.Manage.ServiceManagement.getEmployeeIdbyDeviceCodeForWeb(sSource, Employee.DeviceCode, 1, EmployeeId, objErrorObj)
+                    eBioServerLibrary.Manage.ServiceManagement.getEmployeeIdbyDeviceCodeForWeb(sSource, Employee.DeviceCode, 1, EmployeeId, objErrorObj)
                     objErrorObj = New ErrorObj()
 
 
                     Dim EmployeeName As String = ""
-                    eTimeTrackLiteLibrary.Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, EmployeeName, Passwd, Card, Grp, userList, validPIN, TimeZone, objErrorObj, FID)
+                    eBioServerLibrary.Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, EmployeeName, Passwd, Card, Grp, userList, validPIN, TimeZone, objErrorObj, FID)
                     If (ErrorOccured(objErrorObj, UserRow(i) & "/" & strData, SerialNo, sSource, "AddUserFPs", DirPath)) Then
                         Return False
                     End If
@@ -593,7 +593,7 @@ Public Class eTrackService
                 ' per-file catch in ProcessDeviceLogs.
                 Dim DeviceCode As String = Trim(UserArr(3))
                 Dim EmployeeId As Integer = 0
-                eTimeTrackLiteLibrary.Manage.ServiceManagement.getEmployeeIdbyDeviceCodeForWeb(sSource, DeviceCode, 1, EmployeeId, objErrorObj)
+                eBioServerLibrary.Manage.ServiceManagement.getEmployeeIdbyDeviceCodeForWeb(sSource, DeviceCode, 1, EmployeeId, objErrorObj)
                 objErrorObj = New ErrorObj()
                 If (ErrorOccured(objErrorObj, strUsers & "/" & strData, SerialNo, sSource, "DeleteUsersByUserpin", DirPath)) Then
                     Return False
