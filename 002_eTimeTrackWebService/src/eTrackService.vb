@@ -99,7 +99,7 @@ Public Class eTrackService
             ' quoted path "C:\Svc\app.exe" (quotes included), the last backslash is at index 7 and
             ' the result is C:\Svc\. If the service is not found, this throws and the catch below
             ' skips the whole pass.
-            strServiceName = strServiceName.Substring(1, strServiceName.LastIndexOf("\"))
+            strServiceName = strServiceName.Substring(1, strServiceName.LastIndexOf(Path.DirectorySeparatorChar))
 
             Dim filePath As String = strServiceName + "\" + "WebFolderPathName.txt"
             Using objReader As StreamReader = File.OpenText(filePath)
