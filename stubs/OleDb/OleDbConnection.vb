@@ -14,6 +14,7 @@ Namespace Global.System.Data.OleDb
 
         Private mConnectionString As String = ""
         Friend Inner As SqliteConnection
+        Friend ReadOnly Readers As New List(Of OleDbDataReader)
 
         Public Sub New()
         End Sub
@@ -70,6 +71,12 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Sub Close()
+            ' Closing a connection closes its readers, as with SQL Server. SQLite commits a write made
+            ' while a reader of the same connection is open only when that reader ends; a reader left
+            ' open would keep the write lock from every other connection.
+            For Each objReader As OleDbDataReader In Readers.ToArray()
+                objReader.Close()
+            Next
             If Inner IsNot Nothing Then
                 Inner.Dispose()
                 Inner = Nothing

@@ -10,10 +10,13 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly mCommand As SqliteCommand
         Private ReadOnly mReader As SqliteDataReader
+        Private ReadOnly mConnection As OleDbConnection
 
-        Friend Sub New(ByVal Command As SqliteCommand)
+        Friend Sub New(ByVal Command As SqliteCommand, ByVal Connection As OleDbConnection)
             mCommand = Command
             mReader = Command.ExecuteReader()
+            mConnection = Connection
+            mConnection.Readers.Add(Me)
         End Sub
 
         Public Overrides Function Read() As Boolean
@@ -23,6 +26,7 @@ Namespace Global.System.Data.OleDb
         Public Overrides Sub Close()
             mReader.Close()
             mCommand.Dispose()
+            mConnection.Readers.Remove(Me)
         End Sub
 
         Public Overrides Function GetValue(ByVal ordinal As Integer) As Object
