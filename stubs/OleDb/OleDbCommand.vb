@@ -66,7 +66,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
-            Return New OleDbDataReader(CreateSqliteCommand(), Connection)
+            Return New OleDbDataReader(CreateSqliteCommand())
         End Function
 
         Public Function ExecuteScalar() As Object

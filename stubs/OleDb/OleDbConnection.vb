@@ -14,7 +14,6 @@ Namespace Global.System.Data.OleDb
 
         Private mConnectionString As String = ""
         Friend Inner As SqliteConnection
-        Friend ReadOnly Readers As New List(Of OleDbDataReader)
 
         Public Sub New()
         End Sub
@@ -61,22 +60,16 @@ Namespace Global.System.Data.OleDb
             If strDatabase = "" OrElse Not File.Exists(strFile) Then
                 Throw New InvalidOperationException("Cannot open database """ & strDatabase & """ requested by the login. The login failed.")
             End If
-            Inner = New SqliteConnection("Data Source=" & strFile)
-            Inner.Open()
             ' The web requests, the import loop and the service each hold their own connections:
             ' writers wait for each other, and readers do not block them (write-ahead log).
-            Using objPragma As New SqliteCommand("PRAGMA busy_timeout=30000; PRAGMA journal_mode=WAL", Inner)
+            Inner = New SqliteConnection("Data Source=" & strFile & ";Journal Mode=WAL")
+            Inner.Open()
+            Using objPragma As New SqliteCommand("PRAGMA busy_timeout=30000", Inner)
                 objPragma.ExecuteNonQuery()
             End Using
         End Sub
 
         Public Sub Close()
-            ' Closing a connection closes its readers, as with SQL Server. SQLite commits a write made
-            ' while a reader of the same connection is open only when that reader ends; a reader left
-            ' open would keep the write lock from every other connection.
-            For Each objReader As OleDbDataReader In Readers.ToArray()
-                objReader.Close()
-            Next
             If Inner IsNot Nothing Then
                 Inner.Dispose()
                 Inner = Nothing

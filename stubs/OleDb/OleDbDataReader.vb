@@ -8,37 +8,51 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbDataReader
         Inherits DbDataReader
 
-        Private ReadOnly mCommand As SqliteCommand
-        Private ReadOnly mReader As SqliteDataReader
-        Private ReadOnly mConnection As OleDbConnection
+        ' The rows are read in full when the command runs, so no SQLite statement stays open: a write
+        ' made on the same connection while this reader is in use commits at once, as with SQL Server,
+        ' instead of holding the database's write lock until the reader ends.
+        Private ReadOnly mNames As New List(Of String)
+        Private ReadOnly mTypes As New List(Of Type)
+        Private ReadOnly mRows As New List(Of Object())
+        Private ReadOnly mRecordsAffected As Integer
+        Private mRow As Integer = -1
+        Private mClosed As Boolean
 
-        Friend Sub New(ByVal Command As SqliteCommand, ByVal Connection As OleDbConnection)
-            mCommand = Command
-            mReader = Command.ExecuteReader()
-            mConnection = Connection
-            mConnection.Readers.Add(Me)
+        Friend Sub New(ByVal Command As SqliteCommand)
+            Using objCommand As SqliteCommand = Command, objReader As SqliteDataReader = Command.ExecuteReader()
+                For intField As Integer = 0 To objReader.FieldCount - 1
+                    mNames.Add(objReader.GetName(intField))
+                    Dim objType As Type = objReader.GetFieldType(intField)
+                    If objType Is GetType(Long) AndAlso objReader.GetDataTypeName(intField).Equals("INTEGER", StringComparison.OrdinalIgnoreCase) Then objType = GetType(Integer)
+                    mTypes.Add(objType)
+                Next
+                While objReader.Read()
+                    Dim arrValues(objReader.FieldCount - 1) As Object
+                    For intField As Integer = 0 To arrValues.Length - 1
+                        arrValues(intField) = objReader.GetValue(intField)
+                        If TypeOf arrValues(intField) Is Long AndAlso mTypes(intField) Is GetType(Integer) Then arrValues(intField) = CInt(arrValues(intField))
+                    Next
+                    mRows.Add(arrValues)
+                End While
+                mRecordsAffected = objReader.RecordsAffected
+            End Using
         End Sub
 
         Public Overrides Function Read() As Boolean
-            Return mReader.Read()
+            mRow += 1
+            Return mRow < mRows.Count
         End Function
 
         Public Overrides Sub Close()
-            mReader.Close()
-            mCommand.Dispose()
-            mConnection.Readers.Remove(Me)
+            mClosed = True
         End Sub
 
         Public Overrides Function GetValue(ByVal ordinal As Integer) As Object
-            Dim objValue As Object = mReader.GetValue(ordinal)
-            If TypeOf objValue Is Long AndAlso GetFieldType(ordinal) Is GetType(Integer) Then Return CInt(objValue)
-            Return objValue
+            Return mRows(mRow)(ordinal)
         End Function
 
         Public Overrides Function GetFieldType(ByVal ordinal As Integer) As Type
-            Dim objType As Type = mReader.GetFieldType(ordinal)
-            If objType Is GetType(Long) AndAlso mReader.GetDataTypeName(ordinal).Equals("INTEGER", StringComparison.OrdinalIgnoreCase) Then Return GetType(Integer)
-            Return objType
+            Return mTypes(ordinal)
         End Function
 
         Default Public Overrides ReadOnly Property Item(ByVal ordinal As Integer) As Object
@@ -66,42 +80,45 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetName(ByVal ordinal As Integer) As String
-            Return mReader.GetName(ordinal)
+            Return mNames(ordinal)
         End Function
 
+        ' A column name matches ignoring case, as with SQL Server.
         Public Overrides Function GetOrdinal(ByVal name As String) As Integer
-            Return mReader.GetOrdinal(name)
+            Dim intField As Integer = mNames.FindIndex(Function(strName) strName.Equals(name, StringComparison.OrdinalIgnoreCase))
+            If intField < 0 Then Throw New IndexOutOfRangeException(name)
+            Return intField
         End Function
 
         Public Overrides Function IsDBNull(ByVal ordinal As Integer) As Boolean
-            Return mReader.IsDBNull(ordinal)
+            Return TypeOf GetValue(ordinal) Is DBNull
         End Function
 
         Public Overrides Function GetDataTypeName(ByVal ordinal As Integer) As String
-            Return mReader.GetDataTypeName(ordinal)
+            Return mTypes(ordinal).Name
         End Function
 
         Public Overrides ReadOnly Property FieldCount As Integer
             Get
-                Return mReader.FieldCount
+                Return mNames.Count
             End Get
         End Property
 
         Public Overrides ReadOnly Property HasRows As Boolean
             Get
-                Return mReader.HasRows
+                Return mRows.Count > 0
             End Get
         End Property
 
         Public Overrides ReadOnly Property IsClosed As Boolean
             Get
-                Return mReader.IsClosed
+                Return mClosed
             End Get
         End Property
 
         Public Overrides ReadOnly Property RecordsAffected As Integer
             Get
-                Return mReader.RecordsAffected
+                Return mRecordsAffected
             End Get
         End Property
 
@@ -112,7 +129,7 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Overrides Function NextResult() As Boolean
-            Return mReader.NextResult()
+            Return False
         End Function
 
         Public Overrides Function GetEnumerator() As IEnumerator
@@ -128,7 +145,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetBytes(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer As Byte(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
-            Return mReader.GetBytes(ordinal, dataOffset, buffer, bufferOffset, length)
+            Throw New NotSupportedException()
         End Function
 
         Public Overrides Function GetChar(ByVal ordinal As Integer) As Char
@@ -136,7 +153,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetChars(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer As Char(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
-            Return mReader.GetChars(ordinal, dataOffset, buffer, bufferOffset, length)
+            Throw New NotSupportedException()
         End Function
 
         Public Overrides Function GetDateTime(ByVal ordinal As Integer) As Date
@@ -156,7 +173,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetGuid(ByVal ordinal As Integer) As Guid
-            Return mReader.GetGuid(ordinal)
+            Return CType(GetValue(ordinal), Guid)
         End Function
 
         Public Overrides Function GetInt16(ByVal ordinal As Integer) As Short

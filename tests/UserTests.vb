@@ -1,0 +1,37 @@
+Imports eBioServerLibrary.Data.Admin
+Imports eBioServerLibrary.Utilities
+
+''' <summary>
+''' Users who log in: added, read back with their permissions at login, and their password changed.
+''' </summary>
+Public Class UserTests
+    Implements IDisposable
+
+    Private ReadOnly Db As New FreshDatabase
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Db.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AUserLogsInWithItsPermissionsAndChangesItsPassword()
+        Dim objError As New ErrorObj
+        Dim objUser As New User With {.Login = "clerk", .Password = EncryptPassword.getEncryptedPassword("first"), .RoleName = "Clerk"}
+        objUser.PermissionList.Add(Db.Execute("select PermissionId from Permissions where Permission='DeviceManagement'"))
+        UserManagement.AddUser(objUser, objError)
+        Assert.Equal("", objError.Message)
+
+        Dim objLogin As New User With {.Login = "clerk"}
+        UserManagement.GetLoginDetails(objLogin, objError)
+        Assert.Equal("", objError.Message)
+        Assert.Equal(objUser.UserId, objLogin.UserId)
+        Assert.Equal(EncryptPassword.getEncryptedPassword("first"), objLogin.Password)
+        Assert.Equal({"DeviceManagement"}, objLogin.PermissionNameList.Cast(Of String))
+
+        UserManagement.ChangePassword(objLogin.UserId, EncryptPassword.getEncryptedPassword("second"), objError)
+        objLogin = New User With {.Login = "clerk"}
+        UserManagement.GetLoginDetails(objLogin, objError)
+        Assert.Equal(EncryptPassword.getEncryptedPassword("second"), objLogin.Password)
+    End Sub
+
+End Class
