@@ -5,9 +5,9 @@ Imports eBioServerLibrary.Data.Master
 
 Namespace Manage
 ''' <summary>
-''' Punches as the log pages read and correct them. The importers write each month's punches to
-''' DeviceLogs_M_YYYY (month not padded, e.g. DeviceLogs_3_2024), older ones stand in DeviceLogs.
-''' Errors come back in objError.Message, "" meaning success.
+''' Punches as the log pages read and correct them. The importers write each punch to its month's
+''' table DeviceLogs_M_YYYY (month not padded, e.g. DeviceLogs_3_2024); the main table DeviceLogs
+''' may hold more. Errors come back in objError.Message, "" meaning success.
 ''' </summary>
 Public Class ManualEntryManagement
     Inherits DatabaseConnection
