@@ -95,12 +95,12 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' T-SQL that SQLite does not take, each rewrite found by running a job: SELECT TOP n,
-        ''' IDENTITY(1,1) with its clustered key (kept as UNIQUE), storage clauses, CONVERT(varchar(n), x, 120),
-        ''' SERVERPROPERTY('MachineName') and 'text' + column string concatenation.
+        ''' IDENTITY(1,1) with its clustered key (kept as UNIQUE), storage clauses, UPDATE t ... FROM t,
+        ''' CONVERT(varchar(n), x, 120), SERVERPROPERTY('MachineName') and 'text' + column concatenation.
         ''' </summary>
         Friend Shared Function ToSqlite(ByVal Sql As String) As String
-            Dim objTop As Match = Regex.Match(Sql, "^(\s*select\s+)top\s+(\d+)\s", RegexOptions.IgnoreCase)
-            If objTop.Success Then Sql = objTop.Groups(1).Value & Sql.Substring(objTop.Length) & " LIMIT " & objTop.Groups(2).Value
+            Sql = TopToLimit(Sql)
+            Sql = Regex.Replace(Sql, "^(\s*update\s+(\w+)\s+set\s.*?)\s+from\s+\2\s*$", "$1", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             If Regex.IsMatch(Sql, "IDENTITY\s*\(\s*1\s*,\s*1\s*\)", RegexOptions.IgnoreCase) Then
                 Sql = Regex.Replace(Sql, "\bint\s+IDENTITY\s*\(\s*1\s*,\s*1\s*\)\s*(NOT\s+NULL)?", "INTEGER PRIMARY KEY AUTOINCREMENT", RegexOptions.IgnoreCase)
                 Sql = Regex.Replace(Sql, "PRIMARY\s+KEY\s+CLUSTERED", "UNIQUE", RegexOptions.IgnoreCase)
@@ -110,6 +110,29 @@ Namespace Global.System.Data.OleDb
             Sql = Regex.Replace(Sql, "serverproperty\s*\(\s*'MachineName'\s*\)", "'" & Environment.MachineName.Replace("'", "''") & "'", RegexOptions.IgnoreCase)
             Sql = Regex.Replace(Sql, "('(?:[^']|'')*')\s*\+\s*(?=[\[A-Za-z_])", "$1 || ")
             Return Sql
+        End Function
+
+        ''' <summary>
+        ''' Each "select top n" loses its "top n" and gets " LIMIT n" at the end of its own (sub)query:
+        ''' before the bracket that closes it, or at the end of the text.
+        ''' </summary>
+        Private Shared Function TopToLimit(ByVal Sql As String) As String
+            Dim objTop As Match = Regex.Match(Sql, "\bselect\s+(top\s+(\d+)\s+)", RegexOptions.IgnoreCase)
+            If Not objTop.Success Then Return Sql
+            Dim intDepth As Integer = 0
+            Dim intEnd As Integer = Sql.Length
+            Dim blnQuoted As Boolean = False
+            For intChar As Integer = objTop.Index To Sql.Length - 1
+                Select Case Sql(intChar)
+                    Case "'"c : blnQuoted = Not blnQuoted
+                    Case "("c : If Not blnQuoted Then intDepth += 1
+                    Case ")"c
+                        If Not blnQuoted Then intDepth -= 1
+                        If intDepth < 0 Then intEnd = intChar : Exit For
+                End Select
+            Next
+            Sql = Sql.Substring(0, intEnd) & " LIMIT " & objTop.Groups(2).Value & " " & Sql.Substring(intEnd)
+            Return TopToLimit(Sql.Remove(objTop.Groups(1).Index, objTop.Groups(1).Length))
         End Function
 
     End Class
