@@ -5,9 +5,11 @@ cd "$(dirname "$0")"
 bash build.sh || { echo "0 passed, 1 failed"; exit 1; }
 export MONO_IOMAP=all
 mkdir -p out
+bash tests/mariadb.sh start || echo "tests/mariadb.sh: the MariaDB server did not start" >&2
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: *//')
 mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/net48/Tests.dll \
     -noshadow -parallel none -xml out/tests.xml
+bash tests/mariadb.sh stop
 python3 - <<'PY'
 import sys, xml.etree.ElementTree as ET
 try:
