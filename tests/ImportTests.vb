@@ -33,4 +33,14 @@ Public Class ImportTests
         Assert.Equal(2L, Db.Execute("select count(*) from Employees where EmployeeCodeInDevice in ('1','77') and RecordStatus=1"))
     End Sub
 
+    <Fact>
+    Public Sub TheLastDirectionCountsTheDaysPunchesInTheMonthTable()
+        Dim objError As New ErrorObj
+        Dim strData As String = "1" & vbTab & "2024-01-15 08:30:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf
+        ServiceManagement.AddDeviceLogsForWebMonthwise(1, strData, False, objError, New ParallelDatabaseDetails, Db.SettingsFile, "")
+        Assert.Equal("in", DeviceManagement.GetLastDirection(CDate("2024-01-15 12:00:00"), "1", objError))
+        Assert.Equal("out", DeviceManagement.GetLastDirection(CDate("2024-01-15 08:00:00"), "1", objError))
+        Assert.Equal("", objError.Message)
+    End Sub
+
 End Class

@@ -121,7 +121,7 @@ Partial Public Class DeviceManagement
             lo_OleDbCommand.CommandText = "select Count(DeviceLogId) from  DeviceLogs where LogDate >= #" + Logdate.ToString("yyyy-MM-dd") + " 00:00# and LogDate < #" + Logdate.ToString("yyyy-MM-dd HH:mm:ss") + "# and UserId=?"
             lo_OleDbCommand.Parameters.AddWithValue("@UserId", If(UserId, ""))
             lo_oledbdatareader = MyExecuteReader(lo_OleDbCommand)
-            If lo_oledbdatareader.Read Then
+            If lo_oledbdatareader.Read AndAlso CInt(lo_oledbdatareader.Item(0)) > 0 Then
                 LogCount = CInt(lo_oledbdatareader.Item(0))
             Else
                 Try
