@@ -34,4 +34,16 @@ Public Class UserTests
         Assert.Equal(EncryptPassword.getEncryptedPassword("second"), objLogin.Password)
     End Sub
 
+    <Fact>
+    Public Sub InvisibleUsersAreListedForTheWebOnlyWhenAsked()
+        Dim objError As New ErrorObj
+        UserManagement.AddUser(New User With {.Login = "support", .Password = "x", .RoleName = "", .AccessInvisible = True}, objError)
+        Dim dvUsers As DataView = Nothing
+        UserManagement.GetUsersListForWeb(dvUsers, False, objError)
+        Assert.Equal({"admin"}, (From objRow As DataRowView In dvUsers Select CStr(objRow("LoginName"))).Distinct())
+        UserManagement.GetUsersListForWeb(dvUsers, True, objError)
+        Assert.Equal({"admin", "support"}, (From objRow As DataRowView In dvUsers Select CStr(objRow("LoginName"))).Distinct())
+        Assert.Equal("", objError.Message)
+    End Sub
+
 End Class

@@ -117,7 +117,7 @@ Namespace Manage
         mycommand.Connection = objOLEConnection
         mycommand.CommandType = CommandType.Text
         If AccessI = False Then
-          mycommand.CommandText = "SELECT Users.UserId, LoginName, LoginPassword, RoleName, IsAdmin, AccessI, RecordStatus, UserCompanies.CompanyId, UserPermissions.PermissionId FROM (Users left outer JOIN UserCompanies ON Users.UserId = UserCompanies.UserId) left outer JOIN UserPermissions ON Users.UserId = UserPermissions.UserId where RecordStatus=1 order by LoginName"
+          mycommand.CommandText = "SELECT Users.UserId, LoginName, LoginPassword, RoleName, IsAdmin, AccessI, RecordStatus, UserCompanies.CompanyId, UserPermissions.PermissionId FROM (Users left outer JOIN UserCompanies ON Users.UserId = UserCompanies.UserId) left outer JOIN UserPermissions ON Users.UserId = UserPermissions.UserId where RecordStatus=1 and AccessI=0 order by LoginName"
         Else
           mycommand.CommandText = "SELECT Users.UserId, LoginName, LoginPassword, RoleName, IsAdmin, AccessI, RecordStatus, UserCompanies.CompanyId, UserPermissions.PermissionId FROM (Users left outer JOIN UserCompanies ON Users.UserId = UserCompanies.UserId) left outer JOIN UserPermissions ON Users.UserId = UserPermissions.UserId where RecordStatus=1 order by LoginName"
         End If
