@@ -463,7 +463,7 @@ Namespace Manage
 
                 Dim cmdUpdateRFIDCardNumber As OleDbCommand
 
-                objErrorObj.Message = ValidateEmpRFID(Group)
+                objErrorObj.Message = If(Group = "", "Please Enter Group.", "")
                 If objErrorObj.Message <> "" Then
                     Exit Sub
                 End If

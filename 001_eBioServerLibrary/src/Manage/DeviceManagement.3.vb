@@ -370,7 +370,8 @@ Partial Public Class DeviceManagement
     Public Shared Sub GetEmployeeIdByEmployeeDeviceCode(ByVal EmployeeDeviceCode As String, ByRef EmployeeId As Integer)
         Dim objSqlCommand As OleDbCommand
         Dim objSqlReader As OleDbDataReader
-        objSqlCommand = New OleDbCommand("Select EmployeeId  From Employees where EmployeeId= " & EmployeeId & " and EmployeeCodeInDevice=?")
+        setupDB()
+        objSqlCommand = New OleDbCommand("Select EmployeeId  From Employees where EmployeeCodeInDevice=?")
         objSqlCommand.Parameters.AddWithValue("@EmployeeCodeInDevice", If(EmployeeDeviceCode, ""))
         objSqlReader = MyExecuteReader(objSqlCommand)
         If objSqlReader.Read Then
