@@ -74,4 +74,23 @@ Public Class DeviceTests
         Assert.Equal("Success", Db.Execute("select Status from DeviceCommands where DeviceCommandId=?", objCommand.DeviceCommandId))
     End Sub
 
+    <Fact>
+    Public Sub StatusChangesAndConnectionsAreKeptAsTheDevicesHistory()
+        Dim objError As New ErrorObj
+        Dim intDeviceId As Integer
+        DeviceManagement.AddDevice(intDeviceId, NewDevice("Gate", "SN-GATE"), objError)
+        For Each strStatus As String In {"Online", "Online", "Offline"}
+            DeviceManagement.AddDeviceStatus(intDeviceId, strStatus, objError)
+        Next
+        DeviceManagement.AddDeviceConnectivityStatus("2024-01-15 08:00:00", CStr(intDeviceId), "Connected", "192.0.2.10", objError)
+        Assert.Equal("", objError.Message)
+
+        Dim dvHistory As DataView = Nothing
+        DeviceManagement.GetDeviceStatusLogsWithFilterExpression(dvHistory, "Devices.SerialNumber='SN-GATE'", objError)
+        Assert.Equal({"Online", "Offline"}, From objRow As DataRowView In dvHistory Select CStr(objRow("DeviceStatus")))
+        DeviceManagement.GetDeviceConnectivityLogStatusWithFilterExpression(dvHistory, "Devices.SerialNumber='SN-GATE'", objError)
+        Assert.Equal("", objError.Message)
+        Assert.Equal({"Gate Connected"}, From objRow As DataRowView In dvHistory Select objRow("DeviceFName") & " " & objRow("Status"))
+    End Sub
+
 End Class
