@@ -46,4 +46,12 @@ Public Class UserTests
         Assert.Equal("", objError.Message)
     End Sub
 
+    <Fact>
+    Public Sub TheUpgradeFromVersion65MakesTheStateAndVerificationTablesAndMovesTheVersionOn()
+        Db.Execute("drop table AttendanceStates; drop table VerificationMode; update MasterSettings set Version='eTimeTrackLite 6.5'")
+        UserManagement.UPdateVersion65to66()
+        Assert.Equal("eTimeTrackLite 6.6", Db.Execute("select Version from MasterSettings"))
+        Assert.Equal("Check-Out 23", Db.Execute("select (select AttStateName from AttendanceStates where AttStateCode=1) || ' ' || count(*) from VerificationMode"))
+    End Sub
+
 End Class

@@ -96,7 +96,8 @@ Namespace Global.System.Data.OleDb
         ''' <summary>
         ''' T-SQL that SQLite does not take, each rewrite found by running a job: SELECT TOP n,
         ''' IDENTITY(1,1) with its clustered key (kept as UNIQUE), storage clauses, UPDATE t ... FROM t,
-        ''' CONVERT(varchar(n), x, 120), SERVERPROPERTY('MachineName') and 'text' + column concatenation.
+        ''' CONVERT(varchar(n), x, 120), SERVERPROPERTY('MachineName'), 'text' + column concatenation and
+        ''' the column type (n)varchar(max).
         ''' </summary>
         Friend Shared Function ToSqlite(ByVal Sql As String) As String
             Sql = TopToLimit(Sql)
@@ -109,6 +110,7 @@ Namespace Global.System.Data.OleDb
             Sql = Regex.Replace(Sql, "convert\s*\(\s*varchar\s*\(\s*(\d+)\s*\)\s*,\s*([^,()]+?)\s*,\s*120\s*\)", "rtrim(substr($2,1,$1))", RegexOptions.IgnoreCase)
             Sql = Regex.Replace(Sql, "serverproperty\s*\(\s*'MachineName'\s*\)", "'" & Environment.MachineName.Replace("'", "''") & "'", RegexOptions.IgnoreCase)
             Sql = Regex.Replace(Sql, "('(?:[^']|'')*')\s*\+\s*(?=[\[A-Za-z_])", "$1 || ")
+            Sql = Regex.Replace(Sql, "\b(n?varchar)\s*\(\s*max\s*\)", "$1", RegexOptions.IgnoreCase)
             Return Sql
         End Function
 
