@@ -23,12 +23,12 @@ RUN="$SITE/App_Data/run"
 SITE_PORT="${SITE_PORT:-8080}"
 FASTCGI_PORT="${FASTCGI_PORT:-$((SITE_PORT + 1))}"
 
-# The database, in one place: what Settings.txt says (provider, server, database, authentication, user,
-# password); the SQL Server stand-in (stubs/OleDb) keeps database <name> as the SQLite file <name>.db in
-# its data folder (EBIO_SQL_DATA, default the site's App_Data); it is created from the shipped schema if absent.
-DB_SETTINGS=("MS SQL Server" "localhost" "eBio" "Windows Authentication" "" "")
-DB_SCHEMA="$ROOT/001_eBioServerLibrary/Database/eBioServer.sql"
-DB_FILE="${EBIO_SQL_DATA:-$SITE/App_Data}/${DB_SETTINGS[2]}.db"
+# The database, in one place: the shipped Settings.txt (provider, server, database, ...) and schema, and the
+# SQL Server stand-in's data folder (EBIO_SQL_DATA, default the site's App_Data), where database <name> is the
+# SQLite file <name>.db; it is created from the schema if absent.
+DB_SHIPPED="$ROOT/001_eBioServerLibrary/Database"
+DB_SCHEMA="$DB_SHIPPED/eBioServer.sql"
+DB_DATA="${EBIO_SQL_DATA:-$SITE/App_Data}"
 
 build() {
     dotnet build "$ROOT/006_ASP/src/App.vbproj" -c Release -nologo -v q -clp:ErrorsOnly
@@ -47,11 +47,12 @@ layout() {
     echo '<preserve resultType="8" virtualPath="/global.asax" hash="0" filehash="0" flags="150000" assembly="App" type="ASP.global_asax"></preserve>' \
         > "$SITE/bin/App_global.asax.compiled"
     # Settings.txt is kept once written: the application's own settings code may rewrite it.
-    [ -f "$SITE/Settings.txt" ] || printf '%s\r\n' "${DB_SETTINGS[@]}" > "$SITE/Settings.txt"
-    if [ ! -f "$DB_FILE" ] && [ -f "$DB_SCHEMA" ]; then
-        mkdir -p "$(dirname "$DB_FILE")"
-        rm -f "$DB_FILE.new"
-        sqlite3 -bail "$DB_FILE.new" < "$DB_SCHEMA" && mv "$DB_FILE.new" "$DB_FILE"
+    [ -f "$SITE/Settings.txt" ] || cp "$DB_SHIPPED/Settings.txt" "$SITE/Settings.txt"
+    local db_file="$DB_DATA/$(sed -n '3{s/\r$//;p}' "$SITE/Settings.txt").db"
+    if [ ! -f "$db_file" ]; then
+        mkdir -p "$DB_DATA"
+        rm -f "$db_file.new"
+        sqlite3 -bail "$db_file.new" < "$DB_SCHEMA" && mv "$db_file.new" "$db_file"
     fi
 }
 
