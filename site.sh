@@ -31,11 +31,11 @@ DB_SCHEMA="$DB_SHIPPED/eBioServer.sql"
 DB_DATA="${EBIO_SQL_DATA:-$SITE/App_Data}"
 
 build() {
-    dotnet build "$ROOT/006_ASP/src/App.vbproj" -c Release -nologo -v q -clp:ErrorsOnly
+    dotnet build "$ROOT/006_ASP/src/App.vbproj" -nologo -v q -clp:ErrorsOnly
 }
 
 layout() {
-    local out="$ROOT/006_ASP/src/bin/Release/net48"
+    local out="$ROOT/006_ASP/src/bin/Debug/net48"
     mkdir -p "$SITE/bin" "$RUN"
     cp "$out"/*.dll "$SITE/bin/"
     for part in "$ROOT"/00[3-9]_*/src; do

@@ -12,8 +12,13 @@ Public Class FreshDatabase
 
     Public Sub New()
         Directory.CreateDirectory(Folder)
-        Environment.SetEnvironmentVariable("EBIO_SQL_DATA", Folder)
+        Use()
         Execute(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "eBioServer.sql")))
+    End Sub
+
+    ''' <summary>Points the library in this process at this database (as it was left by another test class).</summary>
+    Public Sub Use()
+        Environment.SetEnvironmentVariable("EBIO_SQL_DATA", Folder)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Settings.shipped.txt"), SettingsFile, True)
         DatabaseConnection.UnloadDB(True)
     End Sub

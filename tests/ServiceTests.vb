@@ -8,22 +8,11 @@ Public Class ServiceTests
 
     Private ReadOnly Db As New FreshDatabase
     Private ReadOnly Site As String = Path.Combine(Db.Folder, "site")
-    Friend Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Run("002_eTimeTrackWebService/service.sh", "stop")
         Db.Dispose()
     End Sub
-
-    ''' <summary>Runs a script of the repository with bash, the stand-in's data folder in its environment.</summary>
-    Friend Shared Function Run(ByVal Script As String, ParamArray Arguments As String()) As Integer
-        Dim objStart As New ProcessStartInfo("bash", """" & Path.Combine(Root, Script) & """ " & String.Join(" ", Arguments)) With {.UseShellExecute = False}
-        objStart.EnvironmentVariables("EBIO_SQL_DATA") = Environment.GetEnvironmentVariable("EBIO_SQL_DATA")
-        Using objProcess As Process = Process.Start(objStart)
-            objProcess.WaitForExit()
-            Return objProcess.ExitCode
-        End Using
-    End Function
 
     <Fact>
     Public Sub DroppedDeviceFilesAreImportedAndRemovedAndErrorsLogged()
@@ -38,7 +27,7 @@ Public Class ServiceTests
         Dim strBad As String = Path.Combine(strInfo, "stamp_9998_ABC123_2024_01_15_08_30_03_0000001.txt")
         File.WriteAllText(strBad, "2" & vbTab & "2024-01-15 09:00:00" & vbTab & "X" & vbTab & "1" & vbTab & "0" & vbLf)
 
-        Assert.Equal(0, Run("002_eTimeTrackWebService/service.sh", "start", """" & Site & """"))
+        Assert.Equal(0, Run("002_eTimeTrackWebService/service.sh", "start """ & Site & """"))
         Dim dtmUntil As Date = Now.AddSeconds(30)
         While Directory.GetFiles(strInfo).Length > 1 AndAlso Now < dtmUntil
             Thread.Sleep(250)

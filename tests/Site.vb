@@ -1,0 +1,118 @@
+Imports System.Net
+Imports System.Text
+Imports System.Text.RegularExpressions
+
+''' <summary>
+''' Test helper: the web application started once for the tests of the "Site" collection, as the README starts
+''' it (site.sh), on its own port, over a fresh database.
+''' </summary>
+Public Class SiteFixture
+    Implements IDisposable
+
+    Public ReadOnly Db As New FreshDatabase
+    Public ReadOnly Port As String = If(Environment.GetEnvironmentVariable("TEST_SITE_PORT"), "8090")
+    Public ReadOnly Url As String = "http://127.0.0.1:" & Port & "/"
+    Public ReadOnly Folder As String = Path.Combine(Root, "site")
+
+    Public Sub New()
+        If Directory.Exists(Path.Combine(Folder, "DeviceInfo")) Then Directory.Delete(Path.Combine(Folder, "DeviceInfo"), True)
+        If Run("site.sh", "start", "SITE_PORT=" & Port) <> 0 Then Throw New InvalidOperationException("site.sh start failed")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run("site.sh", "stop", "SITE_PORT=" & Port)
+        Db.Dispose()
+    End Sub
+
+End Class
+
+<CollectionDefinition("Site")>
+Public Class SiteCollection
+    Implements ICollectionFixture(Of SiteFixture)
+End Class
+
+''' <summary>
+''' Test helper: a browser for the started site. It keeps cookies, follows redirects, sends the page it is on as
+''' Referer, and posts a page's form back with its hidden fields (view state …) as a browser does.
+''' </summary>
+Public Class Browser
+
+    Private ReadOnly Site As String
+    Private ReadOnly Cookies As New CookieContainer
+    Public Property Page As String = ""
+    Public Property Address As String
+    Public Property Status As Integer
+
+    Public Sub New(ByVal SiteUrl As String)
+        Site = SiteUrl
+        Address = SiteUrl
+    End Sub
+
+    Public Function [Get](ByVal PathAndQuery As String) As String
+        Return Send("GET", PathAndQuery, Nothing, Nothing)
+    End Function
+
+    ''' <summary>Sends a body as it is (a device's upload, a SOAP envelope …).</summary>
+    Public Function Send(ByVal Method As String, ByVal PathAndQuery As String, ByVal Body As String, ByVal ContentType As String, ParamArray Headers As String()) As String
+        Dim objRequest As HttpWebRequest = WebRequest.Create(New Uri(New Uri(Address), PathAndQuery))
+        objRequest.Method = Method
+        objRequest.CookieContainer = Cookies
+        objRequest.Referer = Address
+        For Each strHeader As String In Headers
+            objRequest.Headers.Add(strHeader)
+        Next
+        If Body IsNot Nothing Then
+            Dim bytBody As Byte() = Encoding.UTF8.GetBytes(Body)
+            objRequest.ContentType = ContentType
+            Using objStream As Stream = objRequest.GetRequestStream()
+                objStream.Write(bytBody, 0, bytBody.Length)
+            End Using
+        End If
+        Dim objResponse As HttpWebResponse
+        Try
+            objResponse = objRequest.GetResponse()
+        Catch ex As WebException When ex.Response IsNot Nothing
+            objResponse = ex.Response
+        End Try
+        Using objReader As New StreamReader(objResponse.GetResponseStream())
+            Status = objResponse.StatusCode
+            Address = objResponse.ResponseUri.ToString()
+            Page = objReader.ReadToEnd()
+        End Using
+        objResponse.Close()
+        Return Page
+    End Function
+
+    ''' <summary>
+    ''' Posts the form of the current page back to it: its inputs and selects as they stand, then the given
+    ''' name/value pairs (e.g. "txt_Login", "admin", "__EVENTTARGET", "btn_Save").
+    ''' </summary>
+    Public Function PostBack(ParamArray NamesAndValues As String()) As String
+        Dim objFields As New Specialized.NameValueCollection
+        For Each objInput As Match In Regex.Matches(Page, "<input\b[^>]*>", RegexOptions.IgnoreCase)
+            Dim strType As String = Attribute(objInput.Value, "type").ToLower()
+            If strType = "submit" OrElse strType = "button" OrElse strType = "image" Then Continue For
+            If (strType = "checkbox" OrElse strType = "radio") AndAlso Not Regex.IsMatch(objInput.Value, "\bchecked\b", RegexOptions.IgnoreCase) Then Continue For
+            If Attribute(objInput.Value, "name") <> "" Then objFields(Attribute(objInput.Value, "name")) = WebUtility.HtmlDecode(Attribute(objInput.Value, "value"))
+        Next
+        For Each objSelect As Match In Regex.Matches(Page, "<select\b([^>]*)>(.*?)</select>", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            Dim objOption As Match = Regex.Match(objSelect.Groups(2).Value, "<option\b[^>]*\bselected\b[^>]*>(.*?)</option>", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If Not objOption.Success Then objOption = Regex.Match(objSelect.Groups(2).Value, "<option\b[^>]*>(.*?)</option>", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If objOption.Success AndAlso Attribute(objSelect.Value, "name") <> "" Then
+                objFields(Attribute(objSelect.Value, "name")) = WebUtility.HtmlDecode(If(Regex.IsMatch(objOption.Value, "\bvalue="), Attribute(objOption.Value, "value"), objOption.Groups(1).Value.Trim()))
+            End If
+        Next
+        For intPair As Integer = 0 To NamesAndValues.Length - 1 Step 2
+            objFields(NamesAndValues(intPair)) = NamesAndValues(intPair + 1)
+        Next
+        Dim strAction As String = WebUtility.HtmlDecode(Attribute(Regex.Match(Page, "<form\b[^>]*>", RegexOptions.IgnoreCase).Value, "action"))
+        Dim strBody As String = String.Join("&", From strName As String In objFields.AllKeys Select Uri.EscapeDataString(strName) & "=" & Uri.EscapeDataString(If(objFields(strName), "")))
+        Return Send("POST", If(strAction = "", Address, strAction), strBody, "application/x-www-form-urlencoded")
+    End Function
+
+    Private Shared Function Attribute(ByVal Tag As String, ByVal Name As String) As String
+        Dim objMatch As Match = Regex.Match(Tag, "\b" & Name & "\s*=\s*(""([^""]*)""|'([^']*)'|([^\s>]+))", RegexOptions.IgnoreCase)
+        Return If(objMatch.Success, objMatch.Groups(2).Value & objMatch.Groups(3).Value & objMatch.Groups(4).Value, "")
+    End Function
+
+End Class
