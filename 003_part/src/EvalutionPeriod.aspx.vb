@@ -26,6 +26,6 @@ Partial Class Admin_EvalutionPeriod
 
     End Sub
     Protected Sub btn_EvalutionOk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_EvalutionOk.Click
-        Response.Redirect("~/main.aspx")
+        Response.Redirect("~/Main.aspx")
     End Sub
 End Class
