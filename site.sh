@@ -9,10 +9,10 @@
 # Environment: SITE_PORT      HTTP port of nginx            (default 8080)
 #              FASTCGI_PORT   port of fastcgi-mono-server4  (default SITE_PORT + 1)
 #
-# The site folder (site/ beside this script, ignored by git) holds: the markup of parts 003-009 at its
-# virtual path (a file's path under <part>/src), bin/ (App.dll, the library, App_global.asax.compiled),
-# web.config, Settings.txt, PrecompiledApp.config, and App_Data/ (the database, and run files of nginx and
-# the FastCGI server).
+# The site folder (site/ beside this script, ignored by git) holds: the markup and static files (css, js,
+# csv, images) of parts 003-009 at their virtual path (a file's path under <part>/src), bin/ (App.dll, the
+# library, App_global.asax.compiled), web.config, Settings.txt, PrecompiledApp.config, and App_Data/ (the
+# database, and run files of nginx and the FastCGI server).
 # Global.asax.vb declares ASP.global_asax itself, so it is loaded as a precompiled application class
 # (PrecompiledApp.config + bin/App_global.asax.compiled) instead of from a Global.asax file.
 # Needs: dotnet, mono (6.8), mono-fastcgi-server4, nginx-light, sqlite3.
@@ -39,7 +39,8 @@ layout() {
     mkdir -p "$SITE/bin" "$RUN"
     cp "$out"/*.dll "$SITE/bin/"
     for part in "$ROOT"/00[3-9]_*/src; do
-        (cd "$part" && find . \( -name '*.aspx' -o -name '*.ashx' -o -name '*.asmx' -o -name '*.ascx' \) \
+        (cd "$part" && find . \( -name '*.aspx' -o -name '*.ashx' -o -name '*.asmx' -o -name '*.ascx' \
+            -o -name '*.css' -o -name '*.js' -o -name '*.csv' -o -name '*.png' -o -name '*.gif' -o -name '*.jpg' \) \
             -exec cp --parents {} "$SITE/" \;)
     done
     cp "$ROOT/006_ASP/src/web.config" "$SITE/web.config"
