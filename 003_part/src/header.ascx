@@ -1,0 +1,2 @@
+<%@ Control Language="VB" AutoEventWireup="false" Inherits="header" CodeBehind="header.ascx.vb" %>
+<div class="header"></div>
