@@ -110,6 +110,14 @@ Public Class Browser
         Return Send("POST", If(strAction = "", Address, strAction), strBody, "application/x-www-form-urlencoded")
     End Function
 
+    ''' <summary>Logs in on Default.aspx (and through the evaluation page's OK, if it comes) and gives the page it ends on: Main.aspx once logged in.</summary>
+    Public Function LogIn(ByVal LoginName As String, ByVal Password As String) As String
+        [Get]("Default.aspx")
+        PostBack("txt_Login", LoginName, "txt_Password", Password, "btn_Login", "Log In")
+        If Address.Contains("/Admin/EvalutionPeriod.aspx") Then PostBack("btn_EvalutionOk", "OK")
+        Return Page
+    End Function
+
     Private Shared Function Attribute(ByVal Tag As String, ByVal Name As String) As String
         Dim objMatch As Match = Regex.Match(Tag, "\b" & Name & "\s*=\s*(""([^""]*)""|'([^']*)'|([^\s>]+))", RegexOptions.IgnoreCase)
         Return If(objMatch.Success, objMatch.Groups(2).Value & objMatch.Groups(3).Value & objMatch.Groups(4).Value, "")
