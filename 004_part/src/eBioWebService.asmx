@@ -1,0 +1,1 @@
+<%@ WebService Language="VB" CodeBehind="eBioWebService.asmx.vb" Class="eBioWebService" %>
