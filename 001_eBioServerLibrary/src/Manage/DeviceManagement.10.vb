@@ -381,7 +381,7 @@ Partial Public Class DeviceManagement
             objOleDbCommand.CommandText &= " *  from "
             objOleDbCommand.CommandText &= "( " & vw_DeviceCommands & " )  a  where " & FilterExpression & ""
             If PrevPageLimit <> "0" Then
-                objOleDbCommand.CommandText &= "  and  DeviceCommandId  Not In (Select Top " & PrevPageLimit & " DeviceCommandId From ( " & vw_DeviceCommands & " )  a  where " & FilterExpression & ") Order by DeviceCommandId desc"
+                objOleDbCommand.CommandText &= "  and  DeviceCommandId  Not In (Select Top " & PrevPageLimit & " DeviceCommandId From ( " & vw_DeviceCommands & " )  a  where " & FilterExpression & " Order by DeviceCommandId desc) Order by DeviceCommandId desc"
             Else
                 objOleDbCommand.CommandText &= " Order by DeviceCommandId desc"
             End If
