@@ -59,7 +59,6 @@ Public Class LoginPageTests
         Dim objSettings As MasterSettings = Settings()
         Dim strExpiryDate As String = objSettings.ExpiryDate
         objSettings.ExpiryDate = Today.AddDays(-1).ToString("yyyy-MM-dd")
-        objSettings.ServerName = MasterSettingsManagement.GetServerName()
         MasterSettingsManagement.SaveLicenseKey(objSettings)
         Try
             User.LogIn("admin", "admin")

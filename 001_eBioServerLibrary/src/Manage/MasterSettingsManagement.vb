@@ -108,6 +108,7 @@ Namespace Manage
                         Else : objMasterSettings.DBType = "Oracle"
                         End If
                     End If
+                    objMasterSettings.ServerName = strServerName
                     LicenseKey = Encryption64.Decrypt(objMasterSettings.LiecenecKey, "ENCRYPTION_KEY")
                     If LicenseKey <> "" Then
                         Try
