@@ -250,7 +250,7 @@
                     <div class="rightdiv_bottom_container_withmenu">
                         <div class="grid">
                             <obout:Grid ID="grid_Devices" CallbackMode="true" Serialize="true" FolderStyle="Scripts/styles/styles/premiere_blue"
-                                AllowAddingRecords="false" AllowFiltering="true" AllowGrouping="false" AllowPaging="true"
+                                AllowAddingRecords="true" AllowFiltering="true" AllowGrouping="false" AllowPaging="true"
                                 AllowPageSizeSelection="true" AllowRecordSelection="true" runat="server" LoadingTemplateId="loadingTemplate"
                                 OnInsertCommand="InsertRecord" OnDeleteCommand="DeleteRecord" OnRebind="RebindGrid"
                                 AutoGenerateColumns="false" PageSize="15" AllowSorting="true"
@@ -323,7 +323,7 @@
                                         Align="center" Width="40">
                                     </obout:Column>
                                     <obout:Column ID="Column6" DataField="" HeaderText="" TemplateId="DeleteLink" Align="center"
-                                        Width="30" AllowEdit="False">
+                                        Width="30" AllowEdit="False" AllowDelete="true">
                                         <TemplateSettings TemplateId="DeleteConfirm" />
                                     </obout:Column>
                                     <obout:Column ID="Column12" DataField="Error" HeaderText="Error" Width="200">
@@ -397,6 +397,8 @@
                     </td>
                 </tr>
             </table>
+            <input type="button" value="Save" onclick="SaveDevice()" />
+            <input type="button" value="Close" onclick="CloseWindow('Wnd_DeviceDetails')" />
             <asp:Label ID="Lbl_InvalidError" runat="server" ForeColor="red"></asp:Label>
             <asp:HiddenField runat="server" ID="Hdn_DeviceId" Value="0" />
             <asp:HiddenField runat="server" ID="Hdn_SerialNumber" />

@@ -1,6 +1,7 @@
 ' Stand-in for the Obout combo box control (assembly obout_Combobox_NET), written from how this project's
-' pages and markup use it. Combobox: draws its Options as a <select> (name = UniqueID, id = ClientID)
-' and, on post-back, takes the chosen value as SelectedValue and shows it chosen again.
+' pages and markup use it. Combobox: a text box (name = UniqueID, id = ClientID) that offers its Options
+' as a drop-down list and also takes a value typed in; on post-back it takes the value as SelectedValue
+' and shows it again.
 
 Namespace OboutInc.Combobox
 
@@ -35,11 +36,12 @@ Namespace OboutInc.Combobox
         End Sub
 
         Protected Overrides Sub Render(ByVal writer As HtmlTextWriter)
-            writer.Write("<select id=""" & ClientID & """ name=""" & UniqueID & """" & If(Width.IsEmpty, "", " style=""width:" & Width.ToString() & """") & ">")
+            writer.Write("<input type=""text"" id=""" & ClientID & """ name=""" & UniqueID & """ list=""" & ClientID & "_list"" value=""" & HttpUtility.HtmlAttributeEncode(mSelectedValue) & """" & If(Width.IsEmpty, "", " style=""width:" & Width.ToString() & """") & " />")
+            writer.Write("<datalist id=""" & ClientID & "_list"">")
             For Each Opt As [Option] In mOptions
-                writer.Write("<option value=""" & HttpUtility.HtmlAttributeEncode(Opt.Value) & """" & If(Opt.Value = mSelectedValue, " selected=""selected""", "") & ">" & HttpUtility.HtmlEncode(Opt.Text) & "</option>")
+                writer.Write("<option value=""" & HttpUtility.HtmlAttributeEncode(Opt.Value) & """>" & HttpUtility.HtmlEncode(Opt.Text) & "</option>")
             Next
-            writer.Write("</select>")
+            writer.Write("</datalist>")
         End Sub
     End Class
 
