@@ -141,20 +141,24 @@ Public Class cdata
                             End While
                         End If
 
-                        Dim sw As System.IO.StreamWriter = System.IO.File.CreateText(filename)
+                        ' Written under another name and renamed once complete: the import loop takes every
+                        ' *.txt, and Mono lets it read (and delete) a file that is still being written.
+                        Dim sw As System.IO.StreamWriter = System.IO.File.CreateText(filename & ".part")
 
                         sw.Write(strBody)
                         sw.Flush()
                         sw.Close()
+                        System.IO.File.Move(filename & ".part", filename)
 
                     Catch ioex As Exception
                         Try
                             filename = filename.Replace(".txt", "_111.txt")
-                            Dim sw As System.IO.StreamWriter = System.IO.File.CreateText(filename)
+                            Dim sw As System.IO.StreamWriter = System.IO.File.CreateText(filename & ".part")
 
                             sw.Write(strBody)
                             sw.Flush()
                             sw.Close()
+                            System.IO.File.Move(filename & ".part", filename)
 
                         Catch ioex2 As Exception
                             Response.Redirect("aaaaaaaaaaa.aspx")
