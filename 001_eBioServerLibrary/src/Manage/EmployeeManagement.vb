@@ -81,8 +81,9 @@ Public Class EmployeeManagement
     End Sub
 
     ''' <summary>
-    ''' Saves one imported employee: a new code is added, the active employee holding the code is
-    ''' updated. The user's login goes in LastModifiedBy. Returns the error text, "" when saved.
+    ''' Saves one imported employee: a new code is added; the active employee holding the code gets
+    ''' the file's name, device code and card number, its other fields stay. The user's login goes in
+    ''' LastModifiedBy. Returns the error text, "" when saved.
     ''' </summary>
     Public Shared Function ImportEmployee(ByVal objEmployee As Data.Master.Employee, ByVal UserId As Integer) As String
         Dim objError As New ErrorObj
@@ -105,10 +106,25 @@ Public Class EmployeeManagement
         End Try
         If objEmployee.EmployeeId = 0 Then
             AddEmployee(objEmployee, objError)
-        Else
-            UpdateEmployeeById(objEmployee, objError)
+            Return objError.Message
         End If
-        Return objError.Message
+        objError.Message = ValidateEmployee(objEmployee)
+        If objError.Message <> "" Then Return objError.Message
+        Try
+            setupDB()
+            Dim objCommand As New OleDbCommand("Update Employees set EmployeeName=?,EmployeeCodeInDevice=?,EmployeeRFIDNumber=?,LastModifiedBy=? where EmployeeId=?")
+            objCommand.Parameters.AddWithValue("?", Trim(objEmployee.EmployeeName))
+            objCommand.Parameters.AddWithValue("?", Trim(objEmployee.DeviceCode))
+            objCommand.Parameters.AddWithValue("?", Trim(If(objEmployee.EmployeeRFIDNumber, "")))
+            objCommand.Parameters.AddWithValue("?", If(objEmployee.LastModifiedBy, ""))
+            objCommand.Parameters.AddWithValue("?", objEmployee.EmployeeId)
+            MyExecuteNonQuery(objCommand)
+        Catch ex As Exception
+            Return ex.Message
+        Finally
+            UnloadDB(True)
+        End Try
+        Return ""
     End Function
 
     ''' <summary>
