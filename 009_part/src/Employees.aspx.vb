@@ -40,6 +40,9 @@ Partial Class Manage_Employees
             Dg_Employee.DataBind()
         End If
     End Sub
+    Sub RebindGrid(ByVal sender As Object, ByVal e As EventArgs)
+        PopulateDatagrid()
+    End Sub
     Sub InsertRecord(ByVal sender As Object, ByVal e As Obout.Grid.GridRecordEventArgs)
         AddOrUpdateEmployeeDetails(e)
     End Sub
