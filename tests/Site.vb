@@ -88,6 +88,30 @@ Public Class Browser
     ''' name/value pairs (e.g. "txt_Login", "admin", "__EVENTTARGET", "btn_Save").
     ''' </summary>
     Public Function PostBack(ParamArray NamesAndValues As String()) As String
+        Dim objFields As Specialized.NameValueCollection = FormFields(NamesAndValues)
+        Dim strBody As String = String.Join("&", From strName As String In objFields.AllKeys Select Uri.EscapeDataString(strName) & "=" & Uri.EscapeDataString(If(objFields(strName), "")))
+        Return Send("POST", FormAction(), strBody, "application/x-www-form-urlencoded")
+    End Function
+
+    ''' <summary>
+    ''' Posts the form of the current page back as multipart/form-data, as a browser posts a form with a file
+    ''' input: its fields as PostBack sends them, and Content as the file FileName chosen in the input FileField.
+    ''' </summary>
+    Public Function PostFile(ByVal FileField As String, ByVal FileName As String, ByVal Content As String, ParamArray NamesAndValues As String()) As String
+        Dim objFields As Specialized.NameValueCollection = FormFields(NamesAndValues)
+        objFields.Remove(FileField)
+        Dim strBoundary As String = "----" & Guid.NewGuid().ToString("N")
+        Dim objBody As New StringBuilder
+        For Each strName As String In objFields.AllKeys
+            objBody.Append("--" & strBoundary & vbCrLf & "Content-Disposition: form-data; name=""" & strName & """" & vbCrLf & vbCrLf & objFields(strName) & vbCrLf)
+        Next
+        objBody.Append("--" & strBoundary & vbCrLf & "Content-Disposition: form-data; name=""" & FileField & """; filename=""" & FileName & """" & vbCrLf)
+        objBody.Append("Content-Type: application/octet-stream" & vbCrLf & vbCrLf & Content & vbCrLf & "--" & strBoundary & "--" & vbCrLf)
+        Return Send("POST", FormAction(), objBody.ToString(), "multipart/form-data; boundary=" & strBoundary)
+    End Function
+
+    ''' <summary>The current page's inputs and selects as they stand, then the given name/value pairs.</summary>
+    Private Function FormFields(ByVal NamesAndValues As String()) As Specialized.NameValueCollection
         Dim objFields As New Specialized.NameValueCollection
         For Each objInput As Match In Regex.Matches(Page, "<input\b[^>]*>", RegexOptions.IgnoreCase)
             Dim strType As String = Attribute(objInput.Value, "type").ToLower()
@@ -105,9 +129,12 @@ Public Class Browser
         For intPair As Integer = 0 To NamesAndValues.Length - 1 Step 2
             objFields(NamesAndValues(intPair)) = NamesAndValues(intPair + 1)
         Next
+        Return objFields
+    End Function
+
+    Private Function FormAction() As String
         Dim strAction As String = WebUtility.HtmlDecode(Attribute(Regex.Match(Page, "<form\b[^>]*>", RegexOptions.IgnoreCase).Value, "action"))
-        Dim strBody As String = String.Join("&", From strName As String In objFields.AllKeys Select Uri.EscapeDataString(strName) & "=" & Uri.EscapeDataString(If(objFields(strName), "")))
-        Return Send("POST", If(strAction = "", Address, strAction), strBody, "application/x-www-form-urlencoded")
+        Return If(strAction = "", Address, strAction)
     End Function
 
     ''' <summary>Logs in on Default.aspx (and through the evaluation page's OK, if it comes) and gives the page it ends on: Main.aspx once logged in.</summary>
