@@ -74,7 +74,7 @@ Partial Public Class Manage_DeviceGreeting
         PObj_DeviceGreeting.GreetingType = drp_GreetingType.SelectedItem.Text
 
         Try
-            PObj_DeviceGreeting.StartTime = CDate(drp_ToDateday.SelectedValue + "-" + drp_ToDatemonth.SelectedValue + "-" + drp_ToDateYear.SelectedValue + " " + msktxt_HHBeginTime.SelectedValue + ":" + msktxt_mmBeginTime.SelectedValue).ToString("yyyy-MM-dd HH:mm")
+            PObj_DeviceGreeting.StartTime = CDate(drp_ToDateYear.SelectedValue + "-" + drp_ToDatemonth.SelectedValue + "-" + drp_ToDateday.SelectedValue + " " + msktxt_HHBeginTime.SelectedValue + ":" + msktxt_mmBeginTime.SelectedValue).ToString("yyyy-MM-dd HH:mm")
         Catch ex As Exception
             e.Record("Error") = "Please enter valid Start Time."
             Exit Sub
