@@ -201,7 +201,7 @@ Namespace Manage
                                        "C5   VARCHAR2(255)," & _
                                        "C6   VARCHAR2(255)," & _
                                        "C7   VARCHAR2(255)," & _
-                                       "WorkCode VARCHAR2(100)," & _
+                                       "WorkCode VARCHAR2(100),UpdateFlag NUMBER(10,0)," & _
                                        "Constraint " & logTable & "_PK Primary Key (UserId, LogDate))"
                                 objOleDBCommand.CommandText = sql
                                 objOleDBCommand.CommandType = CommandType.Text
@@ -239,7 +239,7 @@ Namespace Manage
                                        "C5   nvarchar(255)," & _
                                        "C6   nvarchar(255)," & _
                                        "C7   nvarchar(255)," & _
-                                       "WorkCode nvarchar(100)," & _
+                                       "WorkCode nvarchar(100),UpdateFlag int NULL," & _
                                        "CONSTRAINT [PK_" & logTable & "_1] PRIMARY KEY CLUSTERED ([UserId] ASC,[LogDate] ASC)WITH (PAD_INDEX  = OFF, IGNORE_DUP_KEY = OFF) ON [PRIMARY]) ON [PRIMARY] "
 
                                 objOleDBCommand.CommandText = sql
@@ -259,7 +259,7 @@ Namespace Manage
                                        "C5   Text(255)," & _
                                        "C6   Text(255)," & _
                                        "C7   Text(255)," & _
-                                       "WorkCode Text(100)," & _
+                                       "WorkCode Text(100),UpdateFlag Number," & _
                                        "Constraint " & logTable & "_PK Primary Key (UserId, LogDate))"
                                 objOleDBCommand.CommandText = sql
                                 objOleDBCommand.CommandType = CommandType.Text
