@@ -88,6 +88,29 @@ Public Class Browser
     ''' name/value pairs (e.g. "txt_Login", "admin", "__EVENTTARGET", "btn_Save").
     ''' </summary>
     Public Function PostBack(ParamArray NamesAndValues As String()) As String
+        Dim objFields As Specialized.NameValueCollection = FormFields(NamesAndValues)
+        Dim strBody As String = String.Join("&", From strName As String In objFields.AllKeys Select Uri.EscapeDataString(strName) & "=" & Uri.EscapeDataString(If(objFields(strName), "")))
+        Return Send("POST", FormAction(), strBody, "application/x-www-form-urlencoded")
+    End Function
+
+    ''' <summary>
+    ''' Posts the form of the current page back as multipart/form-data, as a browser does when a file is chosen in
+    ''' the file field FieldName: the form's fields as PostBack sends them, then the file.
+    ''' </summary>
+    Public Function PostFile(ByVal FieldName As String, ByVal FileName As String, ByVal Content As String, ParamArray NamesAndValues As String()) As String
+        Dim objFields As Specialized.NameValueCollection = FormFields(NamesAndValues)
+        Dim strBoundary As String = "----" & Guid.NewGuid().ToString("N")
+        Dim objBody As New StringBuilder
+        For Each strName As String In objFields.AllKeys
+            objBody.Append("--" & strBoundary & vbCrLf & "Content-Disposition: form-data; name=""" & strName & """" & vbCrLf & vbCrLf & objFields(strName) & vbCrLf)
+        Next
+        objBody.Append("--" & strBoundary & vbCrLf & "Content-Disposition: form-data; name=""" & FieldName & """; filename=""" & FileName & """" & vbCrLf & "Content-Type: text/plain" & vbCrLf & vbCrLf & Content & vbCrLf)
+        objBody.Append("--" & strBoundary & "--" & vbCrLf)
+        Return Send("POST", FormAction(), objBody.ToString(), "multipart/form-data; boundary=" & strBoundary)
+    End Function
+
+    ''' <summary>The current page's inputs and selects as they stand, then the given name/value pairs.</summary>
+    Private Function FormFields(ByVal NamesAndValues As String()) As Specialized.NameValueCollection
         Dim objFields As New Specialized.NameValueCollection
         For Each objInput As Match In Regex.Matches(Page, "<input\b[^>]*>", RegexOptions.IgnoreCase)
             Dim strType As String = Attribute(objInput.Value, "type").ToLower()
@@ -105,9 +128,12 @@ Public Class Browser
         For intPair As Integer = 0 To NamesAndValues.Length - 1 Step 2
             objFields(NamesAndValues(intPair)) = NamesAndValues(intPair + 1)
         Next
+        Return objFields
+    End Function
+
+    Private Function FormAction() As String
         Dim strAction As String = WebUtility.HtmlDecode(Attribute(Regex.Match(Page, "<form\b[^>]*>", RegexOptions.IgnoreCase).Value, "action"))
-        Dim strBody As String = String.Join("&", From strName As String In objFields.AllKeys Select Uri.EscapeDataString(strName) & "=" & Uri.EscapeDataString(If(objFields(strName), "")))
-        Return Send("POST", If(strAction = "", Address, strAction), strBody, "application/x-www-form-urlencoded")
+        Return If(strAction = "", Address, strAction)
     End Function
 
     ''' <summary>Logs in on Default.aspx (and through the evaluation page's OK, if it comes) and gives the page it ends on: Main.aspx once logged in.</summary>
