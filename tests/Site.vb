@@ -94,18 +94,19 @@ Public Class Browser
     End Function
 
     ''' <summary>
-    ''' Posts the form of the current page back as multipart/form-data, as a browser does when a file is chosen in
-    ''' the file field FieldName: the form's fields as PostBack sends them, then the file.
+    ''' Posts the form of the current page back as multipart/form-data, as a browser posts a form with a file
+    ''' input: its fields as PostBack sends them, and Content as the file FileName chosen in the input FileField.
     ''' </summary>
-    Public Function PostFile(ByVal FieldName As String, ByVal FileName As String, ByVal Content As String, ParamArray NamesAndValues As String()) As String
+    Public Function PostFile(ByVal FileField As String, ByVal FileName As String, ByVal Content As String, ParamArray NamesAndValues As String()) As String
         Dim objFields As Specialized.NameValueCollection = FormFields(NamesAndValues)
+        objFields.Remove(FileField)
         Dim strBoundary As String = "----" & Guid.NewGuid().ToString("N")
         Dim objBody As New StringBuilder
         For Each strName As String In objFields.AllKeys
             objBody.Append("--" & strBoundary & vbCrLf & "Content-Disposition: form-data; name=""" & strName & """" & vbCrLf & vbCrLf & objFields(strName) & vbCrLf)
         Next
-        objBody.Append("--" & strBoundary & vbCrLf & "Content-Disposition: form-data; name=""" & FieldName & """; filename=""" & FileName & """" & vbCrLf & "Content-Type: text/plain" & vbCrLf & vbCrLf & Content & vbCrLf)
-        objBody.Append("--" & strBoundary & "--" & vbCrLf)
+        objBody.Append("--" & strBoundary & vbCrLf & "Content-Disposition: form-data; name=""" & FileField & """; filename=""" & FileName & """" & vbCrLf)
+        objBody.Append("Content-Type: application/octet-stream" & vbCrLf & vbCrLf & Content & vbCrLf & "--" & strBoundary & "--" & vbCrLf)
         Return Send("POST", FormAction(), objBody.ToString(), "multipart/form-data; boundary=" & strBoundary)
     End Function
 
