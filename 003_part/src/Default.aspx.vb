@@ -1,10 +1,3 @@
-Imports System.Web
-Imports System.Web.Security
-Imports System.Web.UI
-Imports System.Web.UI.WebControls
-Imports System.Web.UI.WebControls.WebParts
-Imports System.Web.UI.HtmlControls
-Imports System.Web.Configuration
 Imports eBioServerLibrary.Data.Admin
 Imports eBioServerLibrary.Data.Common
 
