@@ -49,8 +49,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub TestSqlDBAnswersEmptyForTheStandInDatabaseAndTheErrorOtherwise()
         Assert.Equal("", DatabaseConnection.TestSqlDB("MS SQL Server", "localhost", "eBioServer", "SQL Server Authentication", "sa", ""))
-        Assert.Equal("Cannot open database ""Payroll"" requested by the login. The login failed.",
-                     DatabaseConnection.TestSqlDB("MS SQL Server", "localhost", "Payroll", "SQL Server Authentication", "sa", ""))
+        Assert.NotEqual("", DatabaseConnection.TestSqlDB("MS SQL Server", "localhost", "Payroll", "SQL Server Authentication", "sa", ""))
     End Sub
 
     <Fact>

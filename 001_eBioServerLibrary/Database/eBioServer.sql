@@ -603,7 +603,7 @@ VALUES (2, 'Manual Entry(Canteen)', 'ME(Canteen)', '', 'inout', 'Tcp/IP', '', ''
 
 INSERT INTO WorkCodes (WorkCode, WorkCodeName, Description) VALUES ('0', '0', '');
 
--- The permission names the pages check; 88 and 89 are checked by pages but were never seeded.
+-- The permission names the pages check; 88 and 89 (AboutUs, Utilities) are the ones the About and Utilities pages check.
 INSERT INTO Permissions (PermissionId, Permission) VALUES
     (1, 'Users'), (2, 'ViewUsers'), (3, 'AddUsers'), (4, 'EditUsers'), (5, 'DeleteUsers'),
     (6, 'MasterSettings'), (7, 'MailSettings'),

@@ -136,7 +136,7 @@ Partial Public Class DeviceManagement
         End Try
     End Sub
 
-    Private Shared Function GetDeviceLogTableName(ByVal strMonth As String, ByVal strYear As String) As String
+    Friend Shared Function GetDeviceLogTableName(ByVal strMonth As String, ByVal strYear As String) As String
         For Each strPart As String In New String() {strMonth, strYear}
             If strPart IsNot Nothing Then
                 For Each chPart As Char In strPart

@@ -270,7 +270,7 @@ Public Class EmployeeManagement
     ''' message to show; "" when the employee may be saved.
     ''' </summary>
     Private Shared Function ValidateEmployee(ByVal objEmployee As Data.Master.Employee) As String
-        If Trim(objEmployee.EmployeeCode) = "" Then Return "Please Enter Employee Code."
+        If DeviceManagement.ValidateEmpCode(objEmployee.EmployeeCode) <> "" Then Return DeviceManagement.ValidateEmpCode(objEmployee.EmployeeCode)
         If Trim(objEmployee.EmployeeName) = "" Then Return "Please Enter Employee Name."
         If Trim(objEmployee.DeviceCode) = "" Then objEmployee.DeviceCode = Trim(objEmployee.EmployeeCode)
         Try

@@ -21,9 +21,10 @@ Public Class ManualEntryManagement
     Public Shared Sub GetEmployeeLogDetailsWithFilterExperession(ByRef objDataView As DataView, ByVal CompanyIdList As String, ByVal FilterExpression As String, ByRef objError As ErrorObj, ByVal Month As String, ByVal Year As String)
         Try
             setupDB()
-            Dim strTableName As String = "DeviceLogs_" & CInt(Month) & "_" & CInt(Year)
+            Dim strTableName As String = DeviceManagement.GetDeviceLogTableName(CInt(Month).ToString(), CInt(Year).ToString())
             Dim objCommand As New OleDbCommand
-            objCommand.CommandText = "select a.*, '" & strTableName & "' as LogTableName from ( " & vw_DeviceLogList1.Replace("DeviceLogs", strTableName) & " ) a where " & FilterExpression & EmployeeManagement.CompanyCondition(objCommand, CompanyIdList, True) & " order by LogDate"
+            objCommand.Parameters.AddWithValue("?", strTableName)
+            objCommand.CommandText = "select a.*, ? as LogTableName from ( " & vw_DeviceLogList1.Replace("DeviceLogs", strTableName) & " ) a where " & FilterExpression & EmployeeManagement.CompanyCondition(objCommand, CompanyIdList, True) & " order by LogDate"
             Dim objDataSet As New DataSet
             MyFill(objCommand, objDataSet)
             objDataView = objDataSet.Tables(0).DefaultView
@@ -48,7 +49,7 @@ Public Class ManualEntryManagement
             Dim dtMonth As New Date(dtFrom.Year, dtFrom.Month, 1)
             Do While dtMonth <= dtTo
                 Try
-                    MyFill(GetDeviceLogCommand("DeviceLogs_" & dtMonth.Month & "_" & dtMonth.Year, dtFrom, dtTo), objDataSet)
+                    MyFill(GetDeviceLogCommand(DeviceManagement.GetDeviceLogTableName(dtMonth.Month.ToString(), dtMonth.Year.ToString()), dtFrom, dtTo), objDataSet)
                 Catch ex As Exception
                     ' A month without punches has no table.
                 End Try

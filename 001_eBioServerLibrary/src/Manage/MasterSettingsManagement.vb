@@ -86,7 +86,6 @@ Namespace Manage
                     ' These defaults remain when the stored key is empty or fails to decrypt.
                     objMasterSettings.ActivationCode = ""
                     objMasterSettings.License = ""
-                    objMasterSettings.ServerName = ""
                     objMasterSettings.LastWebCheckDate = "1900-01-01"
                     objMasterSettings.WebURL = "http://www.attendance.example/WebService.asmx"
                     objMasterSettings.ExpiryDate = Microsoft.VisualBasic.Now.ToString("yyyy-MM-dd")

@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Admin_EvalutionPeriod" CodeBehind="EvalutionPeriod.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Admin_EvalutionPeriod" CodeBehind="../EvalutionPeriod.aspx.vb" %>
 
 <%@ Register Assembly="obout_Window_NET" Namespace="OboutInc.Window" TagPrefix="obout" %>
 <!doctype html>

@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Utilities_ExportEmployeesDetails" CodeBehind="ExportEmployeesDetails.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Utilities_ExportEmployeesDetails" CodeBehind="../ExportEmployeesDetails.aspx.vb" %>
 
 <%@ Register Src="~/header.ascx" TagPrefix="webUC" TagName="header" %>
 <!doctype html>

@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Utilities_ImportEmployeesOtherDetails" CodeBehind="ImportEmployeesOtherDetails.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Utilities_ImportEmployeesOtherDetails" CodeBehind="../ImportEmployeesOtherDetails.aspx.vb" %>
 
 <%@ Register Assembly="obout_Window_NET" Namespace="OboutInc.Window" TagPrefix="obout" %>
 <%@ Register Assembly="obout_Flyout2_NET" Namespace="OboutInc.Flyout2" TagPrefix="obout" %>

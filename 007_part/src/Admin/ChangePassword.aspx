@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Admin_ChangePassword" CodeBehind="ChangePassword.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Admin_ChangePassword" CodeBehind="../ChangePassword.aspx.vb" %>
 
 <%@ Register Assembly="obout_Window_NET" Namespace="OboutInc.Window" TagPrefix="obout" %>
 <%@ Register Src="~/header.ascx" TagPrefix="webUC" TagName="header" %>

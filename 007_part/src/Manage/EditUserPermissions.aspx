@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_EditUserPermissions" CodeBehind="EditUserPermissions.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_EditUserPermissions" CodeBehind="../EditUserPermissions.aspx.vb" %>
 
 <!doctype html>
 <html>

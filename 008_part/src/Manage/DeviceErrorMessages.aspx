@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_DeviceErrorMessages" CodeBehind="Manage_DeviceErrorMessages.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_DeviceErrorMessages" CodeBehind="../Manage_DeviceErrorMessages.aspx.vb" %>
 
 <%@ Register TagPrefix="obout" Namespace="Obout.Grid" Assembly="obout_Grid_NET" %>
 <!doctype html>

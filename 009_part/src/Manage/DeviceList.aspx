@@ -1,5 +1,5 @@
 <%@ Page Language="VB" AutoEventWireup="false" ValidateRequest="false" EnableEventValidation="false" Inherits="Manage_DeviceList"
-    CodeBehind="DeviceList.aspx.vb" %>
+    CodeBehind="../DeviceList.aspx.vb" %>
 
 <%@ Register TagPrefix="obout" Namespace="Obout.Grid" Assembly="obout_Grid_NET" %>
 <%@ Register Assembly="obout_Combobox_NET" Namespace="OboutInc.Combobox" TagPrefix="obout" %>

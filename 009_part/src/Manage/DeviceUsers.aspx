@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_DeviceUsers" CodeBehind="DeviceUsers.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_DeviceUsers" CodeBehind="../DeviceUsers.aspx.vb" %>
 
 <%@ Register TagPrefix="obout" Namespace="Obout.Grid" Assembly="obout_Grid_NET" %>
 <%@ Register Assembly="obout_EasyMenu_Pro" Namespace="OboutInc.EasyMenu_Pro" TagPrefix="obout" %>

@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_Employees" CodeBehind="Employees.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_Employees" CodeBehind="../Employees.aspx.vb" %>
 
 <%@ Register TagPrefix="obout" Namespace="Obout.Grid" Assembly="obout_Grid_NET" %>
 <%@ Register Assembly="obout_Flyout2_NET" Namespace="OboutInc.Flyout2" TagPrefix="obout" %>

@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_UploadUsersToDevice" CodeBehind="UploadUsersToDevice.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_UploadUsersToDevice" CodeBehind="../UploadUsersToDevice.aspx.vb" %>
 
 <%@ Register TagPrefix="obout" Namespace="Obout.Grid" Assembly="obout_Grid_NET" %>
 <%@ Register Src="~/header.ascx" TagPrefix="webUC" TagName="header" %>

@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_UploadUsersToMultipleDevice" CodeBehind="UploadUsersToMultipleDevice.aspx.vb" %>
+<%@ Page Language="VB" AutoEventWireup="false" Inherits="Manage_UploadUsersToMultipleDevice" CodeBehind="../UploadUsersToMultipleDevice.aspx.vb" %>
 
 <%@ Register TagPrefix="obout" Namespace="Obout.Grid" Assembly="obout_Grid_NET" %>
 <%@ Register Src="~/header.ascx" TagPrefix="webUC" TagName="header" %>
