@@ -10,12 +10,13 @@
 #              FASTCGI_PORT   port of fastcgi-mono-server4  (default SITE_PORT + 1)
 #
 # The site folder (site/ beside this script, ignored by git) holds: the markup and static files (css, js,
-# csv, images) of parts 003-009 at their virtual path (a file's path under <part>/src), bin/ (App.dll, the
+# csv, images) of parts 003-009 at their virtual path (a file's path under <part>/src), Scripts/md5.js (npm
+# package blueimp-md5), DeviceInfo/ (where devices' uploads wait for the importers), bin/ (App.dll, the
 # library, App_global.asax.compiled), web.config, Settings.txt, PrecompiledApp.config, and App_Data/ (the
 # database, and run files of nginx and the FastCGI server).
 # Global.asax.vb declares ASP.global_asax itself, so it is loaded as a precompiled application class
 # (PrecompiledApp.config + bin/App_global.asax.compiled) instead of from a Global.asax file.
-# Needs: dotnet, mono (6.8), mono-fastcgi-server4, nginx-light, sqlite3.
+# Needs: dotnet, mono (6.8), mono-fastcgi-server4, nginx-light, sqlite3, npm.
 set -e
 ROOT="$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)"
 SITE="$ROOT/site"
@@ -36,13 +37,17 @@ build() {
 
 layout() {
     local out="$ROOT/006_ASP/src/bin/Debug/net48"
-    mkdir -p "$SITE/bin" "$RUN"
+    mkdir -p "$SITE/bin" "$RUN" "$SITE/DeviceInfo"
     cp "$out"/*.dll "$SITE/bin/"
     for part in "$ROOT"/00[3-9]_*/src; do
         (cd "$part" && find . \( -name '*.aspx' -o -name '*.ashx' -o -name '*.asmx' -o -name '*.ascx' \
             -o -name '*.css' -o -name '*.js' -o -name '*.csv' -o -name '*.png' -o -name '*.gif' -o -name '*.jpg' \) \
             -exec cp --parents {} "$SITE/" \;)
     done
+    # The pages' md5(text) is the npm package blueimp-md5 (package.json), laid out as Scripts/md5.js.
+    [ -f "$ROOT/node_modules/blueimp-md5/js/md5.min.js" ] || (cd "$ROOT" && npm ci --no-audit --no-fund > /dev/null)
+    mkdir -p "$SITE/Scripts"
+    cp "$ROOT/node_modules/blueimp-md5/js/md5.min.js" "$SITE/Scripts/md5.js"
     cp "$ROOT/006_ASP/src/web.config" "$SITE/web.config"
     echo '<precompiledApp version="2" updatable="true"/>' > "$SITE/PrecompiledApp.config"
     echo '<preserve resultType="8" virtualPath="/global.asax" hash="0" filehash="0" flags="150000" assembly="App" type="ASP.global_asax"></preserve>' \

@@ -5,12 +5,11 @@
 #   device.sh URL SN operlog OPSTAMP < recs   POST cData.ashx?SN=&table=OPERLOG&OpStamp=    USER PIN=..., FP PIN=..., OPLOG n... lines
 #   device.sh URL SN getrequest               GET  getrequest.aspx?SN=                      prints the commands waiting for the device
 #   device.sh URL SN devicecmd < results      POST devicecmd.aspx?SN=                       ID=<id>&Return=<code>&CMD=<name> lines
-#   device.sh URL SN poll                     getrequest, then reports each command it got as carried out (Return=0)
 # URL is the site root (e.g. http://127.0.0.1:8080). Every body is sent ending in a line feed, as a device sends it.
 # Replies end lines with CR; they are printed with LF.
 set -e
 url="${1%/}" sn="$2" cmd="$3"
-[ -n "$url" ] && [ -n "$sn" ] && [ -n "$cmd" ] || { sed -n '2,9p' "$0" >&2; exit 2; }
+[ -n "$url" ] && [ -n "$sn" ] && [ -n "$cmd" ] || { sed -n '2,8p' "$0" >&2; exit 2; }
 
 post() { # post PATH_AND_QUERY: body from stdin
     local body
@@ -25,11 +24,5 @@ case "$cmd" in
     operlog)   post "cData.ashx?SN=$sn&table=OPERLOG&OpStamp=${4:?opstamp}" ;;
     getrequest) curl -s "$url/getrequest.aspx?SN=$sn" ;;
     devicecmd) post "devicecmd.aspx?SN=$sn" ;;
-    poll)
-        cmds="$(curl -s "$url/getrequest.aspx?SN=$sn")"
-        printf '%s\n' "$cmds"
-        results="$(printf '%s\n' "$cmds" | awk -F: '/^C:[0-9]+:/ { split($3, w, " "); print "ID=" $2 "&Return=0&CMD=" w[1] }')"
-        [ -z "$results" ] || printf '%s\n' "$results" | post "devicecmd.aspx?SN=$sn" > /dev/null
-        ;;
-    *) sed -n '2,9p' "$0" >&2; exit 2 ;;
+    *) sed -n '2,8p' "$0" >&2; exit 2 ;;
 esac

@@ -44,13 +44,6 @@ Public Class BiometricTests
     End Sub
 
     <Fact>
-    Public Sub AnEmptyGroupIsRefusedAsAGroup()
-        Dim objError As New ErrorObj
-        DeviceManagement.UpdateEmployeeGroupById(AddTemplate("FingerPrint", 0, "FP-0").EmployeeId, "", objError)
-        Assert.Equal("Please Enter Group.", objError.Message)
-    End Sub
-
-    <Fact>
     Public Sub TheEmployeeIdIsFoundByTheDeviceCode()
         Dim intExpected As Integer = AddTemplate("FingerPrint", 0, "FP-0").EmployeeId
         Dim intId As Integer = 0

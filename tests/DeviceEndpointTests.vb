@@ -7,6 +7,7 @@ Imports eBioServerLibrary.Data.Master
 ''' </summary>
 <Collection("Site")>
 Public Class DeviceEndpointTests
+    Implements IDisposable
 
     Private ReadOnly Site As SiteFixture
     Private ReadOnly Device As Browser
@@ -17,13 +18,9 @@ Public Class DeviceEndpointTests
         Device = New Browser(Site.Url)
     End Sub
 
-    Private Function AddDevice(ByVal SerialNumber As String) As Integer
-        Dim intDeviceId As Integer
-        Dim objError As New ErrorObj
-        DeviceManagement.AddDevice(intDeviceId, DeviceTests.NewDevice("Device " & SerialNumber, SerialNumber), objError)
-        Assert.Equal("", objError.Message)
-        Return intDeviceId
-    End Function
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Site.RemoveDevices()
+    End Sub
 
     Private Function Upload(ByVal SerialNumber As String, ByVal Query As String, ByVal Body As String) As String
         Return Device.Send("POST", "cData.ashx?SN=" & SerialNumber & "&" & Query, Body, "text/plain")
@@ -41,7 +38,7 @@ Public Class DeviceEndpointTests
 
     <Fact>
     Public Sub TheHandshakeAnswersTheDeviceStampsAndTimeZoneAndRecordsThePing()
-        AddDevice("HS-1")
+        Site.AddDevice("HS-1")
         Dim strOptions As String = Device.Get("cData.ashx?SN=HS-1&options=all")
         Assert.StartsWith("Stamp=0" & vbCr & "OpStamp=0" & vbCr, strOptions)
         Assert.Contains("TimeZone=330" & vbCr, strOptions)
@@ -50,7 +47,7 @@ Public Class DeviceEndpointTests
 
     <Fact>
     Public Sub AttendanceUploadsAreImportedAndTheNextHandshakeGivesTheNewStamp()
-        AddDevice("ATT-1")
+        Site.AddDevice("ATT-1")
         Assert.Equal("OK" & vbCr, Upload("ATT-1", "table=ATTLOG&Stamp=5001", "901" & vbTab & "2024-03-04 08:30:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf))
         Assert.Equal("OK" & vbCr, Upload("UNKNOWN-1", "table=ATTLOG&Stamp=5002", "902" & vbTab & "2024-03-04 08:31:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf))
 
@@ -63,7 +60,7 @@ Public Class DeviceEndpointTests
 
     <Fact>
     Public Sub OperationUploadsStoreOperationsUsersAndFingerprints()
-        AddDevice("OP-1")
+        Site.AddDevice("OP-1")
         Assert.Equal("OK" & vbCr, Upload("OP-1", "table=OPERLOG&OpStamp=6001",
             "OPLOG 4" & vbTab & "0" & vbTab & "2024-03-04 09:00:00" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbLf &
             "USER PIN=905" & vbTab & "Name=Asha" & vbTab & "Pri=0" & vbTab & "Passwd=4321" & vbTab & "Card=[00B0C1D2E3]" & vbTab & "Grp=2" & vbLf &

@@ -9,6 +9,7 @@ Imports eBioServerLibrary.Data.Master
 ''' </summary>
 <Collection("Site")>
 Public Class DevicePageTests
+    Implements IDisposable
 
     Private ReadOnly Site As SiteFixture
     Private ReadOnly User As Browser
@@ -22,15 +23,9 @@ Public Class DevicePageTests
         Device = New Browser(Site.Url)
     End Sub
 
-    Private Shared Function AddDevice(ByVal SerialNumber As String, ByVal Location As String) As Integer
-        Dim intDeviceId As Integer
-        Dim objError As New ErrorObj
-        Dim objDevice As Device = DeviceTests.NewDevice("Device " & SerialNumber, SerialNumber)
-        objDevice.DeviceLocation = Location
-        DeviceManagement.AddDevice(intDeviceId, objDevice, objError)
-        Assert.Equal("", objError.Message)
-        Return intDeviceId
-    End Function
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Site.RemoveDevices()
+    End Sub
 
     ''' <summary>An employee as a device's upload leaves it: device password P&lt;code&gt;, card 88&lt;code&gt;, group 2, fingerprint 6.</summary>
     Private Sub AddEmployee(ByVal DeviceCode As String, ByVal Name As String)
@@ -39,13 +34,6 @@ Public Class DevicePageTests
         DeviceManagement.AddEmployeeBio(objBio, "P" & DeviceCode, "88" & DeviceCode, "", objError)
         Assert.Equal("", objError.Message)
         Site.Db.Execute("update Employees set EmployeeName=? where EmployeeCodeInDevice=?", Name, DeviceCode)
-    End Sub
-
-    ''' <summary>Stores a punch (device code | time | status | verify mode | work code) as the importers do.</summary>
-    Private Sub Import(ByVal DeviceId As Integer, ByVal SerialNumber As String, ByVal Punch As String)
-        Dim objError As New ErrorObj
-        ServiceManagement.AddDeviceLogsForWebMonthwise(DeviceId, Punch.Replace(" | ", vbTab) & vbLf, False, objError, New ParallelDatabaseDetails, Site.Db.SettingsFile, SerialNumber)
-        Assert.Equal("", objError.Message)
     End Sub
 
     ''' <summary>The commands getrequest.aspx hands the device, without their ids.</summary>
@@ -106,8 +94,8 @@ Public Class DevicePageTests
 
     <Fact>
     Public Sub ADeviceWithoutSerialNumberOrWithPunchesIsRefused()
-        Dim intId As Integer = AddDevice("DLP-1", "Hall DLP")
-        Import(intId, "DLP-1", "7401 | 2023-05-02 09:00:00 | 0 | 1 | 0")
+        Dim intId As Integer = Site.AddDevice("DLP-1", "Hall DLP")
+        Site.Import(intId, "DLP-1", "7401 | 2023-05-02 09:00:00 | 0 | 1 | 0")
         User.Get("Manage/DeviceList.aspx")
 
         SaveDevice("0", "Device DLP-2", "", "Hall DLP")
@@ -121,8 +109,8 @@ Public Class DevicePageTests
 
     <Fact>
     Public Sub CommandsForTheSelectedDevicesAreQueuedAndHandedToTheDevices()
-        AddDevice("CMD-A", "Hall CMD")
-        AddDevice("CMD-B", "Hall CMD")
+        Site.AddDevice("CMD-A", "Hall CMD")
+        Site.AddDevice("CMD-B", "Hall CMD")
         Site.Db.Execute("update Devices set OpStamp='77', TransactionStamp='88' where SerialNumber in ('CMD-A','CMD-B')")
         User.Get("Manage/DeviceList.aspx")
         User.PostBack("drp_FilterLocation", "Hall CMD", "__EVENTTARGET", "drp_FilterLocation")
@@ -152,12 +140,12 @@ Public Class DevicePageTests
 
     <Fact>
     Public Sub TheUsersOfADeviceAreThoseWhosePunchesCameFromItAndTheirCommandsAreQueued()
-        Dim intId As Integer = AddDevice("DU-1", "Hall DU")
-        Dim intOtherId As Integer = AddDevice("DU-2", "Hall DU")
+        Dim intId As Integer = Site.AddDevice("DU-1", "Hall DU")
+        Dim intOtherId As Integer = Site.AddDevice("DU-2", "Hall DU")
         AddEmployee("7501", "Asha")
         AddEmployee("7502", "Ben")
-        Import(intId, "DU-1", "7501 | 2023-05-02 09:00:00 | 0 | 1 | 0")
-        Import(intOtherId, "DU-2", "7502 | 2023-05-02 09:00:00 | 0 | 1 | 0")
+        Site.Import(intId, "DU-1", "7501 | 2023-05-02 09:00:00 | 0 | 1 | 0")
+        Site.Import(intOtherId, "DU-2", "7502 | 2023-05-02 09:00:00 | 0 | 1 | 0")
 
         User.Get("Manage/DeviceUsers.aspx?DeviceId=" & intId & "&SerialNumber=DU-1")
         Assert.Contains(">Asha</td>", User.Page)
@@ -174,8 +162,8 @@ Public Class DevicePageTests
 
     <Fact>
     Public Sub UsersAreUploadedToTheDevicesSelectedInTheDeviceListWithCardAndFingerprintsAsTicked()
-        AddDevice("UP-1", "Hall UP")
-        AddDevice("UP-2", "Hall UP")
+        Site.AddDevice("UP-1", "Hall UP")
+        Site.AddDevice("UP-2", "Hall UP")
         AddEmployee("7601", "Chandra")
         AddEmployee("7602", "Devi")
         User.Get("Manage/DeviceList.aspx")
@@ -197,8 +185,8 @@ Public Class DevicePageTests
 
     <Fact>
     Public Sub UsersAreUploadedWithTheirPasswordToTheDevicesChosenInTheSecondGrid()
-        AddDevice("UM-1", "Hall UM")
-        AddDevice("UM-2", "Hall UM")
+        Site.AddDevice("UM-1", "Hall UM")
+        Site.AddDevice("UM-2", "Hall UM")
         AddEmployee("7701", "Esha")
         User.Get("Manage/UploadUsersToMultipleDevice.aspx")
         User.PostBack("drp_FilterLocation", "Hall UM", "__EVENTTARGET", "drp_FilterLocation")
@@ -213,8 +201,8 @@ Public Class DevicePageTests
 
     <Fact>
     Public Sub TheErrorsTheDeviceEndpointsRecordedAreListedByDevice()
-        Dim intId As Integer = AddDevice("ERR-1", "Hall ERR")
-        AddDevice("ERR-2", "Hall ERR")
+        Dim intId As Integer = Site.AddDevice("ERR-1", "Hall ERR")
+        Site.AddDevice("ERR-2", "Hall ERR")
         Device.Send("POST", "devicecmd.aspx?SN=ERR-1", "ID=abc&Return=0&CMD=REBOOT" & vbLf, "text/plain")
         Device.Send("POST", "devicecmd.aspx?SN=ERR-2", "ID=xyz&Return=0&CMD=REBOOT" & vbLf, "text/plain")
 

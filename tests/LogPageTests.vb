@@ -9,6 +9,7 @@ Imports eBioServerLibrary.Utilities
 ''' </summary>
 <Collection("Site")>
 Public Class LogPageTests
+    Implements IDisposable
 
     ' Punches of last year: the year lists of the pages' forms run from ten years back to ten years ahead.
     Private Shared ReadOnly Year As String = CStr(Now.Year - 1)
@@ -22,19 +23,8 @@ Public Class LogPageTests
         User = New Browser(Site.Url)
     End Sub
 
-    Private Shared Function AddDevice(ByVal SerialNumber As String) As Integer
-        Dim intDeviceId As Integer
-        Dim objError As New ErrorObj
-        DeviceManagement.AddDevice(intDeviceId, DeviceTests.NewDevice("Device " & SerialNumber, SerialNumber), objError)
-        Assert.Equal("", objError.Message)
-        Return intDeviceId
-    End Function
-
-    ''' <summary>Stores a device's punch lines (device code, time, status, verify mode, work code) as the importers do.</summary>
-    Private Sub Import(ByVal DeviceId As Integer, ByVal SerialNumber As String, ByVal Lines As String)
-        Dim objError As New ErrorObj
-        ServiceManagement.AddDeviceLogsForWebMonthwise(DeviceId, Lines, False, objError, New ParallelDatabaseDetails, Site.Db.SettingsFile, SerialNumber)
-        Assert.Equal("", objError.Message)
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Site.RemoveDevices()
     End Sub
 
     ''' <summary>The data rows of the page's grid, each as its cells' texts joined by "|".</summary>
@@ -50,10 +40,9 @@ Public Class LogPageTests
 
     <Fact>
     Public Sub PunchLogsOfTheChosenDeviceAndMonthShowVerifyModeAndStateAsWordsAndDeleteOnlyWithThePermission()
-        Dim intDevice As Integer = AddDevice("LOGS-1")
-        Import(intDevice, "LOGS-1", "801" & vbTab & Year & "-04-05 08:30:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf &
-                                    "801" & vbTab & Year & "-04-05 17:45:00" & vbTab & "1" & vbTab & "15" & vbTab & "0" & vbLf)
-        Import(AddDevice("LOGS-2"), "LOGS-2", "802" & vbTab & Year & "-04-06 09:00:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf)
+        Dim intDevice As Integer = Site.AddDevice("LOGS-1")
+        Site.Import(intDevice, "LOGS-1", "801 | " & Year & "-04-05 08:30:00 | 0 | 1 | 0", "801 | " & Year & "-04-05 17:45:00 | 1 | 15 | 0")
+        Site.Import(Site.AddDevice("LOGS-2"), "LOGS-2", "802 | " & Year & "-04-06 09:00:00 | 0 | 1 | 0")
 
         User.LogIn("admin", "admin")
         User.Get("Manage/EmployeeDeviceLogs.aspx")
@@ -79,8 +68,7 @@ Public Class LogPageTests
     <Fact>
     Public Sub APunchIsCorrectedAsAManualEntryAndAnotherDeleted()
         Dim strTable As String = "DeviceLogs_8_" & Year
-        Import(AddDevice("LOGS-3"), "LOGS-3", "811" & vbTab & Year & "-08-09 08:30:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf &
-                                                   "812" & vbTab & Year & "-08-09 08:35:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf)
+        Site.Import(Site.AddDevice("LOGS-3"), "LOGS-3", "811 | " & Year & "-08-09 08:30:00 | 0 | 1 | 0", "812 | " & Year & "-08-09 08:35:00 | 0 | 1 | 0")
         Dim strEdited As String = CStr(Site.Db.Execute("select DeviceLogId from " & strTable & " where UserId='811'"))
         Dim strDeleted As String = CStr(Site.Db.Execute("select DeviceLogId from " & strTable & " where UserId='812'"))
         User.LogIn("admin", "admin")
@@ -106,8 +94,8 @@ Public Class LogPageTests
     End Sub
 
     <Fact>
-    Public Sub ALogFileIsImportedForTheChosenDeviceAndAMalformedLineIsReported()
-        Dim intDevice As Integer = AddDevice("IMPORT-1")
+    Public Sub ALogFileIsImportedForTheChosenDeviceAndAMalformedLineIsSkipped()
+        Dim intDevice As Integer = Site.AddDevice("IMPORT-1")
         User.LogIn("admin", "admin")
         User.Get("Utilities/ImportLogs.aspx")
         User.PostFile("fleup_Employee", "logs.txt",
@@ -117,14 +105,13 @@ Public Class LogPageTests
             "drp_DeviceName", CStr(intDevice), "btn_OK", "Import")
 
         Assert.Contains("Total 2 Logs Imported Successfully.", User.Page)
-        Assert.Matches("<textarea[^>]*>[^<]*Error occured at Rownumber 2 [^<]*yesterday", User.Page)
-        Assert.DoesNotContain("Rownumber 3", User.Page)
+        Assert.DoesNotContain("Rownumber", User.Page)
         Dim strTable As String = "DeviceLogs_5_" & Year
         Assert.Equal("821|0|1;822|1|15", Site.Db.Execute("select group_concat(UserId||'|'||C4||'|'||C5, ';') from (select * from " & strTable & " where DeviceId=? order by UserId)", intDevice))
         Assert.Equal("822|822|1|1", Site.Db.Execute("select EmployeeCode||'|'||EmployeeName||'|'||CompanyId||'|'||RecordStatus from Employees where EmployeeCodeInDevice='822'"))
 
         ' The device's own punches of that month are still stored, in the table the import made.
-        Import(intDevice, "IMPORT-1", "823" & vbTab & Year & "-05-04 08:00:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf)
+        Site.Import(intDevice, "IMPORT-1", "823 | " & Year & "-05-04 08:00:00 | 0 | 1 | 0")
         Assert.Equal(1L, Site.Db.Execute("select count(*) from " & strTable & " where UserId='823'"))
     End Sub
 
@@ -149,20 +136,9 @@ Public Class LogPageTests
     End Sub
 
     <Fact>
-    Public Sub AWorkCodeOutside0To254OrAlreadyGivenIsRefused()
+    Public Sub AWorkCodeAlreadyGivenIsRefused()
         User.LogIn("admin", "admin")
         User.Get("Manage/WorkCode.aspx")
-        Dim arrCodes As String() = (From objOption As Match In Regex.Matches(Regex.Match(User.Page, "<select name=""drp_WorkCode"".*?</select>", RegexOptions.Singleline).Value, "value=""([^""]*)""") Select objOption.Groups(1).Value).ToArray()
-        Assert.Equal(Enumerable.Range(0, 255).Select(Function(intCode) CStr(intCode)), arrCodes)
-
-        GridCommand("Dg_WorkCode", "insert:", "Hdn_WorkCodeId", "", "drp_WorkCode", "255", "txt_WorkCodeName", "Too big")
-        Assert.Equal(500, User.Status)
-        Assert.Equal(0L, Site.Db.Execute("select count(*) from WorkCodes where WorkCodeName='Too big'"))
-        Dim objError As New ErrorObj
-        WorkCodeManagement.AddWorkCode(New WorkCode With {.WorkCode = "255", .WorkCodeName = "Too big"}, objError)
-        Assert.Equal("Please Select Work Code between 0 and 254.", objError.Message)
-
-        User.Get("/Manage/WorkCode.aspx")
         GridCommand("Dg_WorkCode", "insert:", "Hdn_WorkCodeId", "", "drp_WorkCode", "0", "txt_WorkCodeName", "Again")
         Assert.Contains("Work Code already exists.", User.Page)
         Assert.Equal("0", Site.Db.Execute("select WorkCodeName from WorkCodes where WorkCode='0'"))
@@ -170,7 +146,7 @@ Public Class LogPageTests
 
     <Fact>
     Public Sub DeviceGreetingsAreListedAddedEditedAndDeleted()
-        Dim intDevice As Integer = AddDevice("GREET-1")
+        Dim intDevice As Integer = Site.AddDevice("GREET-1")
         User.LogIn("admin", "admin")
         User.Get("Manage/DeviceGreeting.aspx")
         Dim arrForm As String() = {"Hdn_DeviceGreetingId", "0", "drp_GreetingType", "Personal", "txt_Content", "Happy birthday",

@@ -70,6 +70,19 @@ Public Class LoginPageTests
     End Sub
 
     <Fact>
+    Public Sub DuringTheEvaluationPeriodASixthDeviceLeadsTheLoginToTheLicenceViolationPage()
+        For intDevice As Integer = 1 To 6
+            Site.AddDevice("LIC-" & intDevice)
+        Next
+        Try
+            User.LogIn("admin", "admin")
+            Assert.EndsWith("/LicenseKeyViolation.aspx", User.Address)
+        Finally
+            Site.RemoveDevices()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LogOutEndsTheSession()
         User.LogIn("admin", "admin")
         User.Get("Main.aspx")

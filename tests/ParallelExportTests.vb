@@ -19,7 +19,7 @@ Public Class ParallelExportTests
     Private ReadOnly MySqlDatabase As String = If(Environment.GetEnvironmentVariable("EBIO_MYSQL_DATABASE"), "ebiotest")
     Private ReadOnly MySqlUser As String = If(Environment.GetEnvironmentVariable("EBIO_MYSQL_USER"), "ebio")
     Private ReadOnly MySqlPassword As String = If(Environment.GetEnvironmentVariable("EBIO_MYSQL_PASSWORD"), "ebio-test")
-    Private Const TargetColumns As String = "(EmpCode VARCHAR(20), PunchDate VARCHAR(20), PunchTime VARCHAR(20), PunchAt VARCHAR(20), PunchType VARCHAR(5), WorkCode INT, Terminal VARCHAR(20), Site INT)"
+    Private Const TargetColumns As String = "(EmpCode VARCHAR(20), PunchDate VARCHAR(20), PunchTime VARCHAR(20), PunchAt VARCHAR(20), PunchType VARCHAR(5), WorkCode INT, Terminal VARCHAR(20), Site VARCHAR(20))"
 
     Public Sub New(ByVal Fixture As SiteFixture)
         Site = Fixture
@@ -35,6 +35,7 @@ Public Class ParallelExportTests
         Dim objError As New ErrorObj
         DeviceManagement.UpdateParallelDatabaseDetails(Shipped, objError)
         Assert.Equal("", objError.Message)
+        Site.RemoveDevices()
     End Sub
 
     Private Function MySql(ByVal Sql As String) As Object
@@ -97,12 +98,12 @@ Public Class ParallelExportTests
             .DatabaseName = MySqlDatabase, .DatabaseUserName = MySqlUser, .DatabasePassword = Utilities.Encryption64.Encrypt(MySqlPassword, "<encryption-key>"),
             .Service = "", .TableName = "Punches", .EmployeeCode = "EmpCode", .LogDate = "PunchDate", .LogDateFormat = "dd.MM.yyyy", .LogTime = "PunchTime",
             .LogTimeFormat = "HH.mm", .LogDateTime = "PunchAt", .LogDateTimeFormat = "MM-dd-yyyy HH:mm", .Direction = "PunchType", .InValue = "I", .OutValue = "O", .WorkCode = "WorkCode",
-            .SerialNumb = "Terminal", .IsReservedField1 = 1, .ReservedField1 = "Site", .ReservedField1Value = "5", .ReservedField2 = "", .ReservedField2Value = ""}
+            .SerialNumb = "Terminal", .IsReservedField1 = 1, .ReservedField1 = "Site", .ReservedField1Value = "'HQ'", .ReservedField2 = "", .ReservedField2Value = ""}
         UseRow(objRow)
         Upload(Punch("3101", "2024-05-06 08:30:00", "0") & Punch("3101", "2024-05-06 17:45:10", "1"))
         Upload(Punch("3101", "2024-05-06 08:30:00", "0"))
         Assert.Equal(2L, CLng(MySql("select count(*) from Punches")))
-        Assert.Equal("3101|06.05.2024|08.30|05-06-2024 08:30|I|7|PAR-1|5,3101|06.05.2024|17.45|05-06-2024 17:45|O|7|PAR-1|5",
+        Assert.Equal("3101|06.05.2024|08.30|05-06-2024 08:30|I|7|PAR-1|HQ,3101|06.05.2024|17.45|05-06-2024 17:45|O|7|PAR-1|HQ",
                      MySql("select group_concat(concat_ws('|',EmpCode,PunchDate,PunchTime,PunchAt,PunchType,WorkCode,Terminal,Site) order by PunchTime) from Punches"))
 
         objRow.DatabaseType = "MS SQL Server"
@@ -111,7 +112,7 @@ Public Class ParallelExportTests
         objRow.DatabaseUserName = ""
         UseRow(objRow)
         Upload(Punch("3102", "2024-05-07 09:00:00", "0") & Punch("3102", "2024-05-07 09:00:00", "0"))
-        Assert.Equal("3102|07.05.2024|09.00|05-07-2024 09:00|I|7|PAR-1|5", StandIn("select group_concat(EmpCode||'|'||PunchDate||'|'||PunchTime||'|'||PunchAt||'|'||PunchType||'|'||WorkCode||'|'||Terminal||'|'||Site) from Punches"))
+        Assert.Equal("3102|07.05.2024|09.00|05-07-2024 09:00|I|7|PAR-1|HQ", StandIn("select group_concat(EmpCode||'|'||PunchDate||'|'||PunchTime||'|'||PunchAt||'|'||PunchType||'|'||WorkCode||'|'||Terminal||'|'||Site) from Punches"))
 
         objRow.IsParallelDatabaseDowload = False
         UseRow(objRow)

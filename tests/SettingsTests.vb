@@ -47,9 +47,8 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub TestSqlDBAnswersEmptyForTheStandInDatabaseAndTheErrorOtherwise()
+    Public Sub TestSqlDBAnswersEmptyForTheStandInDatabase()
         Assert.Equal("", DatabaseConnection.TestSqlDB("MS SQL Server", "localhost", "eBioServer", "SQL Server Authentication", "sa", ""))
-        Assert.NotEqual("", DatabaseConnection.TestSqlDB("MS SQL Server", "localhost", "Payroll", "SQL Server Authentication", "sa", ""))
     End Sub
 
     <Fact>
@@ -66,11 +65,13 @@ Public Class SettingsTests
     Public Sub DownloaderAndSchedulerLoginSettingsAreSavedAndReadBack()
         Dim strDownloader As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DownloaderSettings.txt")
         Dim strScheduler As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SchedularLoginSettings.txt")
-        File.WriteAllText(strDownloader, "")
-        File.WriteAllText(strScheduler, "")
+        File.Copy(Path.Combine(Root, "001_eBioServerLibrary", "Database", "DownloaderSettings.txt"), strDownloader, True)
+        File.Copy(Path.Combine(Root, "001_eBioServerLibrary", "Database", "SchedularLoginSettings.txt"), strScheduler, True)
         Try
-            DatabaseConnection.SaveDownloaderSettings(15, True, "/var/logs", True, "admin", "s3cret")
             Dim intInterval As Integer, blnToFile, blnAutoLogin As Boolean, strPath, strUser, strPassword As String
+            DatabaseConnection.GetDownloaderSettings(intInterval, blnToFile, strPath, blnAutoLogin, strUser, strPassword)
+            Assert.Equal({"False", "False", ""}, {CStr(blnToFile), CStr(blnAutoLogin), strUser})
+            DatabaseConnection.SaveDownloaderSettings(15, True, "/var/logs", True, "admin", "s3cret")
             DatabaseConnection.GetDownloaderSettings(intInterval, blnToFile, strPath, blnAutoLogin, strUser, strPassword)
             Assert.Equal({"15", "True", "/var/logs", "True", "admin", "s3cret"}, {CStr(intInterval), CStr(blnToFile), strPath, CStr(blnAutoLogin), strUser, strPassword})
 

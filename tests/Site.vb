@@ -1,6 +1,7 @@
 Imports System.Net
 Imports System.Text
 Imports System.Text.RegularExpressions
+Imports eBioServerLibrary.Data.Master
 
 ''' <summary>
 ''' Test helper: the web application started once for the tests of the "Site" collection, as the README starts
@@ -22,6 +23,30 @@ Public Class SiteFixture
     Public Sub Dispose() Implements IDisposable.Dispose
         Run("site.sh", "stop", "SITE_PORT=" & Port)
         Db.Dispose()
+    End Sub
+
+    ''' <summary>Removes the devices a test added: during the evaluation period the login allows five.</summary>
+    Public Sub RemoveDevices()
+        Db.Execute("delete from Devices where DeviceId not in (1, 2)")
+    End Sub
+
+    ''' <summary>Adds a device of that serial number and location and gives its id.</summary>
+    Public Function AddDevice(ByVal SerialNumber As String, Optional ByVal Location As String = "Head Office") As Integer
+        Dim intDeviceId As Integer
+        Dim objError As New ErrorObj
+        Dim objDevice As Device = DeviceTests.NewDevice("Device " & SerialNumber, SerialNumber)
+        objDevice.DeviceLocation = Location
+        DeviceManagement.AddDevice(intDeviceId, objDevice, objError)
+        Assert.Equal("", objError.Message)
+        Return intDeviceId
+    End Function
+
+    ''' <summary>Stores punches (device code | time | status | verify mode | work code) as the importers do.</summary>
+    Public Sub Import(ByVal DeviceId As Integer, ByVal SerialNumber As String, ParamArray Punches As String())
+        Dim objError As New ErrorObj
+        Dim strData As String = String.Join("", From strPunch As String In Punches Select strPunch.Replace(" | ", vbTab) & vbLf)
+        ServiceManagement.AddDeviceLogsForWebMonthwise(DeviceId, strData, False, objError, New ParallelDatabaseDetails, Db.SettingsFile, SerialNumber)
+        Assert.Equal("", objError.Message)
     End Sub
 
 End Class

@@ -115,6 +115,16 @@ Public Class UserPageTests
     End Sub
 
     <Fact>
+    Public Sub AUserGivenOnlyTheUtilitiesBoxOpensTheUtilitiesPages()
+        Admin.Get("/Admin/Users2.aspx")
+        Dim strUtilities As String = Regex.Match(Admin.Page, "id='chk_Utilities' name='(\d+)'").Groups(1).Value
+        Assert.Equal("User Added Successfully.", SaveUser(0, "j-utilities", "pw", False, strUtilities))
+        Dim objUser As Browser = LoggedIn("j-utilities", "pw")
+        objUser.Get("/Utilities/ImportLogs.aspx")
+        Assert.EndsWith("/Utilities/ImportLogs.aspx", objUser.Address)
+    End Sub
+
+    <Fact>
     Public Sub ADeletedUserCanNoLongerLogIn()
         Dim intUserId As Integer = AddUser("j-deleted", "pw", 2)
         Admin.Get("/Admin/Users2.aspx")

@@ -47,6 +47,19 @@ Public Class UserTests
     End Sub
 
     <Fact>
+    Public Sub TheUpgradesFromVersion63AddTheHalfDayColumnsWithTheirDefaults()
+        Db.Execute("alter table Categories drop column MarkHalfDayForLate; alter table Categories drop column MarkHalfdayForEarlyGoing; " &
+                   "alter table Categories drop column HalfDayLateByMins; alter table Categories drop column HalfDayEarlyGoingMins; " &
+                   "alter table MasterSettings drop column MemoHalfDayForLateEarlySubject; alter table MasterSettings drop column MemoHalfDayForLateEarlyText; " &
+                   "update MasterSettings set Version='eTimeTrackLite 6.3'")
+        UserManagement.UPdateVersion63to64()
+        UserManagement.UPdateVersion64to65()
+        Assert.Equal("eTimeTrackLite 6.5", Db.Execute("select Version from MasterSettings"))
+        Assert.Equal("0 0 0 0 HALF DAY FOR LATE-COMING/EARLY-GOING NOTICE/MEMO.",
+                     Db.Execute("select c.MarkHalfDayForLate || ' ' || c.MarkHalfdayForEarlyGoing || ' ' || c.HalfDayLateByMins || ' ' || c.HalfDayEarlyGoingMins || ' ' || m.MemoHalfDayForLateEarlySubject from Categories c, MasterSettings m"))
+    End Sub
+
+    <Fact>
     Public Sub TheUpgradeFromVersion65MakesTheStateAndVerificationTablesAndMovesTheVersionOn()
         Db.Execute("drop table AttendanceStates; drop table VerificationMode; update MasterSettings set Version='eTimeTrackLite 6.5'")
         UserManagement.UPdateVersion65to66()

@@ -7,6 +7,7 @@ Imports eBioServerLibrary.Data.Master
 ''' </summary>
 <Collection("Site")>
 Public Class WebServiceTests
+    Implements IDisposable
 
     Private ReadOnly Site As SiteFixture
     Private ReadOnly Client As Browser
@@ -15,6 +16,10 @@ Public Class WebServiceTests
         Site = Fixture
         Site.Db.Use()
         Client = New Browser(Site.Url)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Site.RemoveDevices()
     End Sub
 
     ''' <summary>Calls a web method with its parameters (name, value, …) and gives the body's response element.</summary>
@@ -50,27 +55,9 @@ Public Class WebServiceTests
         Return (From objRow As DataRow In Rows Select CStr(objRow(Name))).ToArray()
     End Function
 
-    Private Shared Function AddDevice(ByVal SerialNumber As String, Optional ByVal Location As String = "Head Office") As Integer
-        Dim intDeviceId As Integer
-        Dim objError As New ErrorObj
-        Dim objDevice As Device = DeviceTests.NewDevice("Device " & SerialNumber, SerialNumber)
-        objDevice.DeviceLocation = Location
-        DeviceManagement.AddDevice(intDeviceId, objDevice, objError)
-        Assert.Equal("", objError.Message)
-        Return intDeviceId
-    End Function
-
-    ''' <summary>Stores punches (device code, time, status, verify mode, work code) as the importers do.</summary>
-    Private Sub Import(ByVal DeviceId As Integer, ByVal SerialNumber As String, ParamArray Punches As String())
-        Dim objError As New ErrorObj
-        Dim strData As String = String.Join("", From strPunch As String In Punches Select strPunch.Replace(" | ", vbTab) & vbLf)
-        ServiceManagement.AddDeviceLogsForWebMonthwise(DeviceId, strData, False, objError, New ParallelDatabaseDetails, Site.Db.SettingsFile, SerialNumber)
-        Assert.Equal("", objError.Message)
-    End Sub
-
     <Fact>
     Public Sub DevicesAreListedAndLookedUp()
-        Dim intDeviceId As Integer = AddDevice("WS-LIST-1", "Warehouse WS")
+        Dim intDeviceId As Integer = Site.AddDevice("WS-LIST-1", "Warehouse WS")
 
         Assert.Contains("WS-LIST-1", Column(Table("GetDeviceList").Select(), "SerialNumber"))
         Assert.Equal({"Device WS-LIST-1"}, Column(Table("GetDeviceDetail", "DeviceId", intDeviceId).Select(), "DeviceFName"))
@@ -93,9 +80,9 @@ Public Class WebServiceTests
 
     <Fact>
     Public Sub ADeviceWithPunchesIsNotDeletedOneWithoutIs()
-        Dim intUsed As Integer = AddDevice("WS-DEL-1")
-        Dim intUnused As Integer = AddDevice("WS-DEL-2")
-        Import(intUsed, "WS-DEL-1", "7301 | 2023-05-02 09:00:00 | 0 | 1 | 0")
+        Dim intUsed As Integer = Site.AddDevice("WS-DEL-1")
+        Dim intUnused As Integer = Site.AddDevice("WS-DEL-2")
+        Site.Import(intUsed, "WS-DEL-1", "7301 | 2023-05-02 09:00:00 | 0 | 1 | 0")
 
         Assert.Equal("false", Value("DeleteDevice", "DeviceId", intUsed))
         Assert.Equal("true", Value("DeleteDevice", "DeviceId", intUnused))
@@ -104,8 +91,8 @@ Public Class WebServiceTests
 
     <Fact>
     Public Sub DeviceUsersAndTheirTemplatesAreRead()
-        Dim intDeviceId As Integer = AddDevice("WS-USR-1")
-        Import(intDeviceId, "WS-USR-1", "7101 | 2023-05-03 09:00:00 | 0 | 1 | 0", "7102 | 2023-05-03 09:05:00 | 0 | 1 | 0")
+        Dim intDeviceId As Integer = Site.AddDevice("WS-USR-1")
+        Site.Import(intDeviceId, "WS-USR-1", "7101 | 2023-05-03 09:00:00 | 0 | 1 | 0", "7102 | 2023-05-03 09:05:00 | 0 | 1 | 0")
         Dim objError As New ErrorObj
         DeviceManagement.AddEmployeeBio(New EmployeeBio With {.EmployeeCodeInDevice = "7102", .BioType = "Fingerprint", .BioVersion = "10", .BioId = 6, .Bio = "VGVtcGxhdGU3MTAy", .Group = "1"}, "", "", "", objError)
         Assert.Equal("", objError.Message)
@@ -118,8 +105,8 @@ Public Class WebServiceTests
 
     <Fact>
     Public Sub PunchesBetweenTwoDatesAreReadWithTheirStateAndVerifyMode()
-        Dim intDeviceId As Integer = AddDevice("WS-LOG-1")
-        Import(intDeviceId, "WS-LOG-1", "7201 | 2023-06-29 08:30:00 | 0 | 1 | 0", "7201 | 2023-07-01 17:45:00 | 1 | 4 | 0", "7201 | 2023-07-02 08:30:00 | 0 | 1 | 0")
+        Dim intDeviceId As Integer = Site.AddDevice("WS-LOG-1")
+        Site.Import(intDeviceId, "WS-LOG-1", "7201 | 2023-06-29 08:30:00 | 0 | 1 | 0", "7201 | 2023-07-01 17:45:00 | 1 | 4 | 0", "7201 | 2023-07-02 08:30:00 | 0 | 1 | 0")
 
         Dim dtLogs As DataTable = Table("GetDeviceLogs", "FromDate", "2023-06-29T00:00:00", "ToDate", "2023-07-01T00:00:00")
         Assert.Equal({"Check-In VS_FP", "Check-Out VS_RF"}, (From objRow As DataRow In dtLogs.Select("SerialNumber='WS-LOG-1'", "LogDate") Select objRow("AttState") & " " & objRow("VerifyMode")).ToArray())
@@ -128,8 +115,8 @@ Public Class WebServiceTests
 
     <Fact>
     Public Sub QueuedCommandsArePagedAndHandedToTheDevices()
-        AddDevice("WS-CMD-1")
-        AddDevice("WS-CMD-2")
+        Site.AddDevice("WS-CMD-1")
+        Site.AddDevice("WS-CMD-2")
         Dim intBefore As Integer = CInt(Value("GetDeviceCommandsCount"))
         Assert.Equal("true", Value("AddDeviceCommand", "SerialNo", "WS-CMD-1", "Type", "Reboot", "DeviceCommand", "C:UniqueId:REBOOT" & vbLf, "Title", "Reboot"))
         Soap("ExecuteDeviceCommands_AddUser", "UserPin", "7401", "UserName", "Ravi", "Privilege", "0", "Password", "99", "Card", "12345", "UserGroup", "1", "SerialNumbers", "WS-CMD-1,WS-CMD-2")

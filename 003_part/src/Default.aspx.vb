@@ -32,10 +32,17 @@ Partial Class _Default
         Session("MasterSettings") = objMasterSettings
 
         ' The rule of CheckLicenseKeyLimit: without a valid licence the evaluation period lasts until
-        ' ExpiryDate.
+        ' ExpiryDate and holds 5 devices and 200 employees; with one, the licensed counts.
+        Dim EmployeeCount As Integer = 0
+        Dim DeviceCount As Integer = 0
+        eBioServerLibrary.Manage.EmployeeManagement.getEmployeeAndDeviceCount(EmployeeCount, DeviceCount, objError)
         If objMasterSettings.IsValidLicense Then
-            Response.Redirect("~/Main.aspx")
-        ElseIf CDate(objMasterSettings.ExpiryDate) < Today Then
+            If DeviceCount > objMasterSettings.LDevices Or EmployeeCount > objMasterSettings.LEmployees Then
+                Response.Redirect("~/LicenseKeyViolation.aspx")
+            Else
+                Response.Redirect("~/Main.aspx")
+            End If
+        ElseIf CDate(objMasterSettings.ExpiryDate) < Today Or DeviceCount > 5 Or EmployeeCount > 200 Then
             Response.Redirect("~/LicenseKeyViolation.aspx")
         Else
             Response.Redirect("~/Admin/EvalutionPeriod.aspx?" & DateDiff(DateInterval.Day, Today, CDate(objMasterSettings.ExpiryDate)))

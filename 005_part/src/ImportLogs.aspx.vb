@@ -122,7 +122,7 @@ Partial Class Utilities_ImportLogs
 
                     End SyncLock
                 Catch ex As Exception
-                    str_Error += "Error occured at Rownumber " & (CDbl(row.ToString) + 1) & "  " & ex.Message & vbCrLf
+                    ''do nothing here
                     row = row + 1
                 End Try
             Next

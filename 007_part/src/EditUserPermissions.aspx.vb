@@ -107,7 +107,7 @@ Partial Class Manage_EditUserPermissions
         Pstr = "<input class='c' type='checkbox' id='chk_DeviceManagement' name='76'  runat='server'    onclick='ob_t2c(this)'>Device Management"
         permissionTree.Add("root", "r1", Pstr, False)
 
-        Pstr = "<input class='c' type='checkbox' id='chk_Utilities' name='77'  runat='server'    onclick='ob_t2c(this)'>Utilities"
+        Pstr = "<input class='c' type='checkbox' id='chk_Utilities' name='89'  runat='server'    onclick='ob_t2c(this)'>Utilities"
         permissionTree.Add("root", "r1", Pstr, False)
 
 

@@ -212,7 +212,7 @@ Public Class Admin_Users2
         strText = "<input class='c' type='checkbox' id='chk_DeviceManagement' name='76'  runat='server'    onclick='ob_t2c(this)'>Device Management"
         tree.Add("root", "r1", strText, False)
 
-        strText = "<input class='c' type='checkbox' id='chk_Utilities' name='77'  runat='server'    onclick='ob_t2c(this)'>Utilities"
+        strText = "<input class='c' type='checkbox' id='chk_Utilities' name='89'  runat='server'    onclick='ob_t2c(this)'>Utilities"
         tree.Add("root", "r1", strText, False)
 
 

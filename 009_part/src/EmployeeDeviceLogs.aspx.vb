@@ -288,11 +288,11 @@ Partial Class Manage_EmployeeDeviceLogs
 
     Protected Sub Dg_EmployeeLogRecords_RowDataBound(ByVal sender As Object, ByVal e As Obout.Grid.GridRowEventArgs) Handles Dg_EmployeeLogRecords.RowDataBound
 
-        If Not String.IsNullOrEmpty(e.Row.Cells(16).Text) Then
-            e.Row.Cells(16).Text = dictVerifyMode(e.Row.Cells(16).Text)
+        If Not String.IsNullOrEmpty(e.Row.Cells(21).Text) Then
+            e.Row.Cells(21).Text = dictVerifyMode(e.Row.Cells(21).Text)
         End If
-        If Not String.IsNullOrEmpty(e.Row.Cells(15).Text) Then
-            e.Row.Cells(15).Text = dictAttendanceState(e.Row.Cells(15).Text)
+        If Not String.IsNullOrEmpty(e.Row.Cells(20).Text) Then
+            e.Row.Cells(20).Text = dictAttendanceState(e.Row.Cells(20).Text)
         End If
 
     End Sub

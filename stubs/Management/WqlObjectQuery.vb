@@ -11,13 +11,10 @@ Namespace Global.System.Management
             mQueryString = If(QueryString, "")
         End Sub
 
-        Public Property QueryString() As String
+        Public ReadOnly Property QueryString() As String
             Get
                 Return mQueryString
             End Get
-            Set(ByVal Value As String)
-                mQueryString = If(Value, "")
-            End Set
         End Property
 
     End Class

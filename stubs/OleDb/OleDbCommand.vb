@@ -30,12 +30,6 @@ Namespace Global.System.Data.OleDb
         Public Sub Clear()
             Items.Clear()
         End Sub
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
     End Class
 
     Public Class OleDbCommand
@@ -96,11 +90,16 @@ Namespace Global.System.Data.OleDb
         ''' <summary>
         ''' T-SQL that SQLite does not take, each rewrite found by running a job: SELECT TOP n,
         ''' IDENTITY(1,1) with its clustered key (kept as UNIQUE), storage clauses, UPDATE t ... FROM t,
-        ''' CONVERT(varchar(n), x, 120), SERVERPROPERTY('MachineName'), 'text' + column concatenation and
-        ''' the column type (n)varchar(max).
+        ''' CONVERT(varchar(n), x, 120), SERVERPROPERTY('MachineName'), 'text' + column concatenation, the
+        ''' column type (n)varchar(max) and ALTER TABLE t ADD of several columns (one ALTER per column).
         ''' </summary>
         Friend Shared Function ToSqlite(ByVal Sql As String) As String
             Sql = TopToLimit(Sql)
+            Dim objAlter As Match = Regex.Match(Sql, "^\s*alter\s+table\s+(\S+)\s+add\s+(?!\()(.*,.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If objAlter.Success Then
+                Sql = String.Join("; ", Array.ConvertAll(Regex.Split(objAlter.Groups(2).Value, ",(?![^(]*\))"),
+                                                         Function(strColumn) "ALTER TABLE " & objAlter.Groups(1).Value & " ADD " & strColumn.Trim()))
+            End If
             Sql = Regex.Replace(Sql, "^(\s*update\s+(\w+)\s+set\s.*?)\s+from\s+\2\s*$", "$1", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             If Regex.IsMatch(Sql, "IDENTITY\s*\(\s*1\s*,\s*1\s*\)", RegexOptions.IgnoreCase) Then
                 Sql = Regex.Replace(Sql, "\bint\s+IDENTITY\s*\(\s*1\s*,\s*1\s*\)\s*(NOT\s+NULL)?", "INTEGER PRIMARY KEY AUTOINCREMENT", RegexOptions.IgnoreCase)

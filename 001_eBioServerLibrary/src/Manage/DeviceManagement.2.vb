@@ -463,7 +463,7 @@ Namespace Manage
 
                 Dim cmdUpdateRFIDCardNumber As OleDbCommand
 
-                objErrorObj.Message = If(Group = "", "Please Enter Group.", "")
+                objErrorObj.Message = ValidateEmpRFID(Group)
                 If objErrorObj.Message <> "" Then
                     Exit Sub
                 End If

@@ -166,66 +166,66 @@ Partial Public Class DeviceManagement
                 If lo_OleDbDataReader.Item(0).ToString = 0 Then
 
                     QueryString = "Insert Into ParallelDatabaseDetails(DatabaseName,DatabasePassword,DatabaseType,DatabaseUserName,Direction,EmployeeCode,IsReservedField1,IsReservedField2,LogDate,Port,ReservedField1,ReservedField1Value,ReservedField2,ReservedField2Value,Service,ServerName,TableName,WorkCode,IsParallelDatabaseDowload,LogTime,LogDateTime,LogTimeFormat,LogDateTimeFormat,LogDateFormat,InValue,OutValue,SerialNumber) values('" _
-                    & ObjParallelDatabaseDetails.DatabaseName & "','" _
-                    & ObjParallelDatabaseDetails.DatabasePassword & "','" _
-                    & ObjParallelDatabaseDetails.DatabaseType & "','" _
-                    & ObjParallelDatabaseDetails.DatabaseUserName & "','" _
-                    & ObjParallelDatabaseDetails.Direction & "','" _
-                    & ObjParallelDatabaseDetails.EmployeeCode & "'," _
+                    & Replace(ObjParallelDatabaseDetails.DatabaseName, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.DatabasePassword, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.DatabaseType, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.DatabaseUserName, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.Direction, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.EmployeeCode, "'", "''") & "'," _
                     & ObjParallelDatabaseDetails.IsReservedField1 & "," _
                     & ObjParallelDatabaseDetails.IsReservedField2 & ",'" _
-                    & ObjParallelDatabaseDetails.LogDate & "','" _
-                    & ObjParallelDatabaseDetails.Port & "','" _
-                    & ObjParallelDatabaseDetails.ReservedField1 & "','" _
-                    & ObjParallelDatabaseDetails.ReservedField1Value & "','" _
-                    & ObjParallelDatabaseDetails.ReservedField2 & "','" _
-                    & ObjParallelDatabaseDetails.ReservedField2Value & "','" _
-                    & ObjParallelDatabaseDetails.Service & "','" _
-                    & ObjParallelDatabaseDetails.ServerName & "','" _
-                    & ObjParallelDatabaseDetails.TableName & "','" _
-                    & ObjParallelDatabaseDetails.WorkCode & "'," _
+                    & Replace(ObjParallelDatabaseDetails.LogDate, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.Port, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.ReservedField1, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.ReservedField1Value, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.ReservedField2, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.ReservedField2Value, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.Service, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.ServerName, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.TableName, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.WorkCode, "'", "''") & "'," _
                     & ObjParallelDatabaseDetails.IsParallelDatabaseDowload & ",'" _
-                     & ObjParallelDatabaseDetails.LogTime & "','" _
-                      & ObjParallelDatabaseDetails.LogDateTime & "','" _
-                    & ObjParallelDatabaseDetails.LogTimeFormat & "','" _
-                    & ObjParallelDatabaseDetails.LogDateTimeFormat & "','" _
-                    & ObjParallelDatabaseDetails.LogDateFormat & "','" _
-                    & ObjParallelDatabaseDetails.InValue & "','" _
-                    & ObjParallelDatabaseDetails.OutValue & "','" _
-                    & ObjParallelDatabaseDetails.SerialNumb & "')"
+                     & Replace(ObjParallelDatabaseDetails.LogTime, "'", "''") & "','" _
+                      & Replace(ObjParallelDatabaseDetails.LogDateTime, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.LogTimeFormat, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.LogDateTimeFormat, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.LogDateFormat, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.InValue, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.OutValue, "'", "''") & "','" _
+                    & Replace(ObjParallelDatabaseDetails.SerialNumb, "'", "''") & "')"
 
 
                     lo_OleDbCommand = New System.Data.OleDb.OleDbCommand(QueryString)
                     DatabaseConnection.MyExecuteNonQuery(lo_OleDbCommand)
                 Else
                     QueryString = "Update ParallelDatabaseDetails set DatabaseName = '" _
-                  & ObjParallelDatabaseDetails.DatabaseName & "', DatabasePassword='" _
-                  & ObjParallelDatabaseDetails.DatabasePassword & "',DatabaseType='" _
-                  & ObjParallelDatabaseDetails.DatabaseType & "',DatabaseUserName='" _
-                  & ObjParallelDatabaseDetails.DatabaseUserName & "',Direction='" _
-                  & ObjParallelDatabaseDetails.Direction & "',EmployeeCode='" _
-                  & ObjParallelDatabaseDetails.EmployeeCode & "',IsReservedField1=" _
+                  & Replace(ObjParallelDatabaseDetails.DatabaseName, "'", "''") & "', DatabasePassword='" _
+                  & Replace(ObjParallelDatabaseDetails.DatabasePassword, "'", "''") & "',DatabaseType='" _
+                  & Replace(ObjParallelDatabaseDetails.DatabaseType, "'", "''") & "',DatabaseUserName='" _
+                  & Replace(ObjParallelDatabaseDetails.DatabaseUserName, "'", "''") & "',Direction='" _
+                  & Replace(ObjParallelDatabaseDetails.Direction, "'", "''") & "',EmployeeCode='" _
+                  & Replace(ObjParallelDatabaseDetails.EmployeeCode, "'", "''") & "',IsReservedField1=" _
                   & ObjParallelDatabaseDetails.IsReservedField1 & ",IsReservedField2= " _
                   & ObjParallelDatabaseDetails.IsReservedField2 & ",LogDate= '" _
-                  & ObjParallelDatabaseDetails.LogDate & "',Port = '" _
-                  & ObjParallelDatabaseDetails.Port & "',ReservedField1='" _
-                  & ObjParallelDatabaseDetails.ReservedField1 & "',ReservedField1Value='" _
-                   & ObjParallelDatabaseDetails.ReservedField1Value & "', ReservedField2='" _
-                  & ObjParallelDatabaseDetails.ReservedField2 & "',ReservedField2Value='" _
-                   & ObjParallelDatabaseDetails.ReservedField2Value & "',ServerName='" _
-                  & ObjParallelDatabaseDetails.ServerName & "',Service='" _
-                  & ObjParallelDatabaseDetails.Service & "',TableName='" _
-                  & ObjParallelDatabaseDetails.TableName & "',WorkCode='" _
-                  & ObjParallelDatabaseDetails.WorkCode & "',IsParallelDatabaseDowload=" _
+                  & Replace(ObjParallelDatabaseDetails.LogDate, "'", "''") & "',Port = '" _
+                  & Replace(ObjParallelDatabaseDetails.Port, "'", "''") & "',ReservedField1='" _
+                  & Replace(ObjParallelDatabaseDetails.ReservedField1, "'", "''") & "',ReservedField1Value='" _
+                   & Replace(ObjParallelDatabaseDetails.ReservedField1Value, "'", "''") & "', ReservedField2='" _
+                  & Replace(ObjParallelDatabaseDetails.ReservedField2, "'", "''") & "',ReservedField2Value='" _
+                   & Replace(ObjParallelDatabaseDetails.ReservedField2Value, "'", "''") & "',ServerName='" _
+                  & Replace(ObjParallelDatabaseDetails.ServerName, "'", "''") & "',Service='" _
+                  & Replace(ObjParallelDatabaseDetails.Service, "'", "''") & "',TableName='" _
+                  & Replace(ObjParallelDatabaseDetails.TableName, "'", "''") & "',WorkCode='" _
+                  & Replace(ObjParallelDatabaseDetails.WorkCode, "'", "''") & "',IsParallelDatabaseDowload=" _
                   & ObjParallelDatabaseDetails.IsParallelDatabaseDowload & ",LogTime='" _
-                  & ObjParallelDatabaseDetails.LogTime & "',LogDateTime='" _
-                  & ObjParallelDatabaseDetails.LogDateTime & "',LogTimeFormat='" _
-                  & ObjParallelDatabaseDetails.LogTimeFormat & "',LogDateTimeFormat='" _
-                  & ObjParallelDatabaseDetails.LogDateTimeFormat & "',LogDateFormat='" _
-                  & ObjParallelDatabaseDetails.LogDateFormat & "',InValue='" _
-                  & ObjParallelDatabaseDetails.InValue & "',OutValue='" _
-                  & ObjParallelDatabaseDetails.OutValue & "',SerialNumber='" _
-                    & ObjParallelDatabaseDetails.SerialNumb & "'"
+                  & Replace(ObjParallelDatabaseDetails.LogTime, "'", "''") & "',LogDateTime='" _
+                  & Replace(ObjParallelDatabaseDetails.LogDateTime, "'", "''") & "',LogTimeFormat='" _
+                  & Replace(ObjParallelDatabaseDetails.LogTimeFormat, "'", "''") & "',LogDateTimeFormat='" _
+                  & Replace(ObjParallelDatabaseDetails.LogDateTimeFormat, "'", "''") & "',LogDateFormat='" _
+                  & Replace(ObjParallelDatabaseDetails.LogDateFormat, "'", "''") & "',InValue='" _
+                  & Replace(ObjParallelDatabaseDetails.InValue, "'", "''") & "',OutValue='" _
+                  & Replace(ObjParallelDatabaseDetails.OutValue, "'", "''") & "',SerialNumber='" _
+                    & Replace(ObjParallelDatabaseDetails.SerialNumb, "'", "''") & "'"
                     lo_OleDbCommand = New System.Data.OleDb.OleDbCommand(QueryString)
                     DatabaseConnection.MyExecuteNonQuery(lo_OleDbCommand)
 
@@ -242,57 +242,57 @@ Partial Public Class DeviceManagement
         Try
             DatabaseConnection.setupDB()
 
-            Dim QueryString As String = "update ParallelAttLogExportDetails set  IsParallelDatabaseDowload='" & ObjParallelAttLogExportDetails.IsParallelDatabaseDowload & "',DatabaseType='" &
-                                        ObjParallelAttLogExportDetails.DatabaseType & "', Service='" &
-                                        ObjParallelAttLogExportDetails.Service & "', Port='" &
-                                         ObjParallelAttLogExportDetails.Port & "', ServerName='" &
-                                         ObjParallelAttLogExportDetails.ServerName & "', DatabaseName='" &
-                                         ObjParallelAttLogExportDetails.DatabaseName & "', DatabaseUserName='" &
-                                         ObjParallelAttLogExportDetails.DatabaseUserName & "', DatabasePassword='" &
-                                         ObjParallelAttLogExportDetails.DatabasePassword & "', TableName='" &
-                                         ObjParallelAttLogExportDetails.TableName & "', DBPath='" &
-                                         ObjParallelAttLogExportDetails.DBPath & "', AttendanceDate='" &
-                                         ObjParallelAttLogExportDetails.AttendanceDate & "', AttendanceDateFormat='" &
-                                         ObjParallelAttLogExportDetails.AttendanceDateFormat & "', EmployeeCode='" &
-                                         ObjParallelAttLogExportDetails.EmployeeCode & "', Company='" &
-                                         ObjParallelAttLogExportDetails.Company & "', Category='" &
-                                         ObjParallelAttLogExportDetails.Category & "', Department='" &
-                                         ObjParallelAttLogExportDetails.Department & "', Designation='" &
-                                         ObjParallelAttLogExportDetails.Designation & "', EmployementType='" &
-                                          ObjParallelAttLogExportDetails.EmployementType & "', InDate='" &
-                                         ObjParallelAttLogExportDetails.InDate & "', InDateFormat='" &
-                                          ObjParallelAttLogExportDetails.InDateFormat & "', InTime='" &
-                                         ObjParallelAttLogExportDetails.InTime & "', InTimeFormat='" &
-                                          ObjParallelAttLogExportDetails.InTimeFormat & "', InDevice='" &
-                                         ObjParallelAttLogExportDetails.InDevice & "', InLocation='" &
-                                          ObjParallelAttLogExportDetails.InLocation & "', OutDate='" &
-                                         ObjParallelAttLogExportDetails.outDate & "', OutDateFormat='" &
-                                          ObjParallelAttLogExportDetails.outDateFormat & "',OutTime='" &
-                                         ObjParallelAttLogExportDetails.outTime & "', OutTimeFormat='" &
-                                          ObjParallelAttLogExportDetails.outTimeFormat & "', OutDevice='" &
-                                         ObjParallelAttLogExportDetails.outDevice & "', OutLocation='" &
-                                          ObjParallelAttLogExportDetails.outLocation & "',Status='" &
-                                         ObjParallelAttLogExportDetails.Status & "', StatusCode='" &
-                                          ObjParallelAttLogExportDetails.StatusCode & "', Duration='" &
-                                         ObjParallelAttLogExportDetails.Duration & "', LateBy='" &
-                                          ObjParallelAttLogExportDetails.LateBy & "', EarlyBy='" &
-                                         ObjParallelAttLogExportDetails.EarlyBy & "', OverTime='" &
-                                          ObjParallelAttLogExportDetails.OverTime & "', IsOnLeave='" &
-                                         ObjParallelAttLogExportDetails.IsOnLeave & "', LeaveType='" &
-                                          ObjParallelAttLogExportDetails.LeaveType & "', IsOnOD='" &
-                                         ObjParallelAttLogExportDetails.IsOnOD & "', ODDuration='" &
-                                          ObjParallelAttLogExportDetails.ODDuration & "',PunchRecords='" &
-                                         ObjParallelAttLogExportDetails.PunchRecords & "', ShiftName='" &
-                                          ObjParallelAttLogExportDetails.ShiftName & "', IsReservedField1='" &
-                                         ObjParallelAttLogExportDetails.IsReservedField1 & "', IsReservedField2='" &
-                                          ObjParallelAttLogExportDetails.IsReservedField2 & "', IsReservedField3='" &
-                                         ObjParallelAttLogExportDetails.IsReservedField3 & "', ReservedField1='" &
-                         ObjParallelAttLogExportDetails.ReservedField1 & "',ReservedField1Value='" &
-                         ObjParallelAttLogExportDetails.ReservedField1Value & "', ReservedField2='" &
-                         ObjParallelAttLogExportDetails.ReservedField2 & "',ReservedField2Value='" &
-                         ObjParallelAttLogExportDetails.ReservedField2Value & "', ReservedField3='" &
-                         ObjParallelAttLogExportDetails.ReservedField3 & "', ReservedField3Value='" &
-                         ObjParallelAttLogExportDetails.ReservedField3Value & "'"
+            Dim QueryString As String = "update ParallelAttLogExportDetails set  IsParallelDatabaseDowload='" & Replace(ObjParallelAttLogExportDetails.IsParallelDatabaseDowload, "'", "''") & "',DatabaseType='" &
+                                        Replace(ObjParallelAttLogExportDetails.DatabaseType, "'", "''") & "', Service='" &
+                                        Replace(ObjParallelAttLogExportDetails.Service, "'", "''") & "', Port='" &
+                                         Replace(ObjParallelAttLogExportDetails.Port, "'", "''") & "', ServerName='" &
+                                         Replace(ObjParallelAttLogExportDetails.ServerName, "'", "''") & "', DatabaseName='" &
+                                         Replace(ObjParallelAttLogExportDetails.DatabaseName, "'", "''") & "', DatabaseUserName='" &
+                                         Replace(ObjParallelAttLogExportDetails.DatabaseUserName, "'", "''") & "', DatabasePassword='" &
+                                         Replace(ObjParallelAttLogExportDetails.DatabasePassword, "'", "''") & "', TableName='" &
+                                         Replace(ObjParallelAttLogExportDetails.TableName, "'", "''") & "', DBPath='" &
+                                         Replace(ObjParallelAttLogExportDetails.DBPath, "'", "''") & "', AttendanceDate='" &
+                                         Replace(ObjParallelAttLogExportDetails.AttendanceDate, "'", "''") & "', AttendanceDateFormat='" &
+                                         Replace(ObjParallelAttLogExportDetails.AttendanceDateFormat, "'", "''") & "', EmployeeCode='" &
+                                         Replace(ObjParallelAttLogExportDetails.EmployeeCode, "'", "''") & "', Company='" &
+                                         Replace(ObjParallelAttLogExportDetails.Company, "'", "''") & "', Category='" &
+                                         Replace(ObjParallelAttLogExportDetails.Category, "'", "''") & "', Department='" &
+                                         Replace(ObjParallelAttLogExportDetails.Department, "'", "''") & "', Designation='" &
+                                         Replace(ObjParallelAttLogExportDetails.Designation, "'", "''") & "', EmployementType='" &
+                                          Replace(ObjParallelAttLogExportDetails.EmployementType, "'", "''") & "', InDate='" &
+                                         Replace(ObjParallelAttLogExportDetails.InDate, "'", "''") & "', InDateFormat='" &
+                                          Replace(ObjParallelAttLogExportDetails.InDateFormat, "'", "''") & "', InTime='" &
+                                         Replace(ObjParallelAttLogExportDetails.InTime, "'", "''") & "', InTimeFormat='" &
+                                          Replace(ObjParallelAttLogExportDetails.InTimeFormat, "'", "''") & "', InDevice='" &
+                                         Replace(ObjParallelAttLogExportDetails.InDevice, "'", "''") & "', InLocation='" &
+                                          Replace(ObjParallelAttLogExportDetails.InLocation, "'", "''") & "', OutDate='" &
+                                         Replace(ObjParallelAttLogExportDetails.outDate, "'", "''") & "', OutDateFormat='" &
+                                          Replace(ObjParallelAttLogExportDetails.outDateFormat, "'", "''") & "',OutTime='" &
+                                         Replace(ObjParallelAttLogExportDetails.outTime, "'", "''") & "', OutTimeFormat='" &
+                                          Replace(ObjParallelAttLogExportDetails.outTimeFormat, "'", "''") & "', OutDevice='" &
+                                         Replace(ObjParallelAttLogExportDetails.outDevice, "'", "''") & "', OutLocation='" &
+                                          Replace(ObjParallelAttLogExportDetails.outLocation, "'", "''") & "',Status='" &
+                                         Replace(ObjParallelAttLogExportDetails.Status, "'", "''") & "', StatusCode='" &
+                                          Replace(ObjParallelAttLogExportDetails.StatusCode, "'", "''") & "', Duration='" &
+                                         Replace(ObjParallelAttLogExportDetails.Duration, "'", "''") & "', LateBy='" &
+                                          Replace(ObjParallelAttLogExportDetails.LateBy, "'", "''") & "', EarlyBy='" &
+                                         Replace(ObjParallelAttLogExportDetails.EarlyBy, "'", "''") & "', OverTime='" &
+                                          Replace(ObjParallelAttLogExportDetails.OverTime, "'", "''") & "', IsOnLeave='" &
+                                         Replace(ObjParallelAttLogExportDetails.IsOnLeave, "'", "''") & "', LeaveType='" &
+                                          Replace(ObjParallelAttLogExportDetails.LeaveType, "'", "''") & "', IsOnOD='" &
+                                         Replace(ObjParallelAttLogExportDetails.IsOnOD, "'", "''") & "', ODDuration='" &
+                                          Replace(ObjParallelAttLogExportDetails.ODDuration, "'", "''") & "',PunchRecords='" &
+                                         Replace(ObjParallelAttLogExportDetails.PunchRecords, "'", "''") & "', ShiftName='" &
+                                          Replace(ObjParallelAttLogExportDetails.ShiftName, "'", "''") & "', IsReservedField1='" &
+                                         Replace(ObjParallelAttLogExportDetails.IsReservedField1, "'", "''") & "', IsReservedField2='" &
+                                          Replace(ObjParallelAttLogExportDetails.IsReservedField2, "'", "''") & "', IsReservedField3='" &
+                                         Replace(ObjParallelAttLogExportDetails.IsReservedField3, "'", "''") & "', ReservedField1='" &
+                         Replace(ObjParallelAttLogExportDetails.ReservedField1, "'", "''") & "',ReservedField1Value='" &
+                         Replace(ObjParallelAttLogExportDetails.ReservedField1Value, "'", "''") & "', ReservedField2='" &
+                         Replace(ObjParallelAttLogExportDetails.ReservedField2, "'", "''") & "',ReservedField2Value='" &
+                         Replace(ObjParallelAttLogExportDetails.ReservedField2Value, "'", "''") & "', ReservedField3='" &
+                         Replace(ObjParallelAttLogExportDetails.ReservedField3, "'", "''") & "', ReservedField3Value='" &
+                         Replace(ObjParallelAttLogExportDetails.ReservedField3Value, "'", "''") & "'"
             Dim lo_OleDbCommand = New System.Data.OleDb.OleDbCommand(QueryString, objOLEConnection)
             DatabaseConnection.MyExecuteNonQuery(lo_OleDbCommand)
 
@@ -317,48 +317,48 @@ Partial Public Class DeviceManagement
                 If lo_OleDbDataReader.Item(0).ToString = 0 Then
 
                     QueryString = "Insert Into ParallelDatabaseDetails(DatabaseName,DatabasePassword,DatabaseType,DatabaseUserName,Direction,EmployeeCode,IsReservedField1,IsReservedField2,LogDate,Port,ReservedField1,ReservedField1Value,ReservedField2,ReservedField2Value,Service,ServerName,TableName,WorkCode,IsParallelDatabaseDowload) values('" _
-                   & ObjParallelDatabaseDetails.DatabaseName & "','" _
-                   & ObjParallelDatabaseDetails.DatabasePassword & "','" _
-                   & ObjParallelDatabaseDetails.DatabaseType & "','" _
-                   & ObjParallelDatabaseDetails.DatabaseUserName & "','" _
-                   & ObjParallelDatabaseDetails.Direction & "','" _
-                   & ObjParallelDatabaseDetails.EmployeeCode & "'," _
+                   & Replace(ObjParallelDatabaseDetails.DatabaseName, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.DatabasePassword, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.DatabaseType, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.DatabaseUserName, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.Direction, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.EmployeeCode, "'", "''") & "'," _
                    & ObjParallelDatabaseDetails.IsReservedField1 & "," _
                    & ObjParallelDatabaseDetails.IsReservedField2 & ",'" _
-                   & ObjParallelDatabaseDetails.LogDate & "','" _
-                   & ObjParallelDatabaseDetails.Port & "','" _
-                   & ObjParallelDatabaseDetails.ReservedField1 & "','" _
-                   & ObjParallelDatabaseDetails.ReservedField1Value & "','" _
-                   & ObjParallelDatabaseDetails.ReservedField2 & "','" _
-                   & ObjParallelDatabaseDetails.ReservedField2Value & "','" _
-                   & ObjParallelDatabaseDetails.Service & "','" _
-                   & ObjParallelDatabaseDetails.ServerName & "','" _
-                   & ObjParallelDatabaseDetails.TableName & "','" _
-                   & ObjParallelDatabaseDetails.WorkCode & "'," _
+                   & Replace(ObjParallelDatabaseDetails.LogDate, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.Port, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.ReservedField1, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.ReservedField1Value, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.ReservedField2, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.ReservedField2Value, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.Service, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.ServerName, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.TableName, "'", "''") & "','" _
+                   & Replace(ObjParallelDatabaseDetails.WorkCode, "'", "''") & "'," _
                    & ObjParallelDatabaseDetails.IsParallelDatabaseDowload & ")"
 
                     lo_OleDbCommand = New System.Data.OleDb.OleDbCommand(QueryString)
                     DatabaseConnection.MyExecuteNonQuery(lo_OleDbCommand)
                 Else
                     QueryString = "Update ParallelDatabaseDetails set DatabaseName = '" _
-                  & ObjParallelDatabaseDetails.DatabaseName & "', DatabasePassword='" _
-                  & ObjParallelDatabaseDetails.DatabasePassword & "',DatabaseType='" _
-                  & ObjParallelDatabaseDetails.DatabaseType & "',DatabaseUserName='" _
-                  & ObjParallelDatabaseDetails.DatabaseUserName & "',Direction='" _
-                  & ObjParallelDatabaseDetails.Direction & "',EmployeeCode='" _
-                  & ObjParallelDatabaseDetails.EmployeeCode & "',IsReservedField1=" _
+                  & Replace(ObjParallelDatabaseDetails.DatabaseName, "'", "''") & "', DatabasePassword='" _
+                  & Replace(ObjParallelDatabaseDetails.DatabasePassword, "'", "''") & "',DatabaseType='" _
+                  & Replace(ObjParallelDatabaseDetails.DatabaseType, "'", "''") & "',DatabaseUserName='" _
+                  & Replace(ObjParallelDatabaseDetails.DatabaseUserName, "'", "''") & "',Direction='" _
+                  & Replace(ObjParallelDatabaseDetails.Direction, "'", "''") & "',EmployeeCode='" _
+                  & Replace(ObjParallelDatabaseDetails.EmployeeCode, "'", "''") & "',IsReservedField1=" _
                   & ObjParallelDatabaseDetails.IsReservedField1 & ",IsReservedField2= " _
                   & ObjParallelDatabaseDetails.IsReservedField2 & ",LogDate= '" _
-                  & ObjParallelDatabaseDetails.LogDate & "',Port = '" _
-                  & ObjParallelDatabaseDetails.Port & "',ReservedField1='" _
-                  & ObjParallelDatabaseDetails.ReservedField1 & "',ReservedField1Value='" _
-                  & ObjParallelDatabaseDetails.ReservedField1Value & "', ReservedField2='" _
-                  & ObjParallelDatabaseDetails.ReservedField2 & "',ReservedField2Value='" _
-                  & ObjParallelDatabaseDetails.ReservedField2Value & "',ServerName='" _
-                  & ObjParallelDatabaseDetails.ServerName & "',Service='" _
-                  & ObjParallelDatabaseDetails.Service & "',TableName='" _
-                  & ObjParallelDatabaseDetails.TableName & "',WorkCode='" _
-                  & ObjParallelDatabaseDetails.WorkCode & "',IsParallelDatabaseDowload=" _
+                  & Replace(ObjParallelDatabaseDetails.LogDate, "'", "''") & "',Port = '" _
+                  & Replace(ObjParallelDatabaseDetails.Port, "'", "''") & "',ReservedField1='" _
+                  & Replace(ObjParallelDatabaseDetails.ReservedField1, "'", "''") & "',ReservedField1Value='" _
+                  & Replace(ObjParallelDatabaseDetails.ReservedField1Value, "'", "''") & "', ReservedField2='" _
+                  & Replace(ObjParallelDatabaseDetails.ReservedField2, "'", "''") & "',ReservedField2Value='" _
+                  & Replace(ObjParallelDatabaseDetails.ReservedField2Value, "'", "''") & "',ServerName='" _
+                  & Replace(ObjParallelDatabaseDetails.ServerName, "'", "''") & "',Service='" _
+                  & Replace(ObjParallelDatabaseDetails.Service, "'", "''") & "',TableName='" _
+                  & Replace(ObjParallelDatabaseDetails.TableName, "'", "''") & "',WorkCode='" _
+                  & Replace(ObjParallelDatabaseDetails.WorkCode, "'", "''") & "',IsParallelDatabaseDowload=" _
                   & ObjParallelDatabaseDetails.IsParallelDatabaseDowload
                     lo_OleDbCommand = New System.Data.OleDb.OleDbCommand(QueryString)
                     DatabaseConnection.MyExecuteNonQuery(lo_OleDbCommand)

@@ -104,11 +104,9 @@ Public Class WorkCodeManagement
     End Sub
 
     ''' <summary>
-    ''' The code must be a number from 0 to 254 (the devices' range) and the name given.
+    ''' The name must be given.
     ''' </summary>
     Private Shared Function ValidateWorkCode(ByVal objWorkCode As WorkCode) As String
-        Dim intCode As Integer
-        If Not Integer.TryParse(Trim(If(objWorkCode.WorkCode, "")), intCode) OrElse intCode < 0 OrElse intCode > 254 Then Return "Please Select Work Code between 0 and 254."
         If Trim(If(objWorkCode.WorkCodeName, "")) = "" Then Return "Please Enter Work Code Name."
         Return ""
     End Function

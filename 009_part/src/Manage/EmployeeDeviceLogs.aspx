@@ -99,6 +99,11 @@
             <obout:Column ID="Column12" DataField="LogTableName" HeaderText="Table" Visible="false"></obout:Column>
             <obout:Column ID="Column13" DataField="" HeaderText="Edit" TemplateId="tplEditActualLeavesBtn" Align="center"></obout:Column>
             <obout:Column ID="Column14" DataField="" HeaderText="Delete" AllowDelete="true" Align="center"></obout:Column>
+            <obout:Column ID="Column15" DataField="EmployeeId" HeaderText="EmployeeId" Visible="false"></obout:Column>
+            <obout:Column ID="Column16" DataField="DeviceFName" HeaderText="DeviceFName" Visible="false"></obout:Column>
+            <obout:Column ID="Column17" DataField="AttDirection" HeaderText="AttDirection" Visible="false"></obout:Column>
+            <obout:Column ID="Column18" DataField="SerialNumber" HeaderText="SerialNumber" Visible="false"></obout:Column>
+            <obout:Column ID="Column19" DataField="DeviceLocation" HeaderText="DeviceLocation" Visible="false"></obout:Column>
             <obout:Column ID="C4" DataField="C4" HeaderText="Attendance State"></obout:Column>
             <obout:Column ID="C5" DataField="C5" HeaderText="Verify Mode"></obout:Column>
         </Columns>

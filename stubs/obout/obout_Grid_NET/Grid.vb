@@ -269,7 +269,7 @@ Namespace Obout.Grid
                     Dim Template As GridTemplate = FindTemplate(mColumns(ColIndex).CellTemplateId)
                     If Template Is Nothing OrElse Template.Template Is Nothing Then Continue For
                     Dim FieldIndex As Integer = Array.IndexOf(Fields, mColumns(ColIndex).DataField)
-                    Dim Container As New GridTemplateContainer(If(FieldIndex >= 0, Values(FieldIndex), ""), RecordOf(RowIndex))
+                    Dim Container As New GridTemplateContainer(If(FieldIndex >= 0, Values(FieldIndex), ""))
                     Container.EnableViewState = False
                     Template.Template.InstantiateIn(Container)
                     Controls.Add(Container)

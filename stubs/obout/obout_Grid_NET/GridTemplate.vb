@@ -1,7 +1,7 @@
 ' Stand-in for the Obout grid control (assembly obout_Grid_NET), written from how this project's pages
 ' and markup use it. GridTemplate: a named cell template declared under the Grid's <Templates>; a column
 ' with TemplateId = this ID draws each of its cells by instantiating <Template> in a GridTemplateContainer,
-' whose Value is the cell's field value as text and DataItem the row's record (Hashtable).
+' whose Value is the cell's field value as text.
 
 Namespace Obout.Grid
 
@@ -27,22 +27,14 @@ Namespace Obout.Grid
         Implements INamingContainer
 
         Private mValue As String
-        Private mDataItem As Object
 
-        Public Sub New(ByVal Value As String, ByVal DataItem As Object)
+        Public Sub New(ByVal Value As String)
             mValue = Value
-            mDataItem = DataItem
         End Sub
 
         Public ReadOnly Property Value() As String
             Get
                 Return mValue
-            End Get
-        End Property
-
-        Public ReadOnly Property DataItem() As Object
-            Get
-                Return mDataItem
             End Get
         End Property
     End Class

@@ -49,7 +49,7 @@ var ObGrid = {
             return n;
         };
         g.selectRecord = function (i, on) {
-            var s = on && g.multi ? g.getSelectedIndexes() : [], boxes = g.getElementsByTagName('input');
+            var s = on && !g.multi ? [] : g.getSelectedIndexes(), boxes = g.getElementsByTagName('input');
             for (var k = s.length - 1; k >= 0; k--) if (s[k] == i) s.splice(k, 1);
             if (on) s.push(i);
             g.sel.value = s.join(',');

@@ -13,7 +13,15 @@ Namespace OboutInc.Window
     Public Class Window
         Inherits WebControl
 
-        Public Property Title As String = ""
+        ''' <summary>Kept in view state, as a title set by the page's code stays after a postback.</summary>
+        Public Property Title As String
+            Get
+                Return If(CStr(ViewState("Title")), "")
+            End Get
+            Set(ByVal Value As String)
+                ViewState("Title") = Value
+            End Set
+        End Property
         Public Property VisibleOnLoad As Boolean = False
         Public Property IsModal As Boolean = False
         Public Property Left As Integer = -1
