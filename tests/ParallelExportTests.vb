@@ -85,9 +85,7 @@ Public Class ParallelExportTests
 
     <Fact>
     Public Sub ImportedPunchesAreCopiedOnceToTheTargetTableWithItsValuesAndFormats()
-        Dim objError As New ErrorObj
-        DeviceManagement.AddDevice(0, DeviceTests.NewDevice("Parallel", "PAR-1"), objError)
-        Assert.Equal("", objError.Message)
+        Site.AddDevice("PAR-1")
         MySql("DROP TABLE IF EXISTS Punches")
         MySql("CREATE TABLE Punches" & TargetColumns)
         File.Delete(Path.Combine(Site.Db.Folder, "ParallelTarget.db"))
