@@ -4,8 +4,8 @@ Imports eBioServerLibrary.Data.Master
 ''' <summary>
 ''' The device pages against the started site, as the administrator's browser uses them: the device list (devices
 ''' added, edited, deleted, listed by location; commands for the selected devices), the users on a device,
-''' users uploaded to devices, and the errors the device endpoints recorded. Queued commands are read back as
-''' the device fetches them from getrequest.aspx.
+''' users uploaded to devices, a personal greeting assigned to employees, and the errors the device endpoints
+''' recorded. Queued commands are read back as the device fetches them from getrequest.aspx.
 ''' </summary>
 <Collection("Site")>
 Public Class DevicePageTests
@@ -197,6 +197,33 @@ Public Class DevicePageTests
         Assert.Contains("alert('Command Added Successfully.')", User.Page)
         Assert.Equal("C:DATA USER PIN=7701" & vbTab & "Name=Esha" & vbTab & "Pri=0" & vbTab & "Passwd=P7701" & vbTab & "Card=" & vbTab & "Grp=2" & vbLf & "OK" & vbLf, Fetched("UM-2"))
         Assert.Equal("OK" & vbLf, Fetched("UM-1"))
+    End Sub
+
+    <Fact>
+    Public Sub APersonalGreetingIsAssignedToTheEmployeesTickedOnItsDevice()
+        Dim intDevice As Integer = Site.AddDevice("GR-1")
+        AddEmployee("7801", "Farah")
+        AddEmployee("7802", "Gita")
+        Dim objError As New ErrorObj
+        For Each strStart As String In {"2027-02-13 09:30:00", "2027-02-14 09:30:00"}
+            DeviceGreetingManagement.AddDeviceGreeting(New DeviceGreeting With {.GreetingType = "Personal", .Content = "Welcome back", .StartTime = strStart, .ValidMinutes = 120, .DeviceId = intDevice}, objError)
+        Next
+        Assert.Equal("", objError.Message)
+        Dim strId As String = CStr(Site.Db.Execute("select max(DeviceGreetingId) from DeviceGreetings"))
+
+        User.Get("Manage/DeviceGreeting.aspx")
+        User.PostBack("Dg_DeviceGreeting", Row("Dg_DeviceGreeting", "2027-02-14 09:30"), "__EVENTTARGET", "A1")
+        Assert.Contains("/Manage/AssignGreetingToEmployees.aspx?Content=Welcome back&SerialNumber=GR-1&ValidMinutes=120", User.Address)
+        Assert.Contains(">Welcome back</span>", User.Page)
+
+        User.PostBack("btn_Upload", "Upload")
+        Assert.Contains("alert('Please select any employee to upload')", User.Page)
+        Assert.Equal("OK" & vbLf, Fetched("GR-1"))
+
+        User.PostBack("Dg_Employees", Row("Dg_Employees", "7801") & "," & Row("Dg_Employees", "7802"), "btn_Upload", "Upload")
+        Assert.Contains("alert('Command Added Successfully.')", User.Page)
+        Assert.Equal("C:DATA SMS MSG=Welcome back" & vbTab & "TAG=254" & vbTab & "UID=" & strId & vbTab & "MIN=120" & vbTab & "StartTime=2027-02-14 09:30:00" & vbLf &
+            "C:DATA USER_SMS PIN=7801" & vbTab & "UID=" & strId & vbLf & "C:DATA USER_SMS PIN=7802" & vbTab & "UID=" & strId & vbLf & "OK" & vbLf, Fetched("GR-1"))
     End Sub
 
     <Fact>
