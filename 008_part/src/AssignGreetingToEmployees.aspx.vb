@@ -64,10 +64,11 @@ Partial Class Manage_AssignGreetingToEmployees
         DeviceCommand.Title = DeviceCommand.Type & " " & GreetingId
         eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(SerialNumber, DeviceCommand, CommandAddedDateTime, "1900-01-01", Err)
 
+        DeviceCommand.Type = "Assign Greeting"
         For Each SelectedRecord As Hashtable In Dg_Employees.SelectedRecords
-            DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA USER_SMS PIN=" & Trim(SelectedRecord.Item("EmployeeCodeInDevice")) & Chr(9) & "UID=" & GreetingId & vbLf
-            DeviceCommand.Type = "Assign Greeting"
-            DeviceCommand.Title = DeviceCommand.Type & " " & GreetingId & " " & Trim(SelectedRecord.Item("EmployeeCodeInDevice"))
+            Dim EmployeeCodeInDevice As String = Trim(SelectedRecord.Item("EmployeeCodeInDevice"))
+            DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA USER_SMS PIN=" & EmployeeCodeInDevice & Chr(9) & "UID=" & GreetingId & vbLf
+            DeviceCommand.Title = DeviceCommand.Type & " " & GreetingId & " " & EmployeeCodeInDevice
             eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(SerialNumber, DeviceCommand, CommandAddedDateTime, "1900-01-01", Err)
         Next
 
