@@ -167,8 +167,8 @@ Public Class Category
     End Property
     Public Property EarlyGoingGraceTime() As String
         Get
-            If IsDBNull(mEarlyGoingGraceTime) Then
-                Return mEarlyGoingGraceTime = 0
+            If IsDBNull(mEarlyGoingGraceTime) Or mEarlyGoingGraceTime = "" Then
+                Return "0"
             End If
             Return mEarlyGoingGraceTime
 
@@ -464,8 +464,8 @@ Public Class Category
 
     Public Property AbsentDayType() As String
         Get
-            If IsDBNull(mContiousLateDay) Then
-                Return mAbsentDayType = ""
+            If IsDBNull(mAbsentDayType) Or mAbsentDayType = "" Then
+                Return ""
             Else
                 Return mAbsentDayType
             End If
