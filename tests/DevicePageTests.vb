@@ -71,12 +71,12 @@ Public Class DevicePageTests
     Public Sub DevicesAreAddedListedByLocationAPageAtATimeEditedAndDeleted()
         User.Get("Manage/DeviceList.aspx")
         For Each strSerialNumber As String In {"DL-1", "DL-2", "DL-3"}
-            SaveDevice("0", "Device " & strSerialNumber, strSerialNumber, "Hall DL")
+            SaveDevice("0", "Device " & strSerialNumber, strSerialNumber, "Hall #DL")
             Assert.Contains("Device Added Successfully", User.Page)
         Next
 
         User.Get("DeviceList.aspx")
-        User.PostBack("txtPageSize", "2", "drp_FilterLocation", "Hall DL", "__EVENTTARGET", "drp_FilterLocation")
+        User.PostBack("txtPageSize", "2", "drp_FilterLocation", "Hall #DL", "__EVENTTARGET", "drp_FilterLocation")
         Assert.Equal(2, Regex.Matches(User.Page, "<tr class=""ob_gRow""").Count)
         Assert.Contains("(3 records)", User.Page)
         Assert.Contains(">Device DL-1</td>", User.Page)

@@ -312,6 +312,8 @@ Public Class DatabaseConnection
                 objOleDBCommand.ExecuteNonQuery()
             End While
         Catch ex As Exception
+        Finally
+            objDataReader.Close()
 
         End Try
 
@@ -469,6 +471,7 @@ Public Class DatabaseConnection
         Else
             ConnString = "Provider=" & Provider & ";Data Source=" & DataSource
         End If
+        If objOLEConnection.State <> ConnectionState.Closed Then objOLEConnection.Close()
         objOLEConnection = New OleDbConnection(ConnString)
         Try
             objOLEConnection.Open()
@@ -532,6 +535,7 @@ Public Class DatabaseConnection
         Else
             ConnString = "Provider=" & Provider & "; Server=" & Server & ";database=" & Database & ";Integrated Security  = true;Integrated Security  = sspi"
         End If
+        If objOLEConnection.State <> ConnectionState.Closed Then objOLEConnection.Close()
         objOLEConnection = New OleDbConnection(ConnString)
         Try
             objOLEConnection.Open()
@@ -550,6 +554,7 @@ Public Class DatabaseConnection
         Dim connstr As String = "(DESCRIPTION=(ADDRESS_LIST=(ADDRESS=(PROTOCOL=TCP)(HOST=" & Server & ")(PORT=" & Port & ")))(CONNECT_DATA=(SERVICE_NAME=" & Service & ")))"
         Dim ConnString As String
         ConnString = "Provider=" & Provider & ";User ID= " & UserName & ";password= " & Password & ";Data Source= " & connstr
+        If objOLEConnection.State <> ConnectionState.Closed Then objOLEConnection.Close()
         objOLEConnection = New OleDbConnection(ConnString)
         Try
             objOLEConnection.Open()
@@ -612,15 +617,51 @@ Public Class DatabaseConnection
             SQLString = ReplaceHashAfterWhere(SQLString)
         End If
         If objOLEConnection.Provider = "OraOLEDB.Oracle" Then
-            ' Oracle treats an empty string literal as NULL, so every pair of adjacent quotes
-            ' becomes quote-space-quote and an empty value is stored as one space.
-            SQLString = SQLString.Replace("''", "' '")
+            ' Oracle treats an empty string literal as NULL, so every empty literal becomes
+            ' quote-space-quote and an empty value is stored as one space.
+            SQLString = SpaceEmptyLiterals(SQLString)
             ' Oracle concatenates with ||, not +. Only the exact text 'del_'+ is rewritten; any
             ' other + concatenation passes through unchanged.
             SQLString = SQLString.Replace("'del_'+", "'del_' ||")
         End If
         Return SQLString
 
+    End Function
+    Private Shared Function SpaceEmptyLiterals(ByVal text As String) As String
+        Dim sb As New System.Text.StringBuilder(text.Length)
+        Dim inLiteral As Boolean = False
+        Dim i As Integer = 0
+        While i < text.Length
+            If text(i) = "'"c AndAlso i + 1 < text.Length AndAlso text(i + 1) = "'"c Then
+                If inLiteral Then
+                    sb.Append("''")
+                    i += 2
+                    Continue While
+                ElseIf i + 2 >= text.Length OrElse text(i + 2) <> "'"c Then
+                    sb.Append("' '")
+                    i += 2
+                    Continue While
+                End If
+            End If
+            If text(i) = "'"c Then inLiteral = Not inLiteral
+            sb.Append(text(i))
+            i += 1
+        End While
+        Return sb.ToString()
+    End Function
+    Private Shared Function HashToQuoteOutsideLiterals(ByVal text As String, ByVal inLiteral As Boolean) As String
+        Dim sb As New System.Text.StringBuilder(text.Length)
+        For Each c As Char In text
+            If c = "'"c Then
+                inLiteral = Not inLiteral
+                sb.Append(c)
+            ElseIf c = "#"c AndAlso Not inLiteral Then
+                sb.Append("'"c)
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString()
     End Function
     Public Shared Function ReplaceHashAfterWhere(ByVal str As String) As String
         Dim instringconversion As String
@@ -630,8 +671,8 @@ Public Class DatabaseConnection
         instringconversion = ""
         Startpos = 0
         ' This finds the first "where" anywhere in the text, ignoring case, even inside a longer
-        ' name. Every # from that point on becomes a single quote, including one inside a string
-        ' value. A # before it is kept.
+        ' name. Every # from that point on outside a string value becomes a single quote. A #
+        ' before it is kept.
         Startpos = str.ToLower.IndexOf("where")
         If Startpos > -1 Then
             stringuptowhere = str.Substring(0, Startpos)
@@ -641,7 +682,7 @@ Public Class DatabaseConnection
             ' For example, "SELECT a FROM t WHERE d > #1#" becomes "SELECT a FROM t WHERE d >
             ' '1'". The Access-style # delimiter is turned into the quotes that SQL Server and
             ' Oracle accept.
-            instringconversion = stringuptowhere + stringafterwhere.Replace("#", "'")
+            instringconversion = stringuptowhere + HashToQuoteOutsideLiterals(stringafterwhere, stringuptowhere.Split("'"c).Length Mod 2 = 0)
         Else
             instringconversion = str
         End If
