@@ -51,4 +51,14 @@ Public Class BiometricTests
         Assert.Equal(intExpected, intId)
     End Sub
 
+    <Fact>
+    Public Sub ADeviceCodeWhosePlaceholderCannotBeAddedStoresNothingOnAnotherEmployee()
+        Dim objError As New ErrorObj
+        EmployeeManagement.AddEmployee(New Employee With {.EmployeeCode = "1006", .EmployeeName = "Owner", .DeviceCode = "2006", .CompanyId = 1, .DepartmentId = 1, .CategoryId = 1, .DOJ = Today, .DOC = Today}, objError)
+        Assert.Equal("", objError.Message)
+        DeviceManagement.AddEmployeeBio(New EmployeeBio With {.EmployeeCodeInDevice = "1006", .BioType = "FingerPrint", .BioVersion = "10", .BioId = 0, .Bio = "FP-0", .Group = "1"}, "1234", "998877", "", objError)
+        Assert.NotEqual("", objError.Message)
+        Assert.Equal("| 0", Db.Execute("select ifnull(EmployeeDevicePassword, '') || '| ' || (select count(*) from EmployeesBio) from Employees where EmployeeCode='1006'"))
+    End Sub
+
 End Class

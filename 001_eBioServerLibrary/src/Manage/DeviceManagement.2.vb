@@ -157,6 +157,10 @@ Namespace Manage
                     objEmp.DOR = "3000-01-01"
 
                     EmployeeManagement.AddEmployee(objEmp, objError1)
+                    If objError1.Message <> "" Then
+                        objError.Message = objError1.Message
+                        Exit Sub
+                    End If
 
 
                     ' setupDB is called again here, before the remaining queries run.
@@ -254,6 +258,8 @@ Namespace Manage
 
             Catch ex As Exception
                 objErrorObj.Message = ex.Message
+            Finally
+                UnloadDB(True)
             End Try
         End Sub
 
