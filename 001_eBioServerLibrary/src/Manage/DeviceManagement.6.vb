@@ -166,11 +166,21 @@ Partial Public Class DeviceManagement : Inherits DatabaseConnection
         Catch ex As Exception
             objError.Message = ex.Message
         Finally
-            objDbCheckCommand.Dispose()
-            If objDbConnection.State <> ConnectionState.Closed Then
-                objDbConnection.Close()
+            If objDataReader IsNot Nothing AndAlso Not objDataReader.IsClosed Then
+                objDataReader.Close()
             End If
-            objDbConnection.Dispose()
+            If objDbInsertCommand IsNot Nothing Then
+                objDbInsertCommand.Dispose()
+            End If
+            If objDbCheckCommand IsNot Nothing Then
+                objDbCheckCommand.Dispose()
+            End If
+            If objDbConnection IsNot Nothing Then
+                If objDbConnection.State <> ConnectionState.Closed Then
+                    objDbConnection.Close()
+                End If
+                objDbConnection.Dispose()
+            End If
         End Try
     End Sub
 
