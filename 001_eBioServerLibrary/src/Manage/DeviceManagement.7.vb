@@ -331,7 +331,7 @@ Namespace Manage
                 objError = New Data.Common.ErrorObj()
                 objError.Message = objException.Message
             Finally
-                objOleDBCommand.Dispose()
+                If objOleDBCommand IsNot Nothing Then objOleDBCommand.Dispose()
                 If dbConnection.State <> ConnectionState.Closed Then
                     dbConnection.Close()
                 End If
