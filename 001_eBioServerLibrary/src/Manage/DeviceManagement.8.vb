@@ -50,10 +50,9 @@ Namespace Manage
                 oDbConnection.Open()
                 Dim aa As String = ""
                 Dim strUploadCode As String
-                ' The upper bound skips the last piece after the final break, which is empty when
-                ' the data ends with a newline; a last line without a trailing newline is never
-                ' imported.
-                For intForCount = 0 To strDeviceLogText.Length - 2
+                ' The upper bound covers every piece; the piece after a final newline has no tab
+                ' and is skipped by the tab-count check.
+                For intForCount = 0 To strDeviceLogText.Length - 1
                     strDeviceLogText(intForCount) = strDeviceLogText(intForCount).Replace(vbTab, vbTab)
                     strArray = strDeviceLogText(intForCount).Split(vbTab)
                     ' Lines without a tab, such as blank lines or a lone LF, are skipped.
@@ -306,6 +305,8 @@ Namespace Manage
                             Else
                                 objErrorObj = New ErrorObj
                                 objErrorObj.Message = "AddDeviceLogsToDB Web: " & ex.Message
+                                If oDbConnection.State <> ConnectionState.Closed Then oDbConnection.Close()
+                                oDbConnection.Dispose()
                                 Return
                             End If
                         End Try
