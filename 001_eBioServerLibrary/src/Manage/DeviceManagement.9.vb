@@ -305,12 +305,14 @@ Namespace Manage
                             objCommand.ExecuteNonQuery()
                             objCommand.Dispose()
 
-                            ' The id of the row just inserted is taken as the largest EmployeeId.
-                            Dim SqlQuery As String = "Select max(EmployeeId) From Employees"
+                            ' The id of the row just inserted is taken as the largest EmployeeId
+                            ' among active employees with this device code.
+                            Dim SqlQuery As String = "Select max(EmployeeId) From Employees Where EmployeeCodeInDevice=? and RecordStatus=1"
                             Dim objMaxIdCommand As OleDbCommand
                             objMaxIdCommand = New OleDbCommand()
                             objMaxIdCommand.Connection = objOleDbConnection
                             objMaxIdCommand.CommandText = RefineQueryForWeb(SqlQuery, objOleDbConnection)
+                            objMaxIdCommand.Parameters.AddWithValue("@DeviceCode", Trim(objEmp.DeviceCode))
                             Dim objOledbDataReader1 As OleDbDataReader
                             objOledbDataReader1 = objMaxIdCommand.ExecuteReader
                             If objOledbDataReader1.Read Then
