@@ -54,7 +54,9 @@ Public Class LeaveTypeManagement
 
 
             Dim myCommand As OleDbCommand
-            myCommand = New OleDbCommand("Select max(LeaveTypeId) From LeaveTypes")
+            myCommand = New OleDbCommand("Select max(LeaveTypeId) From LeaveTypes Where LeaveTypeFName=? and LeaveTypeSName=?")
+            myCommand.Parameters.AddWithValue("?", Trim(objLeaveType.LeaveTypeFName))
+            myCommand.Parameters.AddWithValue("?", Trim(objLeaveType.LeaveTypeSName))
             Dim dtrReader As OleDbDataReader
 
             dtrReader = DatabaseConnection.MyExecuteReader(myCommand)
