@@ -39,7 +39,8 @@ Public Class LoanRepaymentManagement
 
 
             Dim myCommand As OleDbCommand
-            myCommand = New OleDbCommand("Select max(LoanRepaymentId) From LoanRepayments")
+            myCommand = New OleDbCommand("Select max(LoanRepaymentId) From LoanRepayments Where LoanId=?")
+            myCommand.Parameters.AddWithValue("?", objLoanRepayment.LoanId)
             Dim dtrReader As OleDbDataReader
 
             dtrReader = DatabaseConnection.MyExecuteReader(myCommand)
