@@ -529,7 +529,7 @@ Public Class DepartmentManagement
         Catch ex As Exception
             objError.Message = ex.Message
         Finally
-            objOleDBCommand.Dispose()
+            If objOleDBCommandI IsNot Nothing Then objOleDBCommandI.Dispose()
             If Not OleDBConnectionI.State = ConnectionState.Closed Then
                 OleDBConnectionI.Close()
             End If
@@ -577,7 +577,7 @@ Public Class DepartmentManagement
         If Trim(objDepartment.DepartmentFullName) = "" Then
             Return "Please enter Department Name."
         End If
-        If objDepartment.DepartmentShortName = "" Then
+        If Trim(objDepartment.DepartmentShortName) = "" Then
             Return "Please enter Short Name."
         End If
         If CheckSpecialCharacters(objDepartment.DepartmentFullName) Then
