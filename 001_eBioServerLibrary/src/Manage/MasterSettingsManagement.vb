@@ -950,6 +950,8 @@ Namespace Manage
 
             Catch ex As Exception
 
+            Finally
+                UnloadDB(False)
             End Try
 
         End Sub
@@ -974,20 +976,23 @@ Namespace Manage
                     Dim Supportfile_Name As String = System.AppDomain.CurrentDomain.BaseDirectory & "\Support.txt"
                     ' FileMode.Truncate requires an existing file. If it is missing, the exception
                     ' is swallowed and nothing is saved.
-                    Dim fs As New System.IO.FileStream(Supportfile_Name, System.IO.FileMode.Truncate, System.IO.FileAccess.Write)
+                    Using fs As New System.IO.FileStream(Supportfile_Name, System.IO.FileMode.Truncate, System.IO.FileAccess.Write)
 
-                    Dim r As New System.IO.StreamWriter(fs)
-                    r.BaseStream.Seek(0, System.IO.SeekOrigin.End)
-                    r.WriteLine(SupportingCompanyName)
-                    r.WriteLine(Address1)
-                    r.WriteLine(Address2)
-                    r.WriteLine(CompanyContactNo)
-                    r.WriteLine(Website)
-                    r.Close()
-                    fs.Close()
+                        Dim r As New System.IO.StreamWriter(fs)
+                        r.BaseStream.Seek(0, System.IO.SeekOrigin.End)
+                        r.WriteLine(SupportingCompanyName)
+                        r.WriteLine(Address1)
+                        r.WriteLine(Address2)
+                        r.WriteLine(CompanyContactNo)
+                        r.WriteLine(Website)
+                        r.Close()
+                        fs.Close()
+                    End Using
 
                 End If
             Catch ex As Exception
+            Finally
+                UnloadDB(False)
             End Try
 
         End Sub
