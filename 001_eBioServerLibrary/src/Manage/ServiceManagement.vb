@@ -552,11 +552,12 @@ Namespace Manage
                         AddParameterForWeb(cmAdd, objEmployee.NumericCode)
                         Try
                             cmAdd.ExecuteNonQuery()
-                            ' The new id is read back as the highest EmployeeId in Employees.
-                            Dim strsql As String = "Select max(EmployeeId) From Employees"
+                            ' The new id is read back as the highest active EmployeeId with this device code.
+                            Dim strsql As String = "Select max(EmployeeId) From Employees Where EmployeeCodeInDevice=? and RecordStatus=1"
                             Dim cm1 As New OleDbCommand
                             cm1.Connection = objOleDbConnection
                             cm1.CommandText = RefineQueryForWeb(strsql, objOleDbConnection)
+                            AddParameterForWeb(cm1, Microsoft.VisualBasic.Trim(objEmployee.DeviceCode))
                             Dim rs1 As OleDbDataReader = cm1.ExecuteReader
                             If rs1.Read Then
                                 objEmployee.EmployeeId = rs1(0)
@@ -722,10 +723,14 @@ Namespace Manage
                         ' the table name, the insert and the parallel copy.
                         objDeviceLogs.LogDateInString = CDate(arrTempData(1)).ToString("yyyy-MM-dd HH:mm:ss")
 
-                        ' Read without a guard. A record with exactly two fields throws here, and
-                        ' the outer handler ends the whole batch with an error.
-                        sWorkCode = arrTempData(2)
-                        objDeviceLogs.PunchDirectionId = sWorkCode
+                        ' A record with exactly two fields has no status: it gets an empty one
+                        ' and keeps PunchDirectionId 0.
+                        If arrTempData.Length > 2 Then
+                            sWorkCode = arrTempData(2)
+                            objDeviceLogs.PunchDirectionId = sWorkCode
+                        Else
+                            sWorkCode = ""
+                        End If
 
 
                         ' Status "0" is taken as in and anything else as out. This per-punch value
@@ -1009,6 +1014,10 @@ Namespace Manage
                                 ' Any other insert error stops the batch and reports the message.
                                 objErrorObj = New ErrorObj
                                 objErrorObj.Message = "AddDeviceLogsToDB Web: " & ex.Message
+                                If Not objOleDBCon.State = ConnectionState.Closed Then
+                                    objOleDBCon.Close()
+                                End If
+                                objOleDBCon.Dispose()
                                 Return
 
                             End If
