@@ -85,18 +85,21 @@ Public Class SettingsManagement
         ' or denied access throws straight to the caller.
         fs = New System.IO.FileStream(strFileName, IO.FileMode.Truncate, IO.FileAccess.Write)
         writer = New System.IO.StreamWriter(fs)
-        writer.BaseStream.Seek(0, System.IO.SeekOrigin.End)
-        ' The line order must match getSchedularLoginSettings: auto-login, remember-password, user
-        ' name, encrypted password.
-        writer.WriteLine(IsAutoLogin)
-        writer.WriteLine(IsRememberPassword)
-        writer.WriteLine(UserName)
-        objEncrypt = New eBioServerLibrary.Utilities.Encryption64
-        Password = eBioServerLibrary.Utilities.Encryption64.Encrypt(Password, "ENCRYPTION_KEY_PLACEHOLDER")
-        objEncrypt = Nothing
-        writer.WriteLine(Password)
-        writer.Close()
-        fs.Close()
+        Try
+            writer.BaseStream.Seek(0, System.IO.SeekOrigin.End)
+            ' The line order must match getSchedularLoginSettings: auto-login, remember-password, user
+            ' name, encrypted password.
+            writer.WriteLine(IsAutoLogin)
+            writer.WriteLine(IsRememberPassword)
+            writer.WriteLine(UserName)
+            objEncrypt = New eBioServerLibrary.Utilities.Encryption64
+            Password = eBioServerLibrary.Utilities.Encryption64.Encrypt(Password, "ENCRYPTION_KEY_PLACEHOLDER")
+            objEncrypt = Nothing
+            writer.WriteLine(Password)
+        Finally
+            writer.Close()
+            fs.Close()
+        End Try
     End Sub
 
     Public Shared Sub getSchedularLoginSettings(ByRef IsAutoLogin As Boolean, ByRef IsRememberPassword As Boolean, ByRef UserName As String, ByRef Password As String)
@@ -106,22 +109,25 @@ Public Class SettingsManagement
         strFileName = System.AppDomain.CurrentDomain.BaseDirectory & "\SchedularLoginSettings.txt"
         ' A missing settings file throws to the caller.
         reader = System.IO.File.OpenText(strFileName)
-        reader.BaseStream.Seek(0, System.IO.SeekOrigin.Begin)
-        IsAutoLogin = CBool(reader.ReadLine)
-        IsRememberPassword = CBool(reader.ReadLine)
-        ' User name and password are read only when either flag is set; otherwise both come back
-        ' empty even if the file holds them.
-        If IsAutoLogin Or IsRememberPassword Then
-            UserName = reader.ReadLine
-            Dim objEncrypt As eBioServerLibrary.Utilities.Encryption64
-            objEncrypt = New eBioServerLibrary.Utilities.Encryption64
-            Password = eBioServerLibrary.Utilities.Encryption64.Decrypt(reader.ReadLine, "ENCRYPTION_KEY_PLACEHOLDER")
-            objEncrypt = Nothing
-        Else
-            UserName = ""
-            Password = ""
-        End If
-        reader.Close()
+        Try
+            reader.BaseStream.Seek(0, System.IO.SeekOrigin.Begin)
+            IsAutoLogin = CBool(reader.ReadLine)
+            IsRememberPassword = CBool(reader.ReadLine)
+            ' User name and password are read only when either flag is set; otherwise both come back
+            ' empty even if the file holds them.
+            If IsAutoLogin Or IsRememberPassword Then
+                UserName = reader.ReadLine
+                Dim objEncrypt As eBioServerLibrary.Utilities.Encryption64
+                objEncrypt = New eBioServerLibrary.Utilities.Encryption64
+                Password = eBioServerLibrary.Utilities.Encryption64.Decrypt(reader.ReadLine, "ENCRYPTION_KEY_PLACEHOLDER")
+                objEncrypt = Nothing
+            Else
+                UserName = ""
+                Password = ""
+            End If
+        Finally
+            reader.Close()
+        End Try
     End Sub
 End Class
 End Namespace
