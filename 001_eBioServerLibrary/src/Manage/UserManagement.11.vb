@@ -153,7 +153,7 @@ Partial Public Class UserManagement
 
             While (dr1.Read())
 
-                WhichSaturday = dr1("WhichSaturday")
+                WhichSaturday = dr1("WhichSaturday").ToString()
                 CategoryID = dr1("CategoryId")
 
                 Dim cmd1 As OleDbCommand = New OleDbCommand
@@ -200,6 +200,8 @@ Partial Public Class UserManagement
                 cmd1.Dispose()
 
             End While
+
+            dr1.Close()
 
 
             ' The version is written last, so the 61to62 step sees 6.1 only after every statement
