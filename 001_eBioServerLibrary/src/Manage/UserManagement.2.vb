@@ -239,6 +239,7 @@ Partial Public Class UserManagement
             cmd.CommandText = "Update  MasterSettings set Version='eTimeTrackLite 3.4'"
             MyExecuteNonQuery(cmd)
         End If
+        UnloadDB(False)
     End Sub
     ''' <summary>
     ''' Moves 3.4 to 3.5 by adding FPtemplate to VisitorLogs.
@@ -342,6 +343,7 @@ Partial Public Class UserManagement
             cmd.CommandText = "Update  MasterSettings set Version='eTimeTrackLite 3.6'"
             MyExecuteNonQuery(cmd)
         End If
+        UnloadDB(False)
     End Sub
     ''' <summary>
     ''' Moves 3.6 to 3.7. It adds punch durations to Shifts, rebuilds Permissions, resets user
@@ -428,6 +430,7 @@ Partial Public Class UserManagement
             MyExecuteNonQuery(cmd)
 
         End If
+        UnloadDB(False)
     End Sub
     ''' <summary>
     ''' This step adds no schema. It only moves the label from 3.7 to 3.8, so 3.8 to 3.9 can follow.
