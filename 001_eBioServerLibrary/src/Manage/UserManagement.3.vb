@@ -364,7 +364,11 @@ Partial Public Class UserManagement
             MyExecuteNonQuery(oCmd)
 
             ' Existing devices get a fixed early date in LastPing instead of leaving it null.
-            oCmd.CommandText = "Update Devices set LastPing = '1900-01-01'"
+            If DBTypeCode = "123" Then
+                oCmd.CommandText = "Update Devices set LastPing = TO_DATE('1900-01-01','YYYY-MM-DD')"
+            Else
+                oCmd.CommandText = "Update Devices set LastPing = '1900-01-01'"
+            End If
             MyExecuteNonQuery(oCmd)
 
             ' The permission id is hard-coded. A retry after a failure past this point inserts 85
