@@ -165,6 +165,10 @@ Partial Public Class UserManagement
                     cmd1.CommandText = "ALTER TABLE ATTENDANCELOGS MODIFY SPECIALOFFREMARK VARCHAR2(4000)"
                     MyExecuteNonQuery(cmd1)
 
+                    'Employees(Remarks) from TEXT(255) to MEMO
+                    cmd1.CommandText = "ALTER TABLE EMPLOYEES MODIFY REMARKS VARCHAR2(4000)"
+                    MyExecuteNonQuery(cmd1)
+
                     'ExtraHourShift(Remarks) from TEXT(255) to MEMO , 
                     cmd1.CommandText = "ALTER TABLE EXTRAHOURSHIFT MODIFY REMARKS VARCHAR2(4000)"
                     MyExecuteNonQuery(cmd1)
@@ -227,6 +231,10 @@ Partial Public Class UserManagement
                     cmd1.CommandText = "ALTER TABLE AttendanceLogs ALTER COLUMN Remarks nVARCHAR(4000)"
                     MyExecuteNonQuery(cmd1)
                     cmd1.CommandText = "ALTER TABLE AttendanceLogs ALTER COLUMN SpecialoffRemark nVARCHAR(4000)"
+                    MyExecuteNonQuery(cmd1)
+
+                    'Employees(Remarks) from TEXT(255) to MEMO
+                    cmd1.CommandText = "ALTER TABLE Employees ALTER COLUMN Remarks nVARCHAR(4000)"
                     MyExecuteNonQuery(cmd1)
 
                     'ExtraHourShift(Remarks) from TEXT(255) to MEMO , 
