@@ -223,9 +223,9 @@ Partial Public Class UserManagement
                     MyExecuteNonQuery(oCmd)
 
                 Case "319"
-                    ' The Access key column is named EmployeeDepartmentId, unlike PayrollFormulaId
-                    ' on the other databases. Code that reads the key by name must match this.
-                    oCmd.CommandText = "CREATE TABLE PayrollFormulas ( EmployeeDepartmentId   AUTOINCREMENT Not Null Primary key, FormulaName Text(255), FormulaValue memo )"
+                    ' The Access key column is named PayrollFormulaId, as on the other databases.
+                    ' Code that reads the key by name must match this.
+                    oCmd.CommandText = "CREATE TABLE PayrollFormulas ( PayrollFormulaId   AUTOINCREMENT Not Null Primary key, FormulaName Text(255), FormulaValue memo )"
                     MyExecuteNonQuery(oCmd)
 
 
