@@ -20,7 +20,8 @@ Namespace Manage
         objcm.Parameters.AddWithValue("@RoleName", Trim(objUser.RoleName))
         MyExecuteNonQuery(objcm)
 
-        Dim objcm1 As New OleDbCommand("Select max(UserId) From Users")
+        Dim objcm1 As New OleDbCommand("Select max(UserId) From Users where LoginName=?")
+        objcm1.Parameters.AddWithValue("@LoginName", Trim(objUser.Login))
         Dim bj As OleDbDataReader
         bj = MyExecuteReader(objcm1)
         If bj.Read() Then
@@ -412,6 +413,7 @@ Namespace Manage
         objCmd.CommandText = "Update  MasterSettings set Version='eTimeTrackLite 2.0'"
         MyExecuteNonQuery(objCmd)
       End If
+      UnloadDB()
     End Sub
 
     Public Shared Sub UPdateVersion20to21()
