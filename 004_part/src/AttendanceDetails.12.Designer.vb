@@ -131,7 +131,7 @@ Partial Public Class AttendanceDetails
             MyBase.Columns.Add(Me.columnMemoBody)
             Me.columnMemoDate = New Global.System.Data.DataColumn("MemoDate", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnMemoDate)
-            Me.columnMemoSubject.Caption = "MemoSignatue"
+            Me.columnMemoSubject.Caption = "MemoSubject"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
