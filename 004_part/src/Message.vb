@@ -7,7 +7,7 @@ Public Class Message
 
     Public Shared Property strError() As String
         Get
-            If IsDBNull(mError) Then mError = ""
+            If mError Is Nothing Then mError = ""
             Return mError
         End Get
         Set(ByVal value As String)
@@ -17,7 +17,7 @@ Public Class Message
 
     Public Shared Property strErrorStack() As String
         Get
-            If IsDBNull(mErrorStack) Then mErrorStack = ""
+            If mErrorStack Is Nothing Then mErrorStack = ""
             Return mErrorStack
         End Get
         Set(ByVal value As String)
