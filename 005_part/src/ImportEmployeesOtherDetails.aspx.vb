@@ -111,6 +111,10 @@ Partial Class Utilities_ImportEmployeesOtherDetails
         fileName = ""
         ' Some browsers post the full client path, so only the part after the last backslash is
         ' kept. The name is forced to .csv, and an earlier upload with the same name is replaced.
+        If fleup_Employee.HasFile = False Then
+            lbl_Error.Text = "Please select a file to import."
+            Exit Sub
+        End If
         Str1 = fleup_Employee.PostedFile.FileName.Split("\"c)
 
         fileName = Path.ChangeExtension(Path.GetFileName(Str1(Str1.Length - 1)), ".csv")
@@ -168,6 +172,8 @@ Partial Class Utilities_ImportEmployeesOtherDetails
         Next
         If strFailedRecord = "" Then
             lbl_Error.Text = "Total " + TotalRecord.ToString() + " Employee Imported Successfully."
+            lbl_DisplayError.Text = ""
+            lnk_DisplayError.Enabled = False
         Else
             lbl_Error.Text = "Total " + TotalRecord.ToString() + " Employee Imported Successfully." + "Some error occured while importing.You can see the error by clicking Display Error link."
             lbl_DisplayError.Text = strFailedRecord
