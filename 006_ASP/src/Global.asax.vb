@@ -389,9 +389,11 @@ Public Class global_asax
                     objErrorObj = New ErrorObj
 
                     Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, objEmployee.EmployeeName, Password, CardNumber, grp, Vo, TemplateData, Size, objErrorObj)
-                    ' The save result is not checked. Only an exception makes AddUsers return
-                    ' False.
-                    ErrorOccured(objErrorObj, strArrRows(i) & "/" & strData, SerialNo, sSource, "AddUsers", DirPath)
+                    ' A save error other than a duplicate key stops the run, which keeps the file
+                    ' for retry.
+                    If ErrorOccured(objErrorObj, strArrRows(i) & "/" & strData, SerialNo, sSource, "AddUsers", DirPath) = True Then
+                        Return False
+                    End If
                 End If
             Next
         Catch ex As Exception
