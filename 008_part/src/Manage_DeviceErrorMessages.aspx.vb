@@ -39,7 +39,7 @@ Partial Public Class Manage_DeviceErrorMessages
         PStrFilterExpression = ""
 
 
-        If drp_Devices.SelectedValue <> "" AndAlso drp_Devices.SelectedValue = 0 Then
+        If drp_Devices.SelectedValue = "" OrElse drp_Devices.SelectedValue = 0 Then
             PStrFilterExpression = " DeviceId>0"
         Else
             PStrFilterExpression = " DeviceId=" + drp_Devices.SelectedValue
@@ -48,6 +48,7 @@ Partial Public Class Manage_DeviceErrorMessages
 
         Call DeviceManagement.GetDeviceErrorMesages(PDtV_DeviceErrorMessages, PStrFilterExpression, PErrObj)
         If PErrObj.Message <> "" Then
+            ClientScript.RegisterStartupScript(Me.GetType(), "DeviceErrorMessagesError", "alert('" & HttpUtility.JavaScriptStringEncode(PErrObj.Message) & "');", True)
         Else
             Dg_DeviceErrorMessages.DataSource = PDtV_DeviceErrorMessages
             Dg_DeviceErrorMessages.DataBind()
