@@ -50,20 +50,22 @@ Partial Class Manage_EmployeeDeviceLogs
                 LoadDevice()
                 LoadDeviceForManualEntries()
                 LoadWorkCode()
-                LoadAttendanceStates()
-                LoadVerificationMode()
             End If
+            LoadAttendanceStates()
+            LoadVerificationMode()
             PopulateDatagrid()
 
         End If
     End Sub
     Private Sub LoadVerificationMode()
-        dictVerifyMode = New Dictionary(Of String, String)()
-        eBioServerLibrary.Manage.DeviceManagement.GetVerificationMode(dictVerifyMode)
+        Dim dictLoaded As New Dictionary(Of String, String)()
+        eBioServerLibrary.Manage.DeviceManagement.GetVerificationMode(dictLoaded)
+        dictVerifyMode = dictLoaded
     End Sub
     Private Sub LoadAttendanceStates()
-        dictAttendanceState = New Dictionary(Of String, String)()
-        eBioServerLibrary.Manage.DeviceManagement.GetAttendanceStates(dictAttendanceState)
+        Dim dictLoaded As New Dictionary(Of String, String)()
+        eBioServerLibrary.Manage.DeviceManagement.GetAttendanceStates(dictLoaded)
+        dictAttendanceState = dictLoaded
     End Sub
     Sub CheckPermission()
 
@@ -168,6 +170,7 @@ Partial Class Manage_EmployeeDeviceLogs
             eBioServerLibrary.Manage.ManualEntryManagement.GetEmployeeLogDetailsWithFilterExperession(dvEmployeeLogs, "", strFilterExpression, objErr, drp_SelectMonth.SelectedValue.ToString(), txt_Year.Text)
 
             If objErr.Message <> "" Then
+                lblError.Text = objErr.Message
             Else
                 dvEmployeeLogs.Table.Columns("LOGDATE").ColumnName = "LogDate"
                 dvEmployeeLogs.Table.Columns("DEVICEID").ColumnName = "DeviceId"
