@@ -176,7 +176,7 @@ Public Class DevicePageTests
         Assert.Contains("alert('Command Added Successfully.')", User.Page)
         Dim strQueued As String = ""
         For Each strCode As String In {"7601", "7602"}
-            strQueued &= "C:DATA USER PIN=" & strCode & vbTab & "Name=" & If(strCode = "7601", "Chandra", "Devi") & vbTab & "Pri=0" & vbTab & "Passwd=" & vbTab & "Card=88" & strCode & vbTab & "Grp=2" & vbLf &
+            strQueued &= "C:DATA USER PIN=" & strCode & vbTab & "Name=" & If(strCode = "7601", "Chandra", "Devi") & vbTab & "Pri=0" & vbTab & "Passwd=" & vbTab & "Card=" & If(strCode = "7601", "[00000D8B31]", "[00000D8B32]") & vbTab & "Grp=2" & vbLf &
                 "C:DATA FP PIN=" & strCode & vbTab & "FID=6" & vbTab & "TMP=TMP-" & strCode & vbLf
         Next
         Assert.Equal(strQueued & "OK" & vbLf, Fetched("UP-1"))

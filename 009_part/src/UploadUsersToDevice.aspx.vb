@@ -40,6 +40,10 @@ Partial Class Manage_UploadUsersToDevice
         FilterS = " EmployeeId>0 "
         WithBio = Chk_ListEmpWithBioDetails.Checked
         Manage.EmployeeManagement.GetEmployeeBioDetailsWithFilterExperession(DS_Val, "", True, FilterS, Err, WithBio, " asc")
+        If Err.Message <> "" Then
+            ShowMessage(Err.Message)
+            Exit Sub
+        End If
         Dg_Employees.DataSource = DS_Val
         Dg_Employees.DataBind()
 
@@ -52,7 +56,7 @@ Partial Class Manage_UploadUsersToDevice
         Dim DeviceCommand As New Master.DeviceCommand
         Dim CardDecimal As String = ""
         If Card <> "" Then
-            If Regex.IsMatch(Card, "[a-zA-Z0-9]") = True Then
+            If Regex.IsMatch(Card, "^[0-9]+$") = False Then
                 CardDecimal = Card
             Else
                 CommonFunctions.ConvertToHex(Card, CardDecimal)
@@ -135,6 +139,10 @@ Partial Class Manage_UploadUsersToDevice
 
         If chk_FingerPrints.Checked = True Then
             Manage.EmployeeManagement.GetEmployeeBioWithFilterExperession(DSBio, FilterExpression, Err)
+            If Err.Message <> "" Then
+                ShowMessage(Err.Message)
+                Exit Sub
+            End If
         End If
 
         StartFetchRecord = 0
