@@ -193,9 +193,9 @@ Public Class DevicePageTests
         Assert.Contains(">UM-1</td>", User.Page)
         Assert.DoesNotContain(">UP-1</td>", User.Page)
 
-        User.PostBack("Dg_Employees", Row("Dg_Employees", "7701"), "grid_Devices", Row("grid_Devices", "UM-2"), "chk_Password", "on", "btn_Upload", "Upload")
+        User.PostBack("Dg_Employees", Row("Dg_Employees", "7701"), "grid_Devices", Row("grid_Devices", "UM-2"), "chk_Password", "on", "chk_Card", "on", "btn_Upload", "Upload")
         Assert.Contains("alert('Command Added Successfully.')", User.Page)
-        Assert.Equal("C:DATA USER PIN=7701" & vbTab & "Name=Esha" & vbTab & "Pri=0" & vbTab & "Passwd=P7701" & vbTab & "Card=" & vbTab & "Grp=2" & vbLf & "OK" & vbLf, Fetched("UM-2"))
+        Assert.Equal("C:DATA USER PIN=7701" & vbTab & "Name=Esha" & vbTab & "Pri=0" & vbTab & "Passwd=P7701" & vbTab & "Card=[00000D8B95]" & vbTab & "Grp=2" & vbLf & "OK" & vbLf, Fetched("UM-2"))
         Assert.Equal("OK" & vbLf, Fetched("UM-1"))
     End Sub
 

@@ -92,7 +92,7 @@ Partial Class Manage_UploadUsersToMultipleDevice
                     FilterExpression = FilterExpression + " and BioType = 'Fingerprint'"
                 End If
             End If
-            UploadUsers(FilterExpression)
+            If j > 0 Then UploadUsers(FilterExpression)
         End If
         If (j = 0) Then
             ShowMessage("Please select any employee to upload")
@@ -181,7 +181,7 @@ Partial Class Manage_UploadUsersToMultipleDevice
         Dim objDeviceCommand As New DeviceCommand
         Dim dCmd As String = ""
         If Card <> "" Then
-            If System.Text.RegularExpressions.Regex.IsMatch(Card, "[a-zA-Z0-9]") = True Then
+            If System.Text.RegularExpressions.Regex.IsMatch(Card, "^[0-9]+$") = False Then
                 dCmd = Card
             Else
                 eBioServerLibrary.Utilities.CommonFunctions.ConvertToHex(CInt(Card), dCmd)
