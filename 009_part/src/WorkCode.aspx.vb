@@ -84,6 +84,7 @@ Partial Class Manage_WorkCode
             End If
 
         Else
+            WorkCode.WorkCode = Hdn_WorkCodeId.Value
             Manage.WorkCodeManagement.UpdateWorkCode(WorkCode, Err)
 
             If Err.Message <> "" Then
