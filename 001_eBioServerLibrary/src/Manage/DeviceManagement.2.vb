@@ -94,9 +94,10 @@ Namespace Manage
                 MyExecuteNonQuery(objCmdDeviceInsert)
 
 
-                ' The new id is taken as the highest DeviceId. If no row comes back,
-                ' LastAddedDeviceId keeps the value the caller passed in.
-                objCmdLastAddId = New OleDbCommand("Select max(DeviceId) From Devices")
+                ' The new id is taken as the highest DeviceId of its serial number. If no row
+                ' comes back, LastAddedDeviceId keeps the value the caller passed in.
+                objCmdLastAddId = New OleDbCommand("Select max(DeviceId) From Devices Where SerialNumber=?")
+                AddTextParameter(objCmdLastAddId, "@SerialNumber", objDevice.SerialNumber)
                 Dim reader As OleDbDataReader = MyExecuteReader(objCmdLastAddId)
 
                 If reader.Read Then
@@ -166,8 +167,9 @@ Namespace Manage
                     ' setupDB is called again here, before the remaining queries run.
                     setupDB()
                     Dim objCmdLastAddId As OleDbCommand
-                    ' The placeholder's id is taken as the highest active EmployeeId.
-                    objCmdLastAddId = New OleDbCommand("Select max(EmployeeId) From Employees where  RecordStatus=1")
+                    ' The placeholder's id is taken as the highest active EmployeeId of the device code.
+                    objCmdLastAddId = New OleDbCommand("Select max(EmployeeId) From Employees where EmployeeCodeInDevice=? and RecordStatus=1")
+                    AddTextParameter(objCmdLastAddId, "@EmployeeCodeInDevice", Trim(objEmployeeBio.EmployeeCodeInDevice))
                     Dim readerLastId As OleDbDataReader = MyExecuteReader(objCmdLastAddId)
 
                     If readerLastId.Read Then

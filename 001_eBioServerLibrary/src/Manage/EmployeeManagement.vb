@@ -25,7 +25,9 @@ Public Class EmployeeManagement
             Dim objCommand As New OleDbCommand("Insert into Employees(EmployeeName,EmployeeCode,Gender,CompanyId,DepartmentId,Designation,CategoryId,EmployementType,Status,DOJ,DOR,DOC,EmployeeCodeInDevice,StringCode,NumericCode,Location,Grade,Team,HolidayGroup,ShiftGroupId,ShiftRosterId,EmployeeRFIDNumber,BloodGroup,LastModifiedBy,RecordStatus) values(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,1)")
             AddEmployeeParameters(objCommand, objEmployee)
             MyExecuteNonQuery(objCommand)
-            Dim objReader As OleDbDataReader = MyExecuteReader(New OleDbCommand("Select max(EmployeeId) From Employees"))
+            objCommand = New OleDbCommand("Select max(EmployeeId) From Employees where EmployeeCode=? and RecordStatus=1")
+            objCommand.Parameters.AddWithValue("?", Trim(objEmployee.EmployeeCode))
+            Dim objReader As OleDbDataReader = MyExecuteReader(objCommand)
             If objReader.Read Then objEmployee.EmployeeId = objReader(0)
             objReader.Close()
         Catch ex As Exception

@@ -44,8 +44,9 @@ Public Class CompanyManagement
             objOleDBCommand.Parameters.AddWithValue("?", If(objCompany.CompanyWebsite, ""))
             MyExecuteNonQuery(objOleDBCommand)
 
-            ' Assumes the row just inserted carries the highest CompanyId.
-            objOleDBCommand = New OleDb.OleDbCommand("Select max(CompanyId) From Companies")
+            ' The row just inserted carries the highest CompanyId among companies of its name.
+            objOleDBCommand = New OleDb.OleDbCommand("Select max(CompanyId) From Companies Where CompanyFName=?")
+            objOleDBCommand.Parameters.AddWithValue("?", Trim(objCompany.CompanyFName))
             objOleDBDataReader = MyExecuteReader(objOleDBCommand)
             If objOleDBDataReader.Read Then
                 objCompany.CompanyId = objOleDBDataReader.Item(0)
@@ -400,8 +401,9 @@ Public Class DepartmentManagement
             objOleDBCommand.Parameters.AddWithValue("?", Trim(objDepartment.DepartmentShortName))
             objOleDBCommand.Parameters.AddWithValue("?", Trim(objDepartment.Description))
             MyExecuteNonQuery(objOleDBCommand)
-            ' Assumes the row just inserted carries the highest DepartmentId.
-            objOleDBCommand = New OleDb.OleDbCommand("Select max(DepartmentId) From Departments")
+            ' The row just inserted carries the highest DepartmentId among departments of its name.
+            objOleDBCommand = New OleDb.OleDbCommand("Select max(DepartmentId) From Departments Where DepartmentFName=?")
+            objOleDBCommand.Parameters.AddWithValue("?", Trim(objDepartment.DepartmentFullName))
             objOleDBDataReader = MyExecuteReader(objOleDBCommand)
             If objOleDBDataReader.Read Then
                 objDepartment.DepartmentId = objOleDBDataReader.Item(0)
