@@ -48,11 +48,11 @@ Public Class DeviceEndpointTests
     <Fact>
     Public Sub AttendanceUploadsAreImportedAndTheNextHandshakeGivesTheNewStamp()
         Site.AddDevice("ATT-1")
-        Assert.Equal("OK" & vbCr, Upload("ATT-1", "table=ATTLOG&Stamp=5001", "901" & vbTab & "2024-03-04 08:30:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf))
+        Assert.Equal("OK" & vbCr, Upload("ATT-1", "table=ATTLOG&Stamp=5001", "901" & vbTab & "2024-03-04 08:30:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf & "903" & vbTab & "2024-03-04 08:32:00"))
         Assert.Equal("OK" & vbCr, Upload("UNKNOWN-1", "table=ATTLOG&Stamp=5002", "902" & vbTab & "2024-03-04 08:31:00" & vbTab & "0" & vbTab & "1" & vbTab & "0" & vbLf))
 
         Assert.True(Imported("ATT-1"))
-        Assert.Equal(1L, Site.Db.Execute("select count(*) from DeviceLogs_3_2024 where UserId='901'"))
+        Assert.Equal(2L, Site.Db.Execute("select count(*) from DeviceLogs_3_2024 where UserId in ('901', '903')"))
         Assert.Equal(1L, Site.Db.Execute("select count(*) from Employees where EmployeeCodeInDevice='901'"))
         Assert.StartsWith("Stamp=5001" & vbCr, Device.Get("cData.ashx?SN=ATT-1&options=all"))
         Assert.Single(Directory.GetFiles(Path.Combine(Site.Folder, "DeviceInfo"), "*_UNKNOWN-1_*"))

@@ -69,10 +69,14 @@ Namespace Manage
                         ' The date text is parsed by CDate under the current culture and rewritten
                         ' in a fixed form, because it is placed into the SQL as a literal.
                         oDeviceLogs.LogDateInString = CDate(strArray(1)).ToString("yyyy-MM-dd HH:mm:ss")
-                        ' A line with only two fields or a non-numeric third field throws here,
-                        ' outside the per-record Try, so the outer handler stops the whole import.
-                        aa = strArray(2)
-                        oDeviceLogs.PunchDirectionId = CInt(aa)
+                        ' A line with only two fields has no status: it gets an empty one and
+                        ' keeps PunchDirectionId 0. A non-numeric third field throws here, outside
+                        ' the per-record Try, so the outer handler stops the whole import.
+                        aa = ""
+                        If strArray.Length > 2 Then
+                            aa = strArray(2)
+                            oDeviceLogs.PunchDirectionId = CInt(aa)
+                        End If
                         ' Only "0" counts as in; every other value, including negative numbers, is
                         ' out.
                         If aa = "0" Then
@@ -84,8 +88,7 @@ Namespace Manage
                         End If
                         attDirection = ""
                         strUploadCode = ""
-                        ' Field 2 is always present by this point; fields 3 and 4 are optional and
-                        ' fall back to "" and "0".
+                        ' Fields 2, 3 and 4 are optional and fall back to "", "" and "0".
                         Try
                             attDirection = strArray(2)
                         Catch ex As Exception

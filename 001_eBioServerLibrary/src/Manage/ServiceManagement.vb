@@ -695,10 +695,9 @@ Namespace Manage
                 setupDB(objOleDBCon, sSource)
                 objOleDBCon.Open()
                 Dim sWorkCode As String = ""
-                ' Stops one short of the last piece. With a trailing line break, the last piece is
-                ' only the leftover LF. A final record with no line break after it is never
-                ' stored.
-                For i = 0 To arrData.Length - 2
+                ' The upper bound covers every piece; the piece after a final line break is only
+                ' the leftover LF and is skipped by the field-count check.
+                For i = 0 To arrData.Length - 1
 
                     'get each log from the string
                     arrData(i) = arrData(i).Replace(Chr(9), Chr(9))
