@@ -451,8 +451,8 @@ Public Class eTrackService
         Return True
     End Function
     ''' <summary>
-    ''' Called with a single row. Save errors are logged but do not make this return False; only an
-    ''' exception does, for example a row without a second tab field.
+    ''' Called with a single row. A save error other than a duplicate key, or an exception (for
+    ''' example a row without a second tab field), makes this return False.
     ''' </summary>
     Public Function AddUsers(SerialNo As String, strData As String, sSource As String, DirPath As String) As Boolean
         Dim retVal As Boolean
@@ -504,7 +504,9 @@ Public Class eTrackService
                     ' Replacing the error object means only errors from the save are reported.
                     objErrorObj = New ErrorObj()
                     eBioServerLibrary.Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, Employee.EmployeeName, Passwd, Card, Grp, userList, validPIN, TimeZone, objErrorObj)
-                    ErrorOccured(objErrorObj, UserRow(i) & "/" & strData, SerialNo, sSource, "AddUsers", DirPath)
+                    If ErrorOccured(objErrorObj, UserRow(i) & "/" & strData, SerialNo, sSource, "AddUsers", DirPath) Then
+                        Return False
+                    End If
                 End If
                 i += 1
             Loop

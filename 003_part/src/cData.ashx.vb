@@ -966,7 +966,9 @@ Public Class cdata
                     '' If Employee exists OR New employee is saved THEN try add Userfp
                     eBioServerLibrary.Manage.DeviceManagement.SaveEmployeeBioForWeb(Employee, objEmp.EmployeeName, Password, Cardnumber, GroupId, FingerId, WCode, ExtCode, objerr, -1)
 
-                    ErrorOccured(objerr, strUserData(i) & "/" & strData)
+                    If ErrorOccured(objerr, strUserData(i) & "/" & strData) Then
+                        Return False
+                    End If
                 End If
 
                 i += 1
