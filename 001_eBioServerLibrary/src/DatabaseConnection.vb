@@ -627,7 +627,7 @@ Public Class DatabaseConnection
         Return SQLString
 
     End Function
-    Private Shared Function SpaceEmptyLiterals(ByVal text As String) As String
+    Friend Shared Function SpaceEmptyLiterals(ByVal text As String) As String
         Dim sb As New System.Text.StringBuilder(text.Length)
         Dim inLiteral As Boolean = False
         Dim i As Integer = 0
@@ -649,7 +649,7 @@ Public Class DatabaseConnection
         End While
         Return sb.ToString()
     End Function
-    Private Shared Function HashToQuoteOutsideLiterals(ByVal text As String, ByVal inLiteral As Boolean) As String
+    Friend Shared Function HashToQuoteOutsideLiterals(ByVal text As String, ByVal inLiteral As Boolean) As String
         Dim sb As New System.Text.StringBuilder(text.Length)
         For Each c As Char In text
             If c = "'"c Then

@@ -49,7 +49,7 @@ Partial Public Class DeviceManagement
 
         If objOLEConnection.Provider = "OraOLEDB.Oracle" Then
             'replace empty string with space for oracle concatenate
-            SQLString = SQLString.Replace("''", "' '")
+            SQLString = SpaceEmptyLiterals(SQLString)
             SQLString = SQLString.Replace("'del_'+", "'del_' ||")
         End If
         Return SQLString
@@ -64,7 +64,7 @@ Partial Public Class DeviceManagement
         If i_PosWhere > -1 Then
             strFirst = str.Substring(0, i_PosWhere)
             strLast = str.Substring(i_PosWhere, str.Length - strFirst.Length)
-            strret = strFirst & strLast.Replace("#", "'")
+            strret = strFirst & HashToQuoteOutsideLiterals(strLast, strFirst.Split("'"c).Length Mod 2 = 0)
         Else
             strret = str
         End If

@@ -1102,9 +1102,9 @@ Namespace Manage
             End If
 
             If objOLEConnection.Provider = "OraOLEDB.Oracle" Then
-                ' Oracle treats an empty string as NULL. '' becomes a single space, matching the
-                ' space AddParameterForWeb sends for empty parameters.
-                SQLString = SQLString.Replace("''", "' '")
+                ' Oracle treats an empty string as NULL. An empty literal '' becomes a single
+                ' space, matching the space AddParameterForWeb sends for empty parameters.
+                SQLString = DatabaseConnection.SpaceEmptyLiterals(SQLString)
                 ' Oracle concatenates with || instead of +.
                 SQLString = SQLString.Replace("'del_'+", "'del_' ||")
             End If
@@ -1128,8 +1128,8 @@ Namespace Manage
             objCommand.Parameters.AddWithValue("?", Value)
         End Sub
         ''' <summary>
-        ''' Replaces # with ' from the first "where" onward, matched case-insensitively; text before
-        ''' it is untouched. "select #a# from t where d=#1#" gives "select #a# from t where d='1'".
+        ''' Replaces # outside string values with ' from the first "where" onward, matched
+        ''' case-insensitively; text before it is untouched. "select #a# from t where d=#1#" gives "select #a# from t where d='1'".
         ''' Without a where, the string is returned as is.
         ''' </summary>
         Public Shared Function ReplaceHashAfterWhereForWeb(ByVal str As String) As String
@@ -1141,7 +1141,7 @@ Namespace Manage
             If ind > -1 Then
                 start = str.Substring(0, ind)
                 finish = str.Substring(ind, str.Length - (start.Length))
-                ss = start & finish.Replace("#", "'")
+                ss = start & DatabaseConnection.HashToQuoteOutsideLiterals(finish, start.Split("'"c).Length Mod 2 = 0)
             Else
                 ss = str
             End If
