@@ -1,3 +1,3 @@
-<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="devicecmd.aspx__1_.vb" Inherits="devicecmd" %>
+<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="devicecmd.aspx.vb" Inherits="devicecmd" %>
 <form id="form1" runat="server">
 </form>

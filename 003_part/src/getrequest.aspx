@@ -1,3 +1,3 @@
-<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="getrequest.aspx__1_.vb" Inherits="getrequest" %>
+<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="getrequest.aspx.vb" Inherits="getrequest" %>
 <form id="form1" runat="server">
 </form>
