@@ -99,7 +99,7 @@ Public Class eBioWebService
 
     <WebMethod()> _
     Public Function AddDeviceCommand(ByVal SerialNo As String, ByVal Type As String, ByVal DeviceCommand As String, ByVal Title As String) As Boolean
-        Dim blnStampUpdated As Boolean = False
+        Dim blnCommandAdded As Boolean = False
         Dim errObj As New Data.Common.ErrorObj
         Dim objDeviceCommand As New eBioServerLibrary.Data.Master.DeviceCommand
         Dim strCommandInitialTime As String
@@ -122,9 +122,9 @@ Public Class eBioWebService
                 errObj = New Data.Common.ErrorObj
                 DeviceManagement.UpdateDeviceTransactionStampBySerialNumber(SerialNo, sStamp, errObj)
             End If
-            blnStampUpdated = True
+            blnCommandAdded = True
         End If
-        Return blnStampUpdated
+        Return blnCommandAdded
     End Function
 
     <WebMethod()> _

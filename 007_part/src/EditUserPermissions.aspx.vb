@@ -52,11 +52,11 @@ Partial Class Manage_EditUserPermissions
 
         Hdn_EditPermissionsId.Value = ""
         Dim err As New ErrorObj
-        Dim dvUserCompanies As New DataView
-        UserManagement.GetUsersPermissionsForWeb(dvUserCompanies, err, Hdn_EditUserId.Value)
+        Dim dvUserPermissions As New DataView
+        UserManagement.GetUsersPermissionsForWeb(dvUserPermissions, err, Hdn_EditUserId.Value)
         If err.Message <> "" Then
         Else
-            For Each dr As DataRow In dvUserCompanies.Table.Rows
+            For Each dr As DataRow In dvUserPermissions.Table.Rows
 
 
                 txt_EditLogin.Text = dr("LoginName").ToString()

@@ -242,14 +242,14 @@ Public Class Admin_Users2
         Else
             Dim intCheckedCount As Integer = 0
             Dim list As ArrayList = New ArrayList
-            Dim date1 As String = Hdn_PermissionsId.Value.ToString
-            Dim Perarr() As String = date1.Split(",")
-            Dim FmyList As ArrayList = New ArrayList
-            Dim Values As String
+            Dim strPermissionIds As String = Hdn_PermissionsId.Value.ToString
+            Dim Perarr() As String = strPermissionIds.Split(",")
+            Dim PermissionList As ArrayList = New ArrayList
+            Dim PermissionId As String
 
-            For Each Values In Hdn_PermissionsId.Value.Split(",")
-                If Not Values = "" Then
-                    FmyList.Add(Values)
+            For Each PermissionId In Hdn_PermissionsId.Value.Split(",")
+                If Not PermissionId = "" Then
+                    PermissionList.Add(PermissionId)
                 End If
 
             Next
@@ -262,7 +262,7 @@ Public Class Admin_Users2
             objUser.RoleName = Trim(txt_RoleName.Text)
             objUser.IsAdmin = chkIsAdmin.Checked()
             objUser.AccessInvisible = True
-            objUser.PermissionList = FmyList
+            objUser.PermissionList = PermissionList
             If (objUser.UserId = 0) Then
                 '''''''''''''''''''''''''''''''''''Insert'''''''''''''''''''''''''''''''''''''
                 eBioServerLibrary.Manage.UserManagement.AddUser(objUser, objErr)

@@ -32,12 +32,12 @@ Partial Public Class Manage_DeviceGreeting
 
     Private Sub LoadDevice()
         Dim PErrObj As New ErrorObj
-        Dim PArr_OriginBeneficiary As New ArrayList
-        Call DeviceManagement.GetDeviceNamesList(PArr_OriginBeneficiary, PErrObj)
+        Dim PArr_Devices As New ArrayList
+        Call DeviceManagement.GetDeviceNamesList(PArr_Devices, PErrObj)
         If PErrObj.Message <> "" Then
         Else
-            If PArr_OriginBeneficiary.Count > 0 Then
-                drp_Device.DataSource = PArr_OriginBeneficiary
+            If PArr_Devices.Count > 0 Then
+                drp_Device.DataSource = PArr_Devices
                 drp_Device.DataValueField = "Id"
                 drp_Device.DataTextField = "Name"
                 drp_Device.DataBind()

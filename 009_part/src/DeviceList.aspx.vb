@@ -550,7 +550,7 @@ Partial Class Manage_DeviceList
     End Sub
     Sub ChangeWebServerPort(ByRef objErrorObj As eBioServerLibrary.Data.Common.ErrorObj)
 
-        Dim strIpAddress As String
+        Dim strWebServerPort As String
         Dim intDeviceId As Integer
         Dim strCurrentDate As String
         Dim strLastUpdateDate As String
@@ -565,7 +565,7 @@ Partial Class Manage_DeviceList
                 objErrorObj.Message = "Please Enter New WebServerPort On A Single Line. "
                 Exit Sub
             Else
-                strIpAddress = txt_ChangeIpAddress.Text
+                strWebServerPort = txt_ChangeIpAddress.Text
             End If
             objDeviceCommand = New eBioServerLibrary.Data.Master.DeviceCommand
             strCurrentDate = Now.ToString(format:="yyyy-MM-dd HH:mm")
@@ -573,14 +573,14 @@ Partial Class Manage_DeviceList
             strSerialNumber = htRecord("SerialNumber")
             intDeviceId = htRecord("DeviceId")
             objDeviceCommand.Title = "Change WebServerPort"
-            objDeviceCommand.DeviceCommand = "C:UniqueId:SET OPTION WebServerPort=" & strIpAddress & vbLf
+            objDeviceCommand.DeviceCommand = "C:UniqueId:SET OPTION WebServerPort=" & strWebServerPort & vbLf
             objDeviceCommand.Type = "Change WebServerPort"
             eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(strSerialNumber, objDeviceCommand, strCurrentDate, strLastUpdateDate, objErrorObj)
         Next
     End Sub
 
     Sub ChangeGateWay(ByRef objErrorObj As eBioServerLibrary.Data.Common.ErrorObj)
-        Dim strCardKey As String
+        Dim strGateWay As String
         Dim strCurrentDate As String
         Dim strLastUpdateDate As String
         Dim objDeviceCommand As eBioServerLibrary.Data.Master.DeviceCommand
@@ -594,21 +594,21 @@ Partial Class Manage_DeviceList
                 objErrorObj.Message = "Please Enter GateWay On A Single Line. "
                 Exit Sub
             Else
-                strCardKey = txt_ChangeIpAddress.Text
+                strGateWay = txt_ChangeIpAddress.Text
             End If
             objDeviceCommand = New eBioServerLibrary.Data.Master.DeviceCommand
             strCurrentDate = Now.ToString(format:="yyyy-MM-dd HH:mm")
             strLastUpdateDate = "1900-01-01"
             strSerialNumber = htRecord("SerialNumber")
             objDeviceCommand.Title = "Change GateWay"
-            objDeviceCommand.DeviceCommand = "C:UniqueId:SET OPTION GATEIPAddress=" & strCardKey & vbLf
+            objDeviceCommand.DeviceCommand = "C:UniqueId:SET OPTION GATEIPAddress=" & strGateWay & vbLf
             objDeviceCommand.Type = "Change GateWay"
             eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(strSerialNumber, objDeviceCommand, strCurrentDate, strLastUpdateDate, objErrorObj)
         Next
     End Sub
 
     Sub ChangeSubNetMask(ByRef objErrorObj As eBioServerLibrary.Data.Common.ErrorObj)
-        Dim strCardKey As String
+        Dim strSubNetMask As String
         Dim strCurrentDate As String
         Dim strLastUpdateDate As String
         Dim objDeviceCommand As eBioServerLibrary.Data.Master.DeviceCommand
@@ -622,14 +622,14 @@ Partial Class Manage_DeviceList
                 objErrorObj.Message = "Please Enter SubNetMask On A Single Line. "
                 Exit Sub
             Else
-                strCardKey = txt_ChangeIpAddress.Text
+                strSubNetMask = txt_ChangeIpAddress.Text
             End If
             objDeviceCommand = New eBioServerLibrary.Data.Master.DeviceCommand
             strCurrentDate = Now.ToString(format:="yyyy-MM-dd HH:mm")
             strLastUpdateDate = "1900-01-01"
             strSerialNumber = htRecord("SerialNumber")
             objDeviceCommand.Title = "Change SubNetMask"
-            objDeviceCommand.DeviceCommand = "C:UniqueId:SET OPTION NetMask=" & strCardKey & vbLf
+            objDeviceCommand.DeviceCommand = "C:UniqueId:SET OPTION NetMask=" & strSubNetMask & vbLf
             objDeviceCommand.Type = "Change SubNetMask"
             eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(strSerialNumber, objDeviceCommand, strCurrentDate, strLastUpdateDate, objErrorObj)
         Next

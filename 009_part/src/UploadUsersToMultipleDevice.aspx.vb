@@ -191,12 +191,12 @@ Partial Class Manage_UploadUsersToMultipleDevice
          vbTab + "Pri=" + Privilege + vbTab + "Passwd=" + Password + vbTab + "Card=" + dCmd + vbTab + "Grp=" + UserGroup + vbLf
         'start the command now
         objDeviceCommand.Type = "Add User"
-        Dim ExecTImeFrom As String = "1900-01-01"
-        Dim ExecTimeTo As String = Now.ToString("yyyy-MM-dd HH:mm")
+        Dim ExecutionDate As String = "1900-01-01"
+        Dim CreationDate As String = Now.ToString("yyyy-MM-dd HH:mm")
         'execute the command
         If SerialNumber <> "" Then
             objDeviceCommand.Title = objDeviceCommand.Type + " " + UserPin
-            eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(SerialNumber, objDeviceCommand, ExecTimeTo, ExecTImeFrom, ObjErr)
+            eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(SerialNumber, objDeviceCommand, CreationDate, ExecutionDate, ObjErr)
             If ObjErr.Message <> "" Then
                 ShowMessage(ObjErr.Message)
             End If
@@ -209,14 +209,14 @@ Partial Class Manage_UploadUsersToMultipleDevice
         objDeviceCommand.DeviceCommand = "C:UniqueId:DATA FP PIN=" + UserPin + vbTab + "FID=" + FID + vbTab + "TMP=" + FingerPrint + vbLf
         'start the command now
         objDeviceCommand.Type = "Add User Fingerprint"
-        Dim ExecTImeFrom As String = "1900-01-01"
-        Dim ExecTimeTo As String = Now.ToString("yyyy-MM-dd HH:mm")
+        Dim ExecutionDate As String = "1900-01-01"
+        Dim CreationDate As String = Now.ToString("yyyy-MM-dd HH:mm")
 
 
         'execute the command
         If SerialNumber <> "" Then
             objDeviceCommand.Title = "Add User " + UserPin + " Fingerprint " + FID
-            eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(SerialNumber, objDeviceCommand, ExecTimeTo, ExecTImeFrom, ObjErr)
+            eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(SerialNumber, objDeviceCommand, CreationDate, ExecutionDate, ObjErr)
             If ObjErr.Message <> "" Then
                 ShowMessage(ObjErr.Message)
             End If

@@ -108,11 +108,9 @@ Partial Class Manage_WorkCode
 
         Dim Err As New Common.ErrorObj
         Dim WorkCodeId As Integer = Hdn_WorkCodeId.Value
-        Dim rmClientID As String = WorkCodeId
+        Dim strWorkCode As String = WorkCodeId
 
-        Manage.WorkCodeManagement.DeleteWorkCode(rmClientID, Err)
-
-        WorkCodeId = rmClientID
+        Manage.WorkCodeManagement.DeleteWorkCode(strWorkCode, Err)
 
         If Err.Message <> "" Then
             e.Record("Error") = Err.Message
