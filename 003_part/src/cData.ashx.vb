@@ -905,13 +905,13 @@ Public Class cdata
         Dim Privilege As String = ""
         Dim Cardnumber As String = ""
         Dim GroupId As String = ""
-        Dim WCode As String = ""
-        Dim ExtCode As String
-        Dim FingerId As ArrayList
+        Dim Face As String = ""
+        Dim BioVer As String
+        Dim arrFP As ArrayList
         Dim i As Integer
 
-        ExtCode = "9"
-        FingerId = New ArrayList
+        BioVer = "9"
+        arrFP = New ArrayList
 
 
         strData = strData.Replace(vbLf, vbCrLf)
@@ -964,7 +964,7 @@ Public Class cdata
                     objerr = New eBioServerLibrary.Data.Common.ErrorObj
 
                     '' If Employee exists OR New employee is saved THEN try add Userfp
-                    eBioServerLibrary.Manage.DeviceManagement.SaveEmployeeBioForWeb(Employee, objEmp.EmployeeName, Password, Cardnumber, GroupId, FingerId, WCode, ExtCode, objerr, -1)
+                    eBioServerLibrary.Manage.DeviceManagement.SaveEmployeeBioForWeb(Employee, objEmp.EmployeeName, Password, Cardnumber, GroupId, arrFP, Face, BioVer, objerr, -1)
 
                     If ErrorOccured(objerr, strUserData(i) & "/" & strData) Then
                         Return False
@@ -999,9 +999,9 @@ Public Class cdata
         Dim FidType As String = ""
         Dim Cardnumber As String = ""
         Dim GroupId As Integer = 0
-        Dim WCode As String = ""
-        Dim Privilege As String = "9"
-        Dim FingerId As ArrayList
+        Dim Face As String = ""
+        Dim BioVer As String = "9"
+        Dim arrFP As ArrayList
         Dim Size As Integer
         Dim TEMPLATE As String = ""
         Size = 0
@@ -1022,7 +1022,7 @@ Public Class cdata
                 strEmployeeData = strUserData(i).Split("=")
                 If strEmployeeData(0).Contains("FP PIN") Then
 
-                    FingerId = New ArrayList
+                    arrFP = New ArrayList
                     objEmp = New eBioServerLibrary.Data.Master.Employee
 
                     objerr = New eBioServerLibrary.Data.Common.ErrorObj
@@ -1041,14 +1041,14 @@ Public Class cdata
                     Size = strEmployeeData(2).Replace("Size=", "")
 
                     If Size < 700 Then
-                        Privilege = "9"
+                        BioVer = "9"
                     Else
-                        Privilege = "10"
+                        BioVer = "10"
                     End If
 
                     TEMPLATE = strEmployeeData(4).Replace("TMP=", "")
 
-                    FingerId.Add(TEMPLATE)
+                    arrFP.Add(TEMPLATE)
 
                     Dim Employee As Integer = 0
 
@@ -1059,7 +1059,7 @@ Public Class cdata
                     Dim EmployeeName As String = ""
 
                     ''If Employee exists OR New employee is saved THEN try add Userfp
-                    eBioServerLibrary.Manage.DeviceManagement.SaveEmployeeBioForWeb(Employee, EmployeeName, Password, Cardnumber, GroupId, FingerId, WCode, Privilege, objerr, fid)
+                    eBioServerLibrary.Manage.DeviceManagement.SaveEmployeeBioForWeb(Employee, EmployeeName, Password, Cardnumber, GroupId, arrFP, Face, BioVer, objerr, fid)
 
 
                     If ErrorOccured(objerr, strUserData(i) & "/" & strData) Then

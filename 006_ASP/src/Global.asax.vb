@@ -120,7 +120,7 @@ Public Class global_asax
             Try
                 If (deviceFile.Name.Contains("opstamp")) Then
 
-                    Dim strFilePath1 As String = DevicePath & Convert.ToString("\") & deviceFile.Name
+                    Dim strFilePath1 As String = DevicePath & "\" & deviceFile.Name
                     strdata = File.ReadAllText(strFilePath1)
                     ' Index 1 of the underscore-separated file name is the stamp and index 2 is
                     ' used as the serial number as it stands. A name with fewer than three parts
@@ -150,7 +150,7 @@ Public Class global_asax
 
                     End If
                 Else
-                    Dim strFilePath1 As String = DevicePath & Convert.ToString("\") & deviceFile.Name
+                    Dim strFilePath1 As String = DevicePath & "\" & deviceFile.Name
                     strdata = File.ReadAllText(strFilePath1)
                     Dim sname As String() = deviceFile.Name.Split(New Char() {"_"c})
 
@@ -330,9 +330,9 @@ Public Class global_asax
         Dim Privilege As String = ""
         Dim Fngr As String = ""
 
-        Dim TemplateData As String = ""
-        Dim Size As String = "9"
-        Dim Vo As New ArrayList
+        Dim Face As String = ""
+        Dim BioVer As String = "9"
+        Dim arrFP As New ArrayList
         strData = strData.Replace(Constants.vbLf, Constants.vbCrLf)
         Dim strArrRows() As String = strData.Split(Constants.vbCr)
         Dim i As Integer
@@ -388,7 +388,7 @@ Public Class global_asax
 
                     objErrorObj = New ErrorObj
 
-                    Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, objEmployee.EmployeeName, Password, CardNumber, grp, Vo, TemplateData, Size, objErrorObj)
+                    Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, objEmployee.EmployeeName, Password, CardNumber, grp, arrFP, Face, BioVer, objErrorObj)
                     ' A save error other than a duplicate key stops the run, which keeps the file
                     ' for retry.
                     If ErrorOccured(objErrorObj, strArrRows(i) & "/" & strData, SerialNo, sSource, "AddUsers", DirPath) = True Then
@@ -418,10 +418,10 @@ Public Class global_asax
         Dim fingerID As String = ""
         Dim tmpSize As Integer = 0
         Dim FPData As String
-        Dim Vo As ArrayList
-        Dim Size As String = "9"
+        Dim arrFP As ArrayList
+        Dim BioVer As String = "9"
         Dim grp As Integer = 0
-        Dim TemplateData As String = ""
+        Dim Face As String = ""
 
         strData = strData.Replace(Constants.vbLf, Constants.vbCrLf)
         Dim strArrRows() As String = strData.Split(Constants.vbCr)
@@ -434,7 +434,7 @@ Public Class global_asax
 
                 If RowFields(0).Contains("FP PIN") Then
                     ' A new list is made for each row, so every save carries exactly one template.
-                    Vo = New ArrayList
+                    arrFP = New ArrayList
                     Dim objEmployee As New Data.Master.Employee
                     objErrorObj = New ErrorObj
                     strArrRows(i) = strArrRows(i).Replace(Constants.vbTab, Constants.vbTab)
@@ -450,21 +450,21 @@ Public Class global_asax
 
                     ' For example, Size=512 gives "9" and Size=1024 gives "10".
                     If (tmpSize < 700) Then
-                        Size = "9"
+                        BioVer = "9"
                     Else
 
-                        Size = "10"
+                        BioVer = "10"
                     End If
 
                     FPData = Fields(4).Replace("TMP=", "")
-                    Vo.Add(FPData)
+                    arrFP.Add(FPData)
                     Dim EmployeeId As Integer = 0
                     Dim EmployeeSourceType As Integer = 1 ''integer as data type, hence 1
                     Manage.ServiceManagement.getEmployeeIdbyDeviceCodeForWeb(sSource, objEmployee.DeviceCode, EmployeeSourceType, EmployeeId, objErrorObj)
 
                     objErrorObj = New ErrorObj
                     Dim UserName As String = ""
-                    Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, UserName, Password, CardNumber, grp, Vo, TemplateData, Size, objErrorObj, fingerID)
+                    Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, UserName, Password, CardNumber, grp, arrFP, Face, BioVer, objErrorObj, fingerID)
 
                     ' A save error other than a duplicate key stops the run, which keeps the file
                     ' for retry.
@@ -514,14 +514,14 @@ Public Class global_asax
     End Function
 
     Public Sub GetParallelDatabaseExportDetails(ByVal sSource As String)
-        Dim strParallelDatabaseDetails As New Data.Master.ParallelDatabaseDetails
+        Dim objParallelDatabaseDetails As New Data.Master.ParallelDatabaseDetails
         Dim objError As New ErrorObj
         Try
-            Manage.ServiceManagement.GetParallelDatabaseDetailsForWeb(strParallelDatabaseDetails, objError, sSource)
+            Manage.ServiceManagement.GetParallelDatabaseDetailsForWeb(objParallelDatabaseDetails, objError, sSource)
 
             ' If the call throws, this assignment is skipped and the details from the previous
             ' pass stay in use.
-            oParallelDatabaseDetails = strParallelDatabaseDetails
+            oParallelDatabaseDetails = objParallelDatabaseDetails
             ErrorMessage = objError.Message
 
         Catch ex As Exception
