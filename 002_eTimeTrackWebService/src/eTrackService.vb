@@ -181,7 +181,7 @@ Public Class eTrackService
                 ' and deletion rows are applied. The file is deleted only if every operation
                 ' succeeds, but the op stamp is updated whenever the device exists.
                 If file.Name.Contains("opstamp") Then
-                    Dim filepath1 = sPath & Convert.ToString("\") & file.Name
+                    Dim filepath1 = sPath & "\" & file.Name
                     StrLogData = System.IO.File.ReadAllText(filepath1)
                     ' Element 1 is the stamp and element 2 is the device serial number. A name
                     ' with fewer than three parts throws here, the catch below skips the file, and
@@ -206,7 +206,7 @@ Public Class eTrackService
                 Else
 
 
-                    Dim filepath1 = sPath & Convert.ToString("\") & file.Name
+                    Dim filepath1 = sPath & "\" & file.Name
                     StrLogData = System.IO.File.ReadAllText(filepath1)
                     Dim array() As String = file.Name.Split("_")
                     Dim TransactionStamp = array(1).ToString

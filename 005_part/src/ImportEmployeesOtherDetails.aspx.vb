@@ -158,7 +158,7 @@ Partial Class Utilities_ImportEmployeesOtherDetails
                         If ObjError.Message <> "" Then
                             ' The header counts as row 1. For example, the third line of the file
                             ' (Rownumber 2) is reported as row 3.
-                            strFailedRecord = strFailedRecord + "Error occured at Rownumber " + CStr(CDbl(Rownumber.ToString()) + 1) + "  " + ObjError.Message.ToString() + vbCrLf
+                            strFailedRecord = strFailedRecord + "Error occured at Rownumber " + CStr(Rownumber + 1) + "  " + ObjError.Message.ToString() + vbCrLf
                         Else
                             TotalRecord = TotalRecord + 1
                         End If

@@ -104,7 +104,7 @@ Partial Class Utilities_ImportLogs
                         ''First Add Punch logs in Device Log table
                         Manage.DeviceManagement.AddDeviceLogsForWeb(objdevicelogs, objErr)
                         If objErr.Message <> "" Then
-                            str_Error += "Error occured at Rownumber " & (CDbl(row.ToString) + 1) & "  " & objErr.Message.ToString & vbCrLf
+                            str_Error += "Error occured at Rownumber " & (row + 1) & "  " & objErr.Message.ToString & vbCrLf
                         End If
 
                         ''Next Create Logs in Tran.Punch Log after Getting Employee Id
@@ -113,7 +113,7 @@ Partial Class Utilities_ImportLogs
                         objErr = New ErrorObj
                         Manage.DeviceManagement.getEmployeeIdbyDeviceCodeForWeb(objdevicelogs.DeviceEmpCode, DirectCast(Session("LoginUser"), User).UserId, lngEmployeeId, objErr, "", int_LogAdded)
                         If objErr.Message <> "" Then
-                            str_Error += "Error occured at Rownumber " & (CDbl(row.ToString) + 1) & "  " & objErr.Message.ToString & vbCrLf
+                            str_Error += "Error occured at Rownumber " & (row + 1) & "  " & objErr.Message.ToString & vbCrLf
                         Else
                             int_Imported = int_Imported + 1
                         End If

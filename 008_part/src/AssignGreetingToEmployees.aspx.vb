@@ -59,7 +59,7 @@ Partial Class Manage_AssignGreetingToEmployees
             End If
         Next
 
-        DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA SMS MSG=" & Request.QueryString("Content") & Chr(9) & "TAG=254" & Chr(9) & "UID=" & GreetingId & Chr(9) & "MIN=" & Request.QueryString("ValidMinutes") & Chr(9) & "StartTime=" & StartTime.ToString("yyyy-MM-dd HH:mm:ss") & vbLf
+        DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA SMS MSG=" & Request.QueryString("Content") & vbTab & "TAG=254" & vbTab & "UID=" & GreetingId & vbTab & "MIN=" & Request.QueryString("ValidMinutes") & vbTab & "StartTime=" & StartTime.ToString("yyyy-MM-dd HH:mm:ss") & vbLf
         DeviceCommand.Type = "Add Greeting"
         DeviceCommand.Title = DeviceCommand.Type & " " & GreetingId
         eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(SerialNumber, DeviceCommand, CommandAddedDateTime, "1900-01-01", Err)
@@ -67,7 +67,7 @@ Partial Class Manage_AssignGreetingToEmployees
         DeviceCommand.Type = "Assign Greeting"
         For Each SelectedRecord As Hashtable In Dg_Employees.SelectedRecords
             Dim EmployeeCodeInDevice As String = Trim(SelectedRecord.Item("EmployeeCodeInDevice"))
-            DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA USER_SMS PIN=" & EmployeeCodeInDevice & Chr(9) & "UID=" & GreetingId & vbLf
+            DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA USER_SMS PIN=" & EmployeeCodeInDevice & vbTab & "UID=" & GreetingId & vbLf
             DeviceCommand.Title = DeviceCommand.Type & " " & GreetingId & " " & EmployeeCodeInDevice
             eBioServerLibrary.Manage.DeviceManagement.AddDeviceCommand(SerialNumber, DeviceCommand, CommandAddedDateTime, "1900-01-01", Err)
         Next

@@ -63,7 +63,7 @@ Partial Class Manage_UploadUsersToDevice
             End If
         End If
 
-        DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA USER PIN=" & UserPin & Chr(9) & "Name=" & UserName & Chr(9) & "Pri=" & Privilege & Chr(9) & "Passwd=" & Password & Chr(9) & "Card=" & CardDecimal & Chr(9) & "Grp=" & UserGroup & vbLf
+        DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA USER PIN=" & UserPin & vbTab & "Name=" & UserName & vbTab & "Pri=" & Privilege & vbTab & "Passwd=" & Password & vbTab & "Card=" & CardDecimal & vbTab & "Grp=" & UserGroup & vbLf
         DeviceCommand.Type = "Add User"
         Dim ComamndValidDate As String = "1900-01-01"
         Dim CommandAddedDateTime As String = Now.ToString("yyyy-MM-dd HH:mm")
@@ -83,7 +83,7 @@ Partial Class Manage_UploadUsersToDevice
         Dim Err As New Common.ErrorObj
         Dim DeviceCommand As New Master.DeviceCommand
 
-        DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA FP PIN=" & UserPin & Chr(9) & "FID=" & FID & Chr(9) & "TMP=" & FingerPrint & vbLf
+        DeviceCommand.DeviceCommand = "C:UniqueId:" & "DATA FP PIN=" & UserPin & vbTab & "FID=" & FID & vbTab & "TMP=" & FingerPrint & vbLf
         DeviceCommand.Type = "Add User Fingerprint"
         Dim ComamndValidDate As String = "1900-01-01"
         Dim CommandAddedDateTime As String = Now.ToString("yyyy-MM-dd HH:mm")
