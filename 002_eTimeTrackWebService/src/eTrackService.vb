@@ -253,12 +253,10 @@ Public Class eTrackService
     End Function
 
     Function GB2312ToUTF8(toConv As Byte()) As String
-        Dim gb2312 As Encoding = Encoding.UTF8
-        ' Despite the variable names, bytes are converted from code page 936 to UTF-8 and then
-        ' decoded as UTF-8.
-        Dim utf8 As Encoding = Encoding.GetEncoding(936)
+        Dim utf8 As Encoding = Encoding.UTF8
+        Dim gb2312 As Encoding = Encoding.GetEncoding(936)
 
-        Dim tobin As Byte() = System.Text.Encoding.Convert(utf8, gb2312, toConv)
+        Dim tobin As Byte() = System.Text.Encoding.Convert(gb2312, utf8, toConv)
 
         Return Encoding.UTF8.GetString(tobin)
 
@@ -278,14 +276,14 @@ Public Class eTrackService
         ' with no trailing line break is never processed.
         For i As Integer = 0 To PunchRecords.Length - 2
             Dim PunchRecord As String = PunchRecords(i)
-            Dim DataRowCount As String() = PunchRecord.Split(vbTab)
-            If DataRowCount(0).Contains("OPLOG") Then
+            Dim Fields As String() = PunchRecord.Split(vbTab)
+            If Fields(0).Contains("OPLOG") Then
                 ' A non-numeric key throws and the exception reaches the per-file catch. The file
                 ' is left in place, and neither the operations nor the stamp are applied.
-                OpLogsKey = DataRowCount(0).Replace("OPLOG ", "")
+                OpLogsKey = Fields(0).Replace("OPLOG ", "")
                 ' CDate parses the third tab field with the current culture before reformatting
                 ' it.
-                DateTimeRecord = CDate(DataRowCount(2)).ToString("yyyy-MM-dd HH:mm:ss")
+                DateTimeRecord = CDate(Fields(2)).ToString("yyyy-MM-dd HH:mm:ss")
 
                 ServiceManagement.AddDeviceOperationLogs(OpLogsKey, DateTimeRecord, SerialNo, objErrorObj, sSource)
                 ' Primary key errors are ignored; any other error stops the remaining rows of this
@@ -422,23 +420,23 @@ Public Class eTrackService
         Dim PunchRecords As String() = strData.Split(vbCrLf)
         For i As Integer = 0 To PunchRecords.Length - 2
             Dim PunchRecord As String = PunchRecords(i)
-            Dim DataRowCount As String() = PunchRecord.Split(vbTab)
+            Dim Fields As String() = PunchRecord.Split(vbTab)
             ' Only the first matching branch runs for each row. Returning False on the first
             ' failure leaves later rows unapplied; the file is kept, and all its rows, including
             ' those already applied, run again next pass.
-            If DataRowCount(0).Contains("USER PIN") Then
+            If Fields(0).Contains("USER PIN") Then
                 If Not AddUsers(SerialNumber, PunchRecord, sSource, DirPath) Then
                     Return False
                 End If
-            ElseIf DataRowCount(0).Contains("FP PIN") Then
+            ElseIf Fields(0).Contains("FP PIN") Then
                 If Not AddUserFPs(SerialNumber, PunchRecord, sSource, DirPath) Then
                     Return False
                 End If
-            ElseIf DataRowCount(0).Contains("OPLOG 9") Then
+            ElseIf Fields(0).Contains("OPLOG 9") Then
                 If Not DeleteUsersByUserpin(SerialNumber, PunchRecord, sSource, DirPath) Then
                     Return False
                 End If
-            ElseIf DataRowCount(0).Contains("OPLOG 13") Then
+            ElseIf Fields(0).Contains("OPLOG 13") Then
                 If Not DeleteAllUsers() Then
                     Return False
                 End If
@@ -455,14 +453,13 @@ Public Class eTrackService
     ''' example a row without a second tab field), makes this return False.
     ''' </summary>
     Public Function AddUsers(SerialNo As String, strData As String, sSource As String, DirPath As String) As Boolean
-        Dim retVal As Boolean
         Dim Passwd As String = ""
         Dim Card As String = ""
         Dim Grp As String = ""
         Dim Pri As String = ""
-        Dim TimeZone As String = "9"
-        Dim validPIN As String = ""
-        Dim userList As New ArrayList()
+        Dim BioVer As String = "9"
+        Dim Face As String = ""
+        Dim arrFP As New ArrayList()
         strData = strData.Replace(vbLf, vbCrLf)
         Dim UserRow As String() = strData.Split(vbCrLf)
         Dim i As Integer = 0
@@ -503,7 +500,7 @@ Public Class eTrackService
                     eBioServerLibrary.Manage.ServiceManagement.getEmployeeIdbyDeviceCodeForWeb(sSource, Employee.DeviceCode, 1, EmployeeId, objErrorObj)
                     ' Replacing the error object means only errors from the save are reported.
                     objErrorObj = New ErrorObj()
-                    eBioServerLibrary.Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, Employee.EmployeeName, Passwd, Card, Grp, userList, validPIN, TimeZone, objErrorObj)
+                    eBioServerLibrary.Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, Employee.EmployeeName, Passwd, Card, Grp, arrFP, Face, BioVer, objErrorObj)
                     If ErrorOccured(objErrorObj, UserRow(i) & "/" & strData, SerialNo, sSource, "AddUsers", DirPath) Then
                         Return False
                     End If
@@ -515,8 +512,7 @@ Public Class eTrackService
             Dim objErrorObj = New ErrorObj()
             objErrorObj.Message = "AddUser: " & ex.Message
             ErrorOccured(objErrorObj, UserRow(i) & "/" & strData, SerialNo, sSource, "AddUsers", DirPath)
-            retVal = False
-            Return retVal
+            Return False
         End Try
         Return True
     End Function
@@ -526,8 +522,8 @@ Public Class eTrackService
         Dim Card As String = ""
         Dim Grp As Integer = 0
         Dim Pri As String = ""
-        Dim TimeZone As String = "9"
-        Dim validPIN As String = ""
+        Dim BioVer As String = "9"
+        Dim Face As String = ""
 
 
         Dim FID As String = ""
@@ -541,7 +537,7 @@ Public Class eTrackService
             For i = 0 To UserRow.Length - 1
                 Dim UserRowCount As String() = UserRow(i).Split("=")
                 If UserRowCount(0).Contains("FP PIN") Then
-                    Dim userList As New ArrayList()
+                    Dim arrFP As New ArrayList()
                     Dim Employee As New Employee()
                     objErrorObj = New ErrorObj()
                     UserRow(i) = UserRow(i).Replace("	", vbTab)
@@ -550,24 +546,24 @@ Public Class eTrackService
                     Employee.DeviceCode = Trim(Employee.DeviceCode.Replace(vbLf, ""))
                     FID = UserField(1).Replace("FID=", "")
                     Size_1 = UserField(2).Replace("Size=", "")
-                    ' A Size below 700 sends TimeZone "9", otherwise "10"; for example, Size=512
+                    ' A Size below 700 sends BioVer "9", otherwise "10"; for example, Size=512
                     ' gives "9". A non-numeric Size throws and the catch returns False.
                     If (Size_1 < 700) Then
-                        TimeZone = "9"
+                        BioVer = "9"
                     Else
-                        TimeZone = "10"
+                        BioVer = "10"
 
                     End If
                     ' Field 4 is taken as the template; field 3 is not read.
                     TMP_1 = UserField(4).Replace("TMP=", "")
-                    userList.Add(TMP_1)
+                    arrFP.Add(TMP_1)
                     Dim EmployeeId As Integer = 0
                     eBioServerLibrary.Manage.ServiceManagement.getEmployeeIdbyDeviceCodeForWeb(sSource, Employee.DeviceCode, 1, EmployeeId, objErrorObj)
                     objErrorObj = New ErrorObj()
 
 
                     Dim EmployeeName As String = ""
-                    eBioServerLibrary.Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, EmployeeName, Passwd, Card, Grp, userList, validPIN, TimeZone, objErrorObj, FID)
+                    eBioServerLibrary.Manage.ServiceManagement.SaveEmployeeBioForWeb(sSource, EmployeeId, EmployeeName, Passwd, Card, Grp, arrFP, Face, BioVer, objErrorObj, FID)
                     If (ErrorOccured(objErrorObj, UserRow(i) & "/" & strData, SerialNo, sSource, "AddUserFPs", DirPath)) Then
                         Return False
                     End If
