@@ -52,22 +52,22 @@ Public Class DatabaseConnection
     Public Shared lock As New Object
 
 
-#Region "New Code"
+#Region "Connection setup and view texts"
     Public Shared Sub setupDB()
-        Dim object_unset As Boolean
+        Dim isAlreadyOpen As Boolean
         Try
 
             If objOLEConnection.State = ConnectionState.Open Then
-                object_unset = True
+                isAlreadyOpen = True
             End If
 
         Catch ex As Exception
 
         End Try
 
-        ' object_unset stays False if reading State throws, so a failed check leads to building
+        ' isAlreadyOpen stays False if reading State throws, so a failed check leads to building
         ' and opening a new connection.
-        If Not object_unset Then
+        If Not isAlreadyOpen Then
             Dim Provider, DataSource As String
             Dim Server, Database, Authentication, User, password As String
             Dim IsPasswordProtected As Boolean
@@ -259,7 +259,7 @@ Public Class DatabaseConnection
     End Sub
 #End Region
 
-#Region "Orig Code"
+#Region "Settings files, connection tests and command helpers"
     ''' <summary>
     ''' This does nothing unless ForceClose is True. It then disposes the shared command and
     ''' connection, which setupDB or the Test* methods must replace before reuse.

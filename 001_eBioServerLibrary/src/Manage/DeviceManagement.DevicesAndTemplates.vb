@@ -267,7 +267,7 @@ Namespace Manage
 
         Public Shared Sub UpdateDeviceById(ByVal objDevice As Data.Master.Device, ByRef objErrorObj As Data.Common.ErrorObj)
 
-            Dim cmdRename As String
+            Dim strLogDirection As String
 
             Try
 
@@ -282,22 +282,22 @@ Namespace Manage
 
                 ' Mapping: "in" and "out" are written to logs as they are, "altinout" clears the
                 ' direction to an empty string, and "inout" becomes the "-" marker. Any other
-                ' value leaves cmdRename Nothing, which VB concatenates as an empty string, so it
+                ' value leaves strLogDirection Nothing, which VB concatenates as an empty string, so it
                 ' behaves like "altinout".
                 Select Case objDevice.DeviceDirection
                     Case "in"
-                        cmdRename = "in"
+                        strLogDirection = "in"
                     Case "out"
-                        cmdRename = "out"
+                        strLogDirection = "out"
                     Case "altinout"
-                        cmdRename = ""
+                        strLogDirection = ""
                     Case "inout"
-                        cmdRename = "-"
+                        strLogDirection = "-"
                 End Select
 
                 ' "-" marks the mixed in/out mode: each log's direction is copied from its own C1
                 ' column instead of being set to one fixed value.
-                If cmdRename = "-" Then
+                If strLogDirection = "-" Then
 
                     ' Log directions are rewritten before the Devices row is updated. If any log
                     ' update throws, the device row keeps its old settings and only
@@ -325,7 +325,7 @@ Namespace Manage
                 Else
 
 
-                    objCmdDeviceUp = New OleDbCommand("Update DeviceLogs set Direction = '" & cmdRename & "' where DeviceId=" & objDevice.DeviceId)
+                    objCmdDeviceUp = New OleDbCommand("Update DeviceLogs set Direction = '" & strLogDirection & "' where DeviceId=" & objDevice.DeviceId)
                     MyExecuteNonQuery(objCmdDeviceUp)
                     Dim restrt() As String = New String(3) {Nothing, Nothing, Nothing, "TABLE"}
                     Dim dtt1 As DataTable = objOLEConnection.GetSchema("tables", restrt)
@@ -334,7 +334,7 @@ Namespace Manage
 
                     Dim j4 As Integer = 0
                     While (j4 <= dvd1.ToTable().Rows.Count - 1)
-                        objCmdDeviceUp = New OleDbCommand("Update " & dvd1.ToTable().Rows(j4)("TABLE_NAME") & "  set Direction = '" & cmdRename & "' where DeviceId=" & objDevice.DeviceId)
+                        objCmdDeviceUp = New OleDbCommand("Update " & dvd1.ToTable().Rows(j4)("TABLE_NAME") & "  set Direction = '" & strLogDirection & "' where DeviceId=" & objDevice.DeviceId)
                         MyExecuteNonQuery(objCmdDeviceUp)
                         j4 = j4 + 1
                     End While
@@ -469,7 +469,7 @@ Namespace Manage
 
             Try
 
-                Dim cmdUpdateRFIDCardNumber As OleDbCommand
+                Dim cmdUpdateGroup As OleDbCommand
 
                 objErrorObj.Message = ValidateEmpRFID(Group)
                 If objErrorObj.Message <> "" Then
@@ -478,9 +478,9 @@ Namespace Manage
 
                 setupDB()
 
-                cmdUpdateRFIDCardNumber = New OleDbCommand("Update Employees set EmployeeDeviceGroup=? where EmployeeId=" & EmployeeId & "")
-                AddTextParameter(cmdUpdateRFIDCardNumber, "@Group", Group)
-                MyExecuteNonQuery(cmdUpdateRFIDCardNumber)
+                cmdUpdateGroup = New OleDbCommand("Update Employees set EmployeeDeviceGroup=? where EmployeeId=" & EmployeeId & "")
+                AddTextParameter(cmdUpdateGroup, "@Group", Group)
+                MyExecuteNonQuery(cmdUpdateGroup)
 
 
             Catch ex As Exception

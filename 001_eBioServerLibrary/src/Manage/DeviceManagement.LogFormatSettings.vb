@@ -121,7 +121,7 @@ Namespace Manage
                 ' runs. If the insert then fails, the table stays empty and
                 ' GetLogRecordsFormatSettings reports the settings as missing.
                 Dim Sql As String = " Delete from LogRecordFormat "
-                Dim UpdateLogRcrdFrmtStr As String
+                Dim InsertSql As String
                 Dim SqlCommand As New OleDbCommand
 
                 Try
@@ -163,17 +163,17 @@ Namespace Manage
                 IIf(objFormatSettings.Out_Dir_txtbox_Value = vbNullString, "", objFormatSettings.Out_Dir_txtbox_Value), _
                 IIf(objFormatSettings.BreakIn_txtbx_value = vbNullString, "", objFormatSettings.BreakIn_txtbx_value), _
                 IIf(objFormatSettings.BreakOut_txtbx_value = vbNullString, "", objFormatSettings.BreakOut_txtbx_value), _
-                IIf(objFormatSettings.SqlStatus = False, objFormatSettings.SqlStatus.ToString(), objFormatSettings.SqlStatus.ToString()), _
-                IIf(objFormatSettings.MSAccessStatus = False, objFormatSettings.MSAccessStatus.ToString(), objFormatSettings.MSAccessStatus.ToString()), _
-                IIf(objFormatSettings.OracleStatus = False, objFormatSettings.OracleStatus.ToString(), objFormatSettings.OracleStatus.ToString())}
+                objFormatSettings.SqlStatus.ToString(), _
+                objFormatSettings.MSAccessStatus.ToString(), _
+                objFormatSettings.OracleStatus.ToString()}
 
-                UpdateLogRcrdFrmtStr = "Insert into  LogRecordFormat(Status,FileName,PrefixFileName,FileFormat,Separator,DataField1,DataField2,DataField3,DataField4,DataField5,DataField6,DataField7,DataField8,DataField9,Format1,Format2,Format3,Format4,Format5,Format6,Format7,Format8,Format9,Lbl1,Lbl2,InDir,OutDir,BreakIn,BreakOut,SqlStatus,MSAccessStatus,OracleStatus)" & _
+                InsertSql = "Insert into  LogRecordFormat(Status,FileName,PrefixFileName,FileFormat,Separator,DataField1,DataField2,DataField3,DataField4,DataField5,DataField6,DataField7,DataField8,DataField9,Format1,Format2,Format3,Format4,Format5,Format6,Format7,Format8,Format9,Lbl1,Lbl2,InDir,OutDir,BreakIn,BreakOut,SqlStatus,MSAccessStatus,OracleStatus)" & _
                 "values(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
 
                 SqlCommand = New OleDbCommand
 
                 Try
-                    SqlCommand = New OleDbCommand(UpdateLogRcrdFrmtStr)
+                    SqlCommand = New OleDbCommand(InsertSql)
                     ' OLE DB parameters are positional and the "?" names are ignored. The order of
                     ' ParamValues must match the 32 columns listed in the insert, so adding or
                     ' moving a value means changing both.

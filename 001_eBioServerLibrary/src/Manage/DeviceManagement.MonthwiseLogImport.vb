@@ -48,7 +48,7 @@ Namespace Manage
                 SetupDB1(oDbConnection)
 
                 oDbConnection.Open()
-                Dim aa As String = ""
+                Dim strStatus As String = ""
                 Dim strUploadCode As String
                 ' The upper bound covers every piece; the piece after a final newline has no tab
                 ' and is skipped by the tab-count check.
@@ -72,14 +72,14 @@ Namespace Manage
                         ' A line with only two fields has no status: it gets an empty one and
                         ' keeps PunchDirectionId 0. A non-numeric third field throws here, outside
                         ' the per-record Try, so the outer handler stops the whole import.
-                        aa = ""
+                        strStatus = ""
                         If strArray.Length > 2 Then
-                            aa = strArray(2)
-                            oDeviceLogs.PunchDirectionId = CInt(aa)
+                            strStatus = strArray(2)
+                            oDeviceLogs.PunchDirectionId = CInt(strStatus)
                         End If
                         ' Only "0" counts as in; every other value, including negative numbers, is
                         ' out.
-                        If aa = "0" Then
+                        If strStatus = "0" Then
                             oDeviceLogs.DeviceDirection = "in"
 
                         Else
@@ -235,48 +235,48 @@ Namespace Manage
                             ' failures are swallowed and do not affect the saved punch.
                             If Not oDbDataReader1.Read Then
 
-                                Dim ens As New Employee
-                                ens.EmployeeCode = Trim(Trim(oDeviceLogs.DeviceEmpCode))
-                                ens.EmployeeName = Trim(Trim(oDeviceLogs.DeviceEmpCode))
-                                ens.DeviceCode = Trim(Trim(oDeviceLogs.DeviceEmpCode))
+                                Dim objNewEmployee As New Employee
+                                objNewEmployee.EmployeeCode = Trim(oDeviceLogs.DeviceEmpCode)
+                                objNewEmployee.EmployeeName = Trim(oDeviceLogs.DeviceEmpCode)
+                                objNewEmployee.DeviceCode = Trim(oDeviceLogs.DeviceEmpCode)
 
                                 'keyvalues
 
-                                CommonFunctions.BreakStringIntoStringandNumber(ens.EmployeeCode, ens.StringCode, ens.NumericCode)
+                                CommonFunctions.BreakStringIntoStringandNumber(objNewEmployee.EmployeeCode, objNewEmployee.StringCode, objNewEmployee.NumericCode)
 
                                 'common values
 
-                                ens.CompanySName = "Default"
-                                ens.CompanyId = 1
-                                ens.DepartmentSName = "Default"
-                                ens.DepartmentId = 1
-                                ens.CategorySName = "Default"
-                                ens.CategoryId = 1
-                                ens.EmployementType = "Permanent"
-                                ens.Gender = "Male"
-                                ens.Status = "Working"
+                                objNewEmployee.CompanySName = "Default"
+                                objNewEmployee.CompanyId = 1
+                                objNewEmployee.DepartmentSName = "Default"
+                                objNewEmployee.DepartmentId = 1
+                                objNewEmployee.CategorySName = "Default"
+                                objNewEmployee.CategoryId = 1
+                                objNewEmployee.EmployementType = "Permanent"
+                                objNewEmployee.Gender = "Male"
+                                objNewEmployee.Status = "Working"
 
                                 'master values
 
-                                ens.Designation = ""
-                                ens.HolidayGroup = -1
-                                ens.Grade = ""
-                                ens.ShiftGroupId = 0
-                                ens.Team = ""
+                                objNewEmployee.Designation = ""
+                                objNewEmployee.HolidayGroup = -1
+                                objNewEmployee.Grade = ""
+                                objNewEmployee.ShiftGroupId = 0
+                                objNewEmployee.Team = ""
 
                                 Try
 
 
-                                    Dim enrolQry As String = "Insert into Employees(EmployeeName,EmployeeCode,Gender,CompanyId,DepartmentId,Designation,CategoryId,EmployementType,Status,DOJ,DOR,DOC,EmployeeCodeInDevice,StringCode,NumericCode,Location,Grade,Team,HolidayGroup,ShiftGroupId,ShiftRosterId,RecordStatus) values(?,?,'" & Trim(ens.Gender) & "','" & ens.CompanyId & "','" & ens.DepartmentId & "','" & ens.Designation & "','" & ens.CategoryId & "','" & ens.EmployementType & "','" & ens.Status & "','" & ens.DOJ.ToString("yyyy-MM-dd") & "','" & ens.DOR.ToString("yyyy-MM-dd") & "','" & ens.DOC.ToString("yyyy-MM-dd") & "',?,?,?,'" & ens.Location & "','" & ens.Grade & "','" & ens.Team & "'," & ens.HolidayGroup & "," & ens.ShiftGroupId & "," & ens.ShiftRosterId & ",1)"
+                                    Dim enrolQry As String = "Insert into Employees(EmployeeName,EmployeeCode,Gender,CompanyId,DepartmentId,Designation,CategoryId,EmployementType,Status,DOJ,DOR,DOC,EmployeeCodeInDevice,StringCode,NumericCode,Location,Grade,Team,HolidayGroup,ShiftGroupId,ShiftRosterId,RecordStatus) values(?,?,'" & Trim(objNewEmployee.Gender) & "','" & objNewEmployee.CompanyId & "','" & objNewEmployee.DepartmentId & "','" & objNewEmployee.Designation & "','" & objNewEmployee.CategoryId & "','" & objNewEmployee.EmployementType & "','" & objNewEmployee.Status & "','" & objNewEmployee.DOJ.ToString("yyyy-MM-dd") & "','" & objNewEmployee.DOR.ToString("yyyy-MM-dd") & "','" & objNewEmployee.DOC.ToString("yyyy-MM-dd") & "',?,?,?,'" & objNewEmployee.Location & "','" & objNewEmployee.Grade & "','" & objNewEmployee.Team & "'," & objNewEmployee.HolidayGroup & "," & objNewEmployee.ShiftGroupId & "," & objNewEmployee.ShiftRosterId & ",1)"
 
                                     Dim oDbCommand3 As New OleDbCommand
                                     oDbCommand3.Connection = oDbConnection
                                     oDbCommand3.CommandText = RefineQueryForWeb(enrolQry, oDbConnection)
-                                    oDbCommand3.Parameters.AddWithValue("?", Trim(ens.EmployeeName))
-                                    oDbCommand3.Parameters.AddWithValue("?", Trim(ens.EmployeeCode))
-                                    oDbCommand3.Parameters.AddWithValue("?", Trim(ens.DeviceCode))
-                                    oDbCommand3.Parameters.AddWithValue("?", CStr(ens.StringCode) & "")
-                                    oDbCommand3.Parameters.AddWithValue("?", CStr(ens.NumericCode) & "")
+                                    oDbCommand3.Parameters.AddWithValue("?", Trim(objNewEmployee.EmployeeName))
+                                    oDbCommand3.Parameters.AddWithValue("?", Trim(objNewEmployee.EmployeeCode))
+                                    oDbCommand3.Parameters.AddWithValue("?", Trim(objNewEmployee.DeviceCode))
+                                    oDbCommand3.Parameters.AddWithValue("?", objNewEmployee.StringCode & "")
+                                    oDbCommand3.Parameters.AddWithValue("?", objNewEmployee.NumericCode & "")
                                     oDbCommand3.ExecuteNonQuery()
                                     oDbCommand3.Dispose()
 

@@ -51,29 +51,29 @@ Namespace Manage
                         objOleDbCommand = New OleDb.OleDbCommand
                         Select Case DBTypeCode
                             Case "123"
-                                Dim CreateTnqCmd As String
-                                CreateTnqCmd = "CREATE TABLE " & LogTable & " (DeviceLogId NUMBER(10,0) NOT NULL ENABLE, DownloadDate  DATE, DeviceId NUMBER(10,0), UserId VARCHAR2(50) NOT NULL ENABLE,LogDate DATE NOT NULL ENABLE,Direction   VARCHAR2(100),AttDirection   VARCHAR2(255),C1   VARCHAR2(255),C2   VARCHAR2(255),C3   VARCHAR2(255),C4   VARCHAR2(255),C5   VARCHAR2(255),C6   VARCHAR2(255),C7   VARCHAR2(255),WorkCode VARCHAR2(100),Constraint " & LogTable & "_PK Primary Key (UserId, LogDate))"
-                                objOleDbCommand.CommandText = CreateTnqCmd
+                                Dim CreateTableSql As String
+                                CreateTableSql = "CREATE TABLE " & LogTable & " (DeviceLogId NUMBER(10,0) NOT NULL ENABLE, DownloadDate  DATE, DeviceId NUMBER(10,0), UserId VARCHAR2(50) NOT NULL ENABLE,LogDate DATE NOT NULL ENABLE,Direction   VARCHAR2(100),AttDirection   VARCHAR2(255),C1   VARCHAR2(255),C2   VARCHAR2(255),C3   VARCHAR2(255),C4   VARCHAR2(255),C5   VARCHAR2(255),C6   VARCHAR2(255),C7   VARCHAR2(255),WorkCode VARCHAR2(100),Constraint " & LogTable & "_PK Primary Key (UserId, LogDate))"
+                                objOleDbCommand.CommandText = CreateTableSql
                                 MyExecuteNonQuery(objOleDbCommand)
 
-                                CreateTnqCmd = "CREATE OR REPLACE TRIGGER TGR_" & LogTable.ToUpper & " BEFORE insert on " & LogTable.ToUpper & _
+                                CreateTableSql = "CREATE OR REPLACE TRIGGER TGR_" & LogTable.ToUpper & " BEFORE insert on " & LogTable.ToUpper & _
                                                 " for each row  WHEN (new.DeviceLogId IS NULL) begin SELECT (SELECT NVL(MAX(DeviceLogId),0)+1  FROM " & _
                                                  LogTable.ToUpper & ") INTO   :new.DeviceLogId FROM   dual; end;"
-                                objOleDbCommand.CommandText = CreateTnqCmd
+                                objOleDbCommand.CommandText = CreateTableSql
                                 MyExecuteNonQuery(objOleDbCommand)
 
-                                CreateTnqCmd = "ALTER TRIGGER  TGR_" & LogTable.ToUpper & " ENABLE"
-                                objOleDbCommand.CommandText = CreateTnqCmd
+                                CreateTableSql = "ALTER TRIGGER  TGR_" & LogTable.ToUpper & " ENABLE"
+                                objOleDbCommand.CommandText = CreateTableSql
                                 MyExecuteNonQuery(objOleDbCommand)
                             Case "789"
-                                Dim CreateTnqCmd As String
-                                CreateTnqCmd = "CREATE TABLE " & LogTable & " (DeviceLogId int IDENTITY(1,1) NOT NULL, DownloadDate  datetime NULL, DeviceId int NULL, UserId nvarchar(50) NOT NULL,LogDate datetime NOT NULL,Direction   nvarchar(100),AttDirection   nvarchar(255),C1   nvarchar(255),C2   nvarchar(255),C3   nvarchar(255),C4   nvarchar(255),C5   nvarchar(255),C6   nvarchar(255),C7   nvarchar(255),WorkCode nvarchar(100),CONSTRAINT [PK_" & LogTable & "_1] PRIMARY KEY CLUSTERED ([UserId] ASC,[LogDate] ASC)WITH (PAD_INDEX  = OFF, IGNORE_DUP_KEY = OFF) ON [PRIMARY]) ON [PRIMARY] "
-                                objOleDbCommand.CommandText = CreateTnqCmd
+                                Dim CreateTableSql As String
+                                CreateTableSql = "CREATE TABLE " & LogTable & " (DeviceLogId int IDENTITY(1,1) NOT NULL, DownloadDate  datetime NULL, DeviceId int NULL, UserId nvarchar(50) NOT NULL,LogDate datetime NOT NULL,Direction   nvarchar(100),AttDirection   nvarchar(255),C1   nvarchar(255),C2   nvarchar(255),C3   nvarchar(255),C4   nvarchar(255),C5   nvarchar(255),C6   nvarchar(255),C7   nvarchar(255),WorkCode nvarchar(100),CONSTRAINT [PK_" & LogTable & "_1] PRIMARY KEY CLUSTERED ([UserId] ASC,[LogDate] ASC)WITH (PAD_INDEX  = OFF, IGNORE_DUP_KEY = OFF) ON [PRIMARY]) ON [PRIMARY] "
+                                objOleDbCommand.CommandText = CreateTableSql
                                 MyExecuteNonQuery(objOleDbCommand)
                             Case "319"
-                                Dim CreateTnqCmd As String
-                                CreateTnqCmd = "CREATE TABLE " & LogTable & " (DeviceLogId AUTOINCREMENT Not Null, DownloadDate  Datetime, DeviceId Number, UserId Text(50) Not Null,LogDate Datetime Not Null,Direction   Text(100),AttDirection   Text(255),C1   Text(255),C2   Text(255),C3   Text(255),C4   Text(255),C5   Text(255),C6   Text(255),C7   Text(255),WorkCode Text(100),Constraint " & LogTable & "_PK Primary Key (UserId, LogDate))"
-                                objOleDbCommand.CommandText = CreateTnqCmd
+                                Dim CreateTableSql As String
+                                CreateTableSql = "CREATE TABLE " & LogTable & " (DeviceLogId AUTOINCREMENT Not Null, DownloadDate  Datetime, DeviceId Number, UserId Text(50) Not Null,LogDate Datetime Not Null,Direction   Text(100),AttDirection   Text(255),C1   Text(255),C2   Text(255),C3   Text(255),C4   Text(255),C5   Text(255),C6   Text(255),C7   Text(255),WorkCode Text(100),Constraint " & LogTable & "_PK Primary Key (UserId, LogDate))"
+                                objOleDbCommand.CommandText = CreateTableSql
                                 MyExecuteNonQuery(objOleDbCommand)
                         End Select
 
@@ -149,7 +149,7 @@ Namespace Manage
             Dim EmpCodeWith0Pad As String
             EmpCodeWith0Pad = objDeviceLogs.DeviceEmpCode.PadLeft(6, "0"c)
 
-            Dim DeviceIsName As String = ""
+            Dim DeviceShortName As String = ""
             Dim LogDate As String = objDeviceLogs.LogDateInString
 
             Dim SerialNumber As String
@@ -192,14 +192,14 @@ Namespace Manage
                 objdatareader.Close()
 
 
-                Dim objSensorCommandDev1 As OleDb.OleDbCommand
+                Dim objDeviceNameCommand As OleDb.OleDbCommand
 
-                objSensorCommandDev1 = New OleDb.OleDbCommand("Select DeviceSName from Devices where DeviceId=" & objDeviceLogs.DeviceId)
-                Dim objSensorDR1 As OleDb.OleDbDataReader = MyExecuteReader(objSensorCommandDev1)
-                If (objSensorDR1.Read) Then
-                    DeviceIsName = objSensorDR1.Item(0)
+                objDeviceNameCommand = New OleDb.OleDbCommand("Select DeviceSName from Devices where DeviceId=" & objDeviceLogs.DeviceId)
+                Dim objDeviceNameReader As OleDb.OleDbDataReader = MyExecuteReader(objDeviceNameCommand)
+                If (objDeviceNameReader.Read) Then
+                    DeviceShortName = objDeviceNameReader.Item(0)
                 End If
-                objSensorDR1.Close()
+                objDeviceNameReader.Close()
 
 
                 Dim objOleDbDataReader As OleDb.OleDbDataReader = Nothing
@@ -211,7 +211,7 @@ Namespace Manage
 
                     objOleDbComm = New OleDb.OleDbCommand("Insert into PunchTimeDetails(tktno,hhmm,tmmm,hh_mm,flag,date,sno,INOUT) values(?," & 0 & "," & 0 & "," & 0 & ",?,?," & SerialNumber & ",?)")
                     objOleDbComm.Parameters.AddWithValue("@tktno", ParamText(EmpCodeWith0Pad))
-                    objOleDbComm.Parameters.AddWithValue("@flag", ParamText(DeviceIsName))
+                    objOleDbComm.Parameters.AddWithValue("@flag", ParamText(DeviceShortName))
                     objOleDbComm.Parameters.AddWithValue("@date", ParamText(LogDate))
                     objOleDbComm.Parameters.AddWithValue("@INOUT", ParamText(PunchDirection))
                     MyExecuteNonQuery(objOleDbComm)

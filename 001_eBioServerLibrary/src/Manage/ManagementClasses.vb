@@ -58,20 +58,20 @@ Public Class CompanyManagement
             ' company. With no active users, the company is still created with no links.
             objOleDBCommand = New OleDb.OleDbCommand("Select UserId From Users Where  RecordStatus=1")
             objOleDBDataReader = MyExecuteReader(objOleDBCommand)
-            Dim objCompanyList As New ArrayList
-            Dim j As Integer
+            Dim objActiveUserIds As New ArrayList
+            Dim intUserId As Integer
             Do While objOleDBDataReader.Read
-                objCompanyList.Add(CInt(objOleDBDataReader("UserId")))
+                objActiveUserIds.Add(CInt(objOleDBDataReader("UserId")))
             Loop
 
             Dim i As Integer
-            j = 0
+            intUserId = 0
             ' A failure partway leaves the company row and the links inserted so far in place,
             ' with only objError.Message reporting it.
-            For i = 0 To objCompanyList.Count - 1
+            For i = 0 To objActiveUserIds.Count - 1
 
-                j = objCompanyList(i)
-                objOleDBCommandI = New OleDb.OleDbCommand("Insert into UserCompanies(UserId,CompanyId)values(" & j & "," & objCompany.CompanyId & ")")
+                intUserId = objActiveUserIds(i)
+                objOleDBCommandI = New OleDb.OleDbCommand("Insert into UserCompanies(UserId,CompanyId)values(" & intUserId & "," & objCompany.CompanyId & ")")
                 MyExecuteNonQuery(objOleDBCommandI)
 
             Next

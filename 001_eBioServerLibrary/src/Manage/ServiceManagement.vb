@@ -690,11 +690,11 @@ Namespace Manage
             Dim currentMonth As Integer = 0
             Dim priviousYear As Integer = 0
             Dim currentYear As Integer = 0
-            Dim CurStr As String
+            Dim sLogTable As String
             Try
                 setupDB(objOleDBCon, sSource)
                 objOleDBCon.Open()
-                Dim sWorkCode As String = ""
+                Dim sStatus As String = ""
                 ' The upper bound covers every piece; the piece after a final line break is only
                 ' the leftover LF and is skipped by the field-count check.
                 For i = 0 To arrData.Length - 1
@@ -708,7 +708,7 @@ Namespace Manage
                     If arrTempData.Length > 1 Then
 
                         Dim sAttDirection As String
-                        Dim sC2 As String
+                        Dim sUploadCode As String
                         objDeviceLogs = New Data.Master.DeviceLogs
                         ' A fresh ErrorObj per record, so after the loop the caller sees only the
                         ' outcome of the last record processed.
@@ -725,17 +725,17 @@ Namespace Manage
                         ' A record with exactly two fields has no status: it gets an empty one
                         ' and keeps PunchDirectionId 0.
                         If arrTempData.Length > 2 Then
-                            sWorkCode = arrTempData(2)
-                            objDeviceLogs.PunchDirectionId = sWorkCode
+                            sStatus = arrTempData(2)
+                            objDeviceLogs.PunchDirectionId = sStatus
                         Else
-                            sWorkCode = ""
+                            sStatus = ""
                         End If
 
 
                         ' Status "0" is taken as in and anything else as out. This per-punch value
                         ' goes to C1 and decides between InValue and OutValue in the parallel
                         ' copy.
-                        If sWorkCode = "0" Then
+                        If sStatus = "0" Then
                             objDeviceLogs.DeviceDirection = "in"
                         Else
                             objDeviceLogs.DeviceDirection = "out"
@@ -743,16 +743,16 @@ Namespace Manage
 
 
                         sAttDirection = ""
-                        sC2 = ""
+                        sUploadCode = ""
                         Try
                             sAttDirection = arrTempData(2)
                         Catch ex As Exception
                             sAttDirection = ""
                         End Try
                         Try
-                            sC2 = arrTempData(3)
+                            sUploadCode = arrTempData(3)
                         Catch ex As Exception
-                            sC2 = ""
+                            sUploadCode = ""
                         End Try
                         Try
                             objDeviceLogs.WorkCode = Microsoft.VisualBasic.Trim(arrTempData(4))
@@ -797,22 +797,22 @@ Namespace Manage
                         If priviousMonth <> CDate(objDeviceLogs.LogDateInString).Month Or priviousYear <> CDate(objDeviceLogs.LogDateInString).Year Then
                             currentMonth = Convert.ToDateTime(objDeviceLogs.LogDateInString).Month
                             currentYear = Convert.ToDateTime(objDeviceLogs.LogDateInString).Year
-                            CurStr = currentMonth & "_" & currentYear
-                            CurStr = "DeviceLogs_" & CurStr
+                            sLogTable = currentMonth & "_" & currentYear
+                            sLogTable = "DeviceLogs_" & sLogTable
 
                             ' CREATE TABLE fails when the table already exists, and the empty
                             ' catch turns that into a no-op, so each month table is created on
-                            ' first use. CurStr keeps its value for later records of the same
+                            ' first use. sLogTable keeps its value for later records of the same
                             ' month.
                             Try
                                 Dim sSql As String
-                                Dim oCmdThread As New OleDbCommand
+                                Dim oCreateTableCommand As New OleDbCommand
                                 ' All three dialects use the primary key (UserId, LogDate). A
                                 ' second punch with the same code at the same second is rejected,
                                 ' and the insert handler treats that as a duplicate.
                                 Select Case DBTypeCode
                                     Case "123" 'Oracle
-                                        sSql = "CREATE TABLE " & CurStr & " (DeviceLogId NUMBER(10,0) NOT NULL ENABLE, " & _
+                                        sSql = "CREATE TABLE " & sLogTable & " (DeviceLogId NUMBER(10,0) NOT NULL ENABLE, " & _
                                                 "DownloadDate DATE, DeviceId NUMBER(10,0), " & _
                                                 "UserId VARCHAR2(50) NOT NULL ENABLE," & _
                                                 "LogDate DATE NOT NULL ENABLE," & _
@@ -827,34 +827,34 @@ Namespace Manage
                                                 "C7 VARCHAR2(255)," & _
                                                 "WorkCode VARCHAR2(100)," & _
                                                 "UpdateFlag NUMBER(10,0)," & _
-                                                "Constraint " & CurStr & "_PK Primary Key (UserId, LogDate))"
-                                        oCmdThread.CommandText = sSql
-                                        oCmdThread.CommandType = CommandType.Text
-                                        oCmdThread.Connection = objOleDBCon
-                                        oCmdThread.ExecuteNonQuery()
+                                                "Constraint " & sLogTable & "_PK Primary Key (UserId, LogDate))"
+                                        oCreateTableCommand.CommandText = sSql
+                                        oCreateTableCommand.CommandType = CommandType.Text
+                                        oCreateTableCommand.Connection = objOleDBCon
+                                        oCreateTableCommand.ExecuteNonQuery()
 
                                         ' The Oracle table has no identity column. This trigger
                                         ' fills DeviceLogId with MAX+1 (1 for an empty table) when
                                         ' the insert leaves it null. The name is upper-cased
                                         ' because Oracle stores unquoted identifiers in upper
                                         ' case.
-                                        sSql = "CREATE OR REPLACE TRIGGER TGR_" & CurStr.ToUpper & _
-                                        " BEFORE insert on " & CurStr.ToUpper & _
-                                        " for each row WHEN (new.DeviceLogId IS NULL) begin SELECT (SELECT NVL(MAX(DeviceLogId),0)+1 FROM " & CurStr.ToUpper & _
+                                        sSql = "CREATE OR REPLACE TRIGGER TGR_" & sLogTable.ToUpper & _
+                                        " BEFORE insert on " & sLogTable.ToUpper & _
+                                        " for each row WHEN (new.DeviceLogId IS NULL) begin SELECT (SELECT NVL(MAX(DeviceLogId),0)+1 FROM " & sLogTable.ToUpper & _
                                             ") INTO :new.DeviceLogId FROM dual; end;"
 
-                                        oCmdThread.CommandText = sSql
-                                        oCmdThread.CommandType = CommandType.Text
-                                        oCmdThread.Connection = objOleDBCon
-                                        oCmdThread.ExecuteNonQuery()
+                                        oCreateTableCommand.CommandText = sSql
+                                        oCreateTableCommand.CommandType = CommandType.Text
+                                        oCreateTableCommand.Connection = objOleDBCon
+                                        oCreateTableCommand.ExecuteNonQuery()
 
-                                        sSql = "ALTER TRIGGER TGR_" & CurStr.ToUpper & " ENABLE"
-                                        oCmdThread.CommandText = sSql
-                                        oCmdThread.CommandType = CommandType.Text
-                                        oCmdThread.Connection = objOleDBCon
-                                        oCmdThread.ExecuteNonQuery()
+                                        sSql = "ALTER TRIGGER TGR_" & sLogTable.ToUpper & " ENABLE"
+                                        oCreateTableCommand.CommandText = sSql
+                                        oCreateTableCommand.CommandType = CommandType.Text
+                                        oCreateTableCommand.Connection = objOleDBCon
+                                        oCreateTableCommand.ExecuteNonQuery()
                                     Case "789" 'MSSQL
-                                        sSql = "CREATE TABLE " & CurStr & " (DeviceLogId int IDENTITY(1,1) NOT NULL, DownloadDate datetime NULL," & _
+                                        sSql = "CREATE TABLE " & sLogTable & " (DeviceLogId int IDENTITY(1,1) NOT NULL, DownloadDate datetime NULL," & _
                                         " DeviceId int NULL, " & _
                                         "UserId nvarchar(50) NOT NULL," & _
                                         "LogDate datetime NOT NULL," & _
@@ -869,14 +869,14 @@ Namespace Manage
                                         "C7 nvarchar(255)," & _
                                         "WorkCode nvarchar(100)," & _
                                         "UpdateFlag int NULL, " & _
-                                        "CONSTRAINT [PK_" & CurStr & "_1] " & _
+                                        "CONSTRAINT [PK_" & sLogTable & "_1] " & _
                                         "PRIMARY KEY CLUSTERED ([UserId] ASC,[LogDate] ASC)WITH (PAD_INDEX = OFF, IGNORE_DUP_KEY = OFF) ON [PRIMARY]) ON [PRIMARY] "
-                                        oCmdThread.CommandText = sSql
-                                        oCmdThread.CommandType = CommandType.Text
-                                        oCmdThread.Connection = objOleDBCon
-                                        oCmdThread.ExecuteNonQuery()
+                                        oCreateTableCommand.CommandText = sSql
+                                        oCreateTableCommand.CommandType = CommandType.Text
+                                        oCreateTableCommand.Connection = objOleDBCon
+                                        oCreateTableCommand.ExecuteNonQuery()
                                     Case "319" 'MS Access
-                                        sSql = "CREATE TABLE " & CurStr & " (DeviceLogId AUTOINCREMENT Not Null, DownloadDate Datetime," & _
+                                        sSql = "CREATE TABLE " & sLogTable & " (DeviceLogId AUTOINCREMENT Not Null, DownloadDate Datetime," & _
                                         " DeviceId Number, " & _
                                         "UserId Text(50) Not Null," & _
                                         "LogDate Datetime Not Null," & _
@@ -891,12 +891,12 @@ Namespace Manage
                                         "C7 Text(255)," & _
                                         "WorkCode Text(100)," & _
                                         "UpdateFlag Number, " & _
-                                        "Constraint " & CurStr & "_PK Primary Key (UserId, LogDate))"
+                                        "Constraint " & sLogTable & "_PK Primary Key (UserId, LogDate))"
 
-                                        oCmdThread.CommandText = sSql
-                                        oCmdThread.CommandType = CommandType.Text
-                                        oCmdThread.Connection = objOleDBCon
-                                        oCmdThread.ExecuteNonQuery()
+                                        oCreateTableCommand.CommandText = sSql
+                                        oCreateTableCommand.CommandType = CommandType.Text
+                                        oCreateTableCommand.Connection = objOleDBCon
+                                        oCreateTableCommand.ExecuteNonQuery()
                                 End Select
 
                             Catch ex As Exception
@@ -912,7 +912,7 @@ Namespace Manage
                             ' per-punch in/out, C4 the status field, C5 the fourth field, and
                             ' UpdateFlag starts at 0. LogDate goes in as a literal in yyyy-MM-dd
                             ' HH:mm:ss.
-                            Dim AddCommand As New OleDb.OleDbCommand("Insert into " & CurStr & "(DeviceId,LogDate,UserId,Direction,DownloadDate,WorkCode,C1,C4,C5,UpdateFlag) values(" & objDeviceLogs.DeviceId & _
+                            Dim AddCommand As New OleDb.OleDbCommand("Insert into " & sLogTable & "(DeviceId,LogDate,UserId,Direction,DownloadDate,WorkCode,C1,C4,C5,UpdateFlag) values(" & objDeviceLogs.DeviceId & _
                                                                         ",'" & objDeviceLogs.LogDateInString & _
                                                                         "',?" & _
                                                                         ",'" & strDirection & _
@@ -925,7 +925,7 @@ Namespace Manage
                             AddParameterForWeb(AddCommand, Microsoft.VisualBasic.Trim(objDeviceLogs.DeviceEmpCode))
                             AddParameterForWeb(AddCommand, objDeviceLogs.WorkCode)
                             AddParameterForWeb(AddCommand, sAttDirection)
-                            AddParameterForWeb(AddCommand, sC2)
+                            AddParameterForWeb(AddCommand, sUploadCode)
 
                             'refine query as per tha etwork,database type
                             AddCommand.CommandText = RefineQueryForWeb(AddCommand.CommandText, objOleDBCon)

@@ -17,7 +17,7 @@ Namespace Manage
 
 #Region "Update Functions"
 
-#Region "to be deleted a.soon - After 4.4 mater update passing on"
+#Region "Upgrade 4.3 to 4.4"
         Public Shared Sub UPdateVersion43to44()
             setupDB()
             Dim MyDataReader As OleDbDataReader

@@ -22,10 +22,10 @@ Namespace Manage
 
         Dim objcm1 As New OleDbCommand("Select max(UserId) From Users where LoginName=?")
         objcm1.Parameters.AddWithValue("@LoginName", Trim(objUser.Login))
-        Dim bj As OleDbDataReader
-        bj = MyExecuteReader(objcm1)
-        If bj.Read() Then
-          objUser.UserId = bj.Item(0)
+        Dim objNewIdReader As OleDbDataReader
+        objNewIdReader = MyExecuteReader(objcm1)
+        If objNewIdReader.Read() Then
+          objUser.UserId = objNewIdReader.Item(0)
         End If
 
         Dim I As Integer
