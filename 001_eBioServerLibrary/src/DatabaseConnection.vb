@@ -649,7 +649,7 @@ Public Class DatabaseConnection
         End While
         Return sb.ToString()
     End Function
-    Friend Shared Function HashToQuoteOutsideLiterals(ByVal text As String, ByVal inLiteral As Boolean) As String
+    Private Shared Function HashToQuoteOutsideLiterals(ByVal text As String, ByVal inLiteral As Boolean) As String
         Dim sb As New System.Text.StringBuilder(text.Length)
         For Each c As Char In text
             If c = "'"c Then

@@ -56,19 +56,7 @@ Partial Public Class DeviceManagement
     End Function
 
     Public Shared Function ReplaceHashAfterWhereForWeb(ByVal str As String) As String
-        Dim strret As String = ""
-        Dim i_PosWhere As Integer = 0
-        i_PosWhere = str.ToLower.IndexOf("where")
-        Dim strFirst As String = ""
-        Dim strLast As String = ""
-        If i_PosWhere > -1 Then
-            strFirst = str.Substring(0, i_PosWhere)
-            strLast = str.Substring(i_PosWhere, str.Length - strFirst.Length)
-            strret = strFirst & HashToQuoteOutsideLiterals(strLast, strFirst.Split("'"c).Length Mod 2 = 0)
-        Else
-            strret = str
-        End If
-        Return strret
+        Return ReplaceHashAfterWhere(str)
     End Function
 
     Public Shared Sub GetDeviceUsersListByDeviceId(ByRef SourceDataSet As DataSet, ByVal FilterExperession As String, ByRef objError As eBioServerLibrary.Data.Common.ErrorObj, Optional ByVal AscDesc As String = " asc")

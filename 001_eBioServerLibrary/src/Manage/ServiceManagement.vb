@@ -1133,19 +1133,7 @@ Namespace Manage
         ''' Without a where, the string is returned as is.
         ''' </summary>
         Public Shared Function ReplaceHashAfterWhereForWeb(ByVal str As String) As String
-            Dim ss As String = ""
-            Dim ind As Integer = 0
-            ind = str.ToLower.IndexOf("where")
-            Dim start As String = ""
-            Dim finish As String = ""
-            If ind > -1 Then
-                start = str.Substring(0, ind)
-                finish = str.Substring(ind, str.Length - (start.Length))
-                ss = start & DatabaseConnection.HashToQuoteOutsideLiterals(finish, start.Split("'"c).Length Mod 2 = 0)
-            Else
-                ss = str
-            End If
-            Return ss
+            Return DatabaseConnection.ReplaceHashAfterWhere(str)
         End Function
 
         ''' <summary>
