@@ -84,7 +84,7 @@ Public Class DeviceEndpointTests
         Assert.Equal(2, arrIds.Length)
         Assert.EndsWith("OK" & vbLf, strCommands)
 
-        Device.Send("POST", "devicecmd.aspx?SN=CMD-1", "ID=" & arrIds(0) & "&Return=0&CMD=REBOOT" & vbLf & "ID=" & arrIds(1) & "&Return=-1002&CMD=CHECK" & vbLf, "text/plain")
+        Device.Send("POST", "devicecmd.aspx?SN=CMD-1", "ID=" & arrIds(0) & "&Return=0&CMD=REBOOT" & vbCrLf & "ID=" & arrIds(1) & "&Return=-1002&CMD=CHECK" & vbLf, "text/plain")
         Assert.Equal("Success", Site.Db.Execute("select Status from DeviceCommands where DeviceCommandId=?", arrIds(0)))
         Assert.Equal("Failure", Site.Db.Execute("select Status from DeviceCommands where DeviceCommandId=?", arrIds(1)))
         Assert.Equal("OK" & vbLf, Device.Get("getrequest.aspx?SN=CMD-1"))

@@ -91,11 +91,12 @@ Public Class EmployeePageTests
     End Sub
 
     <Fact>
-    Public Sub ImportAddsNewCodesUpdatesExistingOnesAndReportsABadRowByItsNumber()
+    Public Sub ImportAddsNewCodesUpdatesExistingOnesAndReportsBadRowsByTheirNumbers()
         AddEmployee("EPI1", "Old Name", "582001", "")
-        Import(Header & vbCrLf & "EPI1,New Name,582001,8001" & vbCrLf & "EPI2,,582002," & vbCrLf & "EPI3,Imported Three,," & vbCrLf)
+        Import(Header & vbCrLf & "EPI1,New Name,582001,8001" & vbCrLf & "EPI2,,582002," & vbCrLf & "EPI4" & vbCrLf & "EPI3,Imported Three,," & vbCrLf)
         Assert.Contains(">Total 2 Employee Imported Successfully.Some error occured while importing.", User.Page)
         Assert.Contains("Error occured at Rownumber 3  Please Enter Employee Name.", User.Page)
+        Assert.Contains("Error occured at Rownumber 4  Row has fewer than 3 columns.", User.Page)
         Assert.Equal("New Name|582001|8001", Saved("EPI1"))
         Assert.Equal(1L, Site.Db.Execute("select count(*) from Employees where EmployeeCode='EPI1'"))
         Assert.Null(Saved("EPI2"))

@@ -94,7 +94,7 @@ Public Class LogPageTests
     End Sub
 
     <Fact>
-    Public Sub ALogFileIsImportedForTheChosenDeviceAndAMalformedLineIsSkipped()
+    Public Sub ALogFileIsImportedForTheChosenDeviceAndAMalformedLineIsReported()
         Dim intDevice As Integer = Site.AddDevice("IMPORT-1")
         User.LogIn("admin", "admin")
         User.Get("Utilities/ImportLogs.aspx")
@@ -104,8 +104,10 @@ Public Class LogPageTests
             "822" & vbTab & Year & "-05-03 09:00:00" & vbTab & "1" & vbTab & "15" & vbTab & "0" & vbTab & "0" & vbCrLf,
             "drp_DeviceName", CStr(intDevice), "btn_OK", "Import")
 
-        Assert.Contains("Total 2 Logs Imported Successfully.", User.Page)
-        Assert.DoesNotContain("Rownumber", User.Page)
+        Assert.Contains("Total 2 Logs Imported Successfully.Some error occured while importing.", User.Page)
+        Assert.Contains("Error occured at Rownumber 2  ", User.Page)
+        Assert.DoesNotContain("Rownumber 1 ", User.Page)
+        Assert.DoesNotContain("Rownumber 3 ", User.Page)
         Dim strTable As String = "DeviceLogs_5_" & Year
         Assert.Equal("821|0|1;822|1|15", Site.Db.Execute("select group_concat(UserId||'|'||C4||'|'||C5, ';') from (select * from " & strTable & " where DeviceId=? order by UserId)", intDevice))
         Assert.Equal("822|822|1|1", Site.Db.Execute("select EmployeeCode||'|'||EmployeeName||'|'||CompanyId||'|'||RecordStatus from Employees where EmployeeCodeInDevice='822'"))

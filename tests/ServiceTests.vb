@@ -27,7 +27,9 @@ Public Class ServiceTests
         Dim strBad As String = Path.Combine(strInfo, "stamp_9998_ABC123_2024_01_15_08_30_03_0000001.txt")
         File.WriteAllText(strBad, "2" & vbTab & "2024-01-15 09:00:00" & vbTab & "X" & vbTab & "1" & vbTab & "0" & vbLf)
 
-        Assert.Equal(0, Run("002_eTimeTrackWebService/service.sh", "start """ & Site & """"))
+        Dim strNoDeviceInfo As String = Path.Combine(Db.Folder, "other")
+        Directory.CreateDirectory(strNoDeviceInfo)
+        Assert.Equal(0, Run("002_eTimeTrackWebService/service.sh", "start """ & strNoDeviceInfo & """ """ & Site & """"))
         Dim dtmUntil As Date = Now.AddSeconds(30)
         While Directory.GetFiles(strInfo).Length > 1 AndAlso Now < dtmUntil
             Thread.Sleep(250)

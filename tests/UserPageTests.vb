@@ -35,14 +35,13 @@ Public Class UserPageTests
 
     ''' <summary>
     ''' Fills the user form of Admin/Users2.aspx and saves it as its script does: the ticked permission ids, a typed
-    ''' password as the random number and its MD5, else the user's stored password; then the grid's insert.
+    ''' password as the random number and its MD5, else nothing; then the grid's insert.
     ''' </summary>
     Private Function SaveUser(ByVal UserId As Integer, ByVal Login As String, ByVal Password As String, ByVal IsAdmin As Boolean, ByVal PermissionIds As String) As String
         Admin.Get("/Admin/Users2.aspx")
         Dim objFields As New List(Of String) From {"__EVENTTARGET", "grid_SystemUsers", "__EVENTARGUMENT", "insert:",
             "Hdn_UserId", CStr(UserId), "txt_Login", Login, "txt_RoleName", "Clerk", "Hdn_PermissionsId", PermissionIds,
-            "txt_Password", If(Password = "", "", Rnumb() & EncryptPassword.getEncryptedPassword(Password)),
-            "Hdn_LoginPassword", If(UserId = 0, "", CStr(Site.Db.Execute("SELECT LoginPassword FROM Users WHERE UserId = ?", UserId)))}
+            "txt_Password", If(Password = "", "", Rnumb() & EncryptPassword.getEncryptedPassword(Password))}
         If IsAdmin Then objFields.AddRange({"chkIsAdmin", "on"})
         Admin.PostBack(objFields.ToArray())
         Return GridMessage()
@@ -96,7 +95,9 @@ Public Class UserPageTests
     <Fact>
     Public Sub PermissionsAreEditedOnTheUsersListAndOnTheEditPage()
         Dim intUserId As Integer = AddUser("j-edited", "pw", 2)
+        Dim strStored As String = EncryptPassword.getEncryptedPassword("pw")
         Assert.Equal("User Updated Successfully. ", SaveUser(intUserId, "j-edited", "", False, "2,5"))
+        Assert.DoesNotContain(strStored, Admin.Page)
         Dim objUser As Browser = LoggedIn("j-edited", "pw")
         objUser.Get("/Admin/Users2.aspx")
         Assert.Contains("ObGrid.del(", objUser.Page)
@@ -104,6 +105,7 @@ Public Class UserPageTests
         Admin.Get("/Manage/EditUserPermissions.aspx?Id=" & intUserId)
         Assert.Equal("j-edited", Field("txt_EditLogin"))
         Assert.Equal("2,5", Field("Hdn_EditPermissionsId"))
+        Assert.DoesNotContain(strStored, Admin.Page)
         Assert.Contains("SelectPermissions();", Admin.Page)
         Admin.PostBack("Hdn_EditPermissionsId", "76", "txt_EditPassword", Rnumb() & EncryptPassword.getEncryptedPassword("new"), "btnSave", "Save")
         Assert.Contains(">User Updated Successfully. <", Admin.Page)
@@ -112,6 +114,27 @@ Public Class UserPageTests
         objUser = LoggedIn("j-edited", "new")
         objUser.Get("/Admin/Users2.aspx")
         Assert.EndsWith("/UserPermissions.aspx", objUser.Address)
+    End Sub
+
+    <Fact>
+    Public Sub AUserWhoMayOnlyViewUsersCanNeitherAddEditNorDeleteOne()
+        Dim intUserId As Integer = AddUser("j-kept", "pw", 2)
+        AddUser("j-viewer", "pw", 2)
+        Dim objViewer As Browser = LoggedIn("j-viewer", "pw")
+        Dim strUsers As String = "select group_concat(LoginName||'|'||RoleName||'|'||IsAdmin||'|'||RecordStatus, ';') from Users"
+        Dim strBefore As String = Site.Db.Execute(strUsers)
+        For Each arrPost As String() In {
+            New String() {"__EVENTTARGET", "grid_SystemUsers", "__EVENTARGUMENT", "insert:", "Hdn_UserId", "0", "txt_Login", "j-added", "txt_RoleName", "Clerk"},
+            New String() {"__EVENTTARGET", "grid_SystemUsers", "__EVENTARGUMENT", "insert:", "Hdn_UserId", CStr(intUserId), "txt_Login", "j-kept", "txt_RoleName", "Boss", "chkIsAdmin", "on"},
+            New String() {"__EVENTTARGET", "grid_SystemUsers", "__EVENTARGUMENT", "delete:UserId=" & intUserId, "Hdn_UserId", CStr(intUserId)}}
+            objViewer.Get("/Admin/Users2.aspx")
+            objViewer.PostBack(arrPost)
+            Assert.EndsWith("/UserPermissions.aspx", objViewer.Address)
+        Next
+        objViewer.Get("/Manage/EditUserPermissions.aspx?Id=" & intUserId)
+        objViewer.PostBack("txt_EditLogin", "j-kept", "txt_EditRoleName", "Boss", "chkEditIsAdmin", "on", "btnSave", "Save")
+        Assert.EndsWith("/UserPermissions.aspx", objViewer.Address)
+        Assert.Equal(strBefore, Site.Db.Execute(strUsers))
     End Sub
 
     <Fact>

@@ -170,6 +170,10 @@ Public Class eTrackService
         ' shared details it sets for the current folder.
         GetParallelDatabaseExportDetails(settigsfile)
 
+        ' A folder without DeviceInfo has nothing to import.
+        If sPath = "" Then
+            Exit Sub
+        End If
         dinfo = New DirectoryInfo(sPath)
         info = dinfo.GetFiles("*.txt")
         Dim partialData As Boolean
@@ -178,8 +182,9 @@ Public Class eTrackService
         For Each file As FileInfo In info
             Try
                 ' Operation-log files: every OPLOG row is recorded first, then user, fingerprint
-                ' and deletion rows are applied. The file is deleted only if every operation
-                ' succeeds, but the op stamp is updated whenever the device exists.
+                ' and deletion rows are applied. The file is deleted only if every row is recorded
+                ' and every operation succeeds, but the op stamp is updated whenever the device
+                ' exists.
                 If file.Name.Contains("opstamp") Then
                     Dim filepath1 = sPath & "\" & file.Name
                     StrLogData = System.IO.File.ReadAllText(filepath1)
@@ -192,8 +197,8 @@ Public Class eTrackService
                     ' Files from devices not in the database stay on disk and are reread on every
                     ' pass.
                     If CheckDeviceExists(array(2).ToString, DeviceId, settigsfile, ErrorFilePath) Then
-                        AddDeviceOperationLogs(StrLogData, array(2).ToString, settigsfile, ErrorFilePath)
-                        If ExecuteOperation(array(2).ToString, StrLogData, settigsfile, ErrorFilePath) Then
+                        Dim IsAdded As Boolean = AddDeviceOperationLogs(StrLogData, array(2).ToString, settigsfile, ErrorFilePath)
+                        If ExecuteOperation(array(2).ToString, StrLogData, settigsfile, ErrorFilePath) AndAlso IsAdded Then
                             System.IO.File.Delete(filepath1)
                         End If
                         objErrorObj = New ErrorObj()
@@ -388,9 +393,10 @@ Public Class eTrackService
         Dim oParalleDatabaseDetails As New ParallelDatabaseDetails
         Dim objErrorObj As New ErrorObj()
         Try
-            ServiceManagement.GetParallelDatabaseDetailsForWeb(oParalleDatabaseDetails, objErrorObj, sSource)
-            ' If the call above throws, the shared details keep the previous folder's values.
+            ' Set before the read, so a read that throws leaves empty details, not the previous
+            ' folder's.
             oParallelDatabaseDetails = oParalleDatabaseDetails
+            ServiceManagement.GetParallelDatabaseDetailsForWeb(oParalleDatabaseDetails, objErrorObj, sSource)
             ErrorMessage = objErrorObj.Message
         Catch ex As Exception
 

@@ -627,6 +627,7 @@ Public Class cdata
         Dim objerr As eBioServerLibrary.Data.Common.ErrorObj
 
         Dim Direction As String
+        Dim strEmployeeCode As String = Nothing
 
         If objDeviceLogs.DeviceEmpCode.Length = 9 Then
             objDeviceLogs.DeviceEmpCode = objDeviceLogs.DeviceEmpCode.Substring(1)
@@ -642,7 +643,8 @@ Public Class cdata
             If oParallelDatabaseDetails.EmployeeCode <> "" Then
                 strInsertQuery &= oParallelDatabaseDetails.EmployeeCode & ","
 
-                strSelectQuery &= " where " & oParallelDatabaseDetails.EmployeeCode & "=" & objDeviceLogs.DeviceEmpCode
+                strSelectQuery &= " where " & oParallelDatabaseDetails.EmployeeCode & "=?"
+                strEmployeeCode = objDeviceLogs.DeviceEmpCode
             End If
             If oParallelDatabaseDetails.LogDateTime <> "" Then
                 strInsertQuery &= oParallelDatabaseDetails.LogDateTime & ","
@@ -675,7 +677,7 @@ Public Class cdata
             strInsertQuery &= ") "
             strInsertQuery &= "Values("
             If oParallelDatabaseDetails.EmployeeCode <> "" Then
-                strInsertQuery &= objDeviceLogs.DeviceEmpCode & ","
+                strInsertQuery &= "?,"
             End If
             If oParallelDatabaseDetails.LogDateTime <> "" Then
                 strInsertQuery &= "'" & CDate(objDeviceLogs.LogDateInString).ToString(oParallelDatabaseDetails.LogDateTimeFormat) & "',"
@@ -735,9 +737,9 @@ Public Class cdata
 
             If oParallelDatabaseDetails.DatabaseType = "My Sql" Then
 
-                eBioServerLibrary.Manage.DeviceManagement.AddDeviceLogsToParallelMySqlDatabase(strInsertQuery, strSelectQuery, strConnectionString, objerr)
+                eBioServerLibrary.Manage.DeviceManagement.AddDeviceLogsToParallelMySqlDatabase(strInsertQuery, strSelectQuery, strConnectionString, objerr, strEmployeeCode)
             Else
-                eBioServerLibrary.Manage.DeviceManagement.AddDeviceLogsToParallelDatabase(strInsertQuery, strSelectQuery, strConnectionString, objerr)
+                eBioServerLibrary.Manage.DeviceManagement.AddDeviceLogsToParallelDatabase(strInsertQuery, strSelectQuery, strConnectionString, objerr, strEmployeeCode)
             End If
 
             ViewState("ErrorMessage") = objerr.Message

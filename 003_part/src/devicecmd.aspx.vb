@@ -34,7 +34,7 @@ Partial Class devicecmd
             ' Here you can parse the response string to get how your device did to your query
             Dim pin As Integer
             Dim OutStr As String = ""
-            strPost = strPost.Replace(vbLf, vbCrLf)
+            strPost = strPost.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
 
             Dim lines As String() = strPost.Split(vbCrLf)
             Dim iloop As Integer

@@ -223,11 +223,13 @@ Partial Class Utilities_ImportEmployeesOtherDetails
 
     ''' <summary>
     ''' Only code, name, device code and card number come from the file, and everything else gets
-    ''' the fixed defaults below. A row with fewer than three fields throws here, which ends the
-    ''' whole import.
+    ''' the fixed defaults below. A row with fewer than three fields is reported in ObjError.
     ''' </summary>
     Public Sub GetEmployeevalueFromCSVFile(ByVal Str() As String, ByRef objemployee As Employee, ByRef ObjError As ErrorObj)
-
+        If Str.Length < 3 Then
+            ObjError.Message = "Row has fewer than 3 columns."
+            Exit Sub
+        End If
 
         objemployee.EmployeeCode = Trim(CStr(Str.GetValue(0)))
         objemployee.EmployeeName = Trim(CStr(Str.GetValue(1)))

@@ -122,7 +122,7 @@ Partial Class Utilities_ImportLogs
 
                     End SyncLock
                 Catch ex As Exception
-                    ''do nothing here
+                    str_Error += "Error occured at Rownumber " & (row + 1) & "  " & ex.Message & vbCrLf
                     row = row + 1
                 End Try
             Next

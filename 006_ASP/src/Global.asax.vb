@@ -132,14 +132,14 @@ Public Class global_asax
                     ' again on every pass.
                     If (CheckDeviceExists(sname(2).ToString, DeviceID, SettingsFilePath, strDataFile) = True) Then
 
-                        ' Operation logs are stored before the file is executed. If execution
-                        ' fails, the file stays and the same logs are sent again on the next pass,
+                        ' Operation logs are stored before the file is executed. If storing or
+                        ' execution fails, the file stays and the same logs are sent again on the next pass,
                         ' where primary key violations are not treated as errors.
                         Dim Isadded = AddDeviceOperationLogs(strdata, sname(2).ToString, SettingsFilePath, strDataFile)
 
                         Dim IsExecuted = ExecuteOperation(sname(2).ToString, strdata, SettingsFilePath, strDataFile)
 
-                        If IsExecuted = True Then
+                        If IsExecuted = True AndAlso Isadded = True Then
                             File.Delete(strFilePath1)
                         End If
 

@@ -61,7 +61,7 @@ Partial Class Manage_EditUserPermissions
 
                 txt_EditLogin.Text = dr("LoginName").ToString()
                 txt_EditPassword.Text = ""
-                Hdn_EditLoginPassword.Value = Session("rnumb").ToString() + dr("LoginPassword").ToString()
+                Session("LoginPassword" & Hdn_EditUserId.Value) = dr("LoginPassword").ToString()
                 txt_EditRoleName.Text = dr("RoleName").ToString()
                 If dr("IsAdmin") = "-1" Then
                     chkEditIsAdmin.Checked = True
@@ -129,6 +129,9 @@ Partial Class Manage_EditUserPermissions
     Protected Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim err As New ErrorObj
         Dim editUser As New User
+        If Not CType(Session("LoginUser"), User).PermissionNameList.Contains("EditUsers") Then
+            Response.Redirect("~/UserPermissions.aspx")
+        End If
         editUser.UserId = Hdn_EditUserId.Value
         If CType(Session("LoginUser"), User).UserId = editUser.UserId Then
 
@@ -150,6 +153,7 @@ Partial Class Manage_EditUserPermissions
             End If
         Next
         editUser.Login = Trim(txt_EditLogin.Text)
+        editUser.Password = Session("LoginPassword" & editUser.UserId)
 
         If Trim(txt_EditPassword.Text) <> "" Then
             editUser.Password = txt_EditPassword.Text.Remove(0, Session("rnumb").ToString().Length)

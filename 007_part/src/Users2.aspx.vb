@@ -175,7 +175,7 @@ Public Class Admin_Users2
                 dr("AccessI") = dvr("AccessI")
                 dr("CompaniesIds") = ""
                 dr("PermissionsIds") = FItems
-                dr("LoginPassword") = dvr("LoginPassword")
+                Session("LoginPassword" & dvr("UserId")) = dvr("LoginPassword").ToString()
             Next
             dt.Rows.Add(dr)
         Next
@@ -237,6 +237,9 @@ Public Class Admin_Users2
         objUser = New User()
 
         objUser.UserId = CType(Hdn_UserId.Value, Integer)
+        If Not DirectCast(Session("LoginUser"), User).PermissionNameList.Contains(If(objUser.UserId = 0, "AddUsers", "EditUsers")) Then
+            Response.Redirect("~/UserPermissions.aspx")
+        End If
         If Hdn_LoginUserId.Value = objUser.UserId Then
             e.Record("Error") = "You can't edit yourself."
         Else
@@ -254,7 +257,7 @@ Public Class Admin_Users2
 
             Next
             objUser.Login = Trim(txt_Login.Text)
-            objUser.Password = Hdn_LoginPassword.Value
+            objUser.Password = Session("LoginPassword" & objUser.UserId)
             If (Trim(txt_Password.Text) <> "") Then
                 objUser.Password = txt_Password.Text.Remove(0, Session("rnumb").ToString().Length)
             End If
@@ -297,7 +300,9 @@ Public Class Admin_Users2
 
     Public Sub DeleteRecord(ByVal sender As Object, ByVal e As Obout.Grid.GridRecordEventArgs)
         Dim objErr As eBioServerLibrary.Data.Common.ErrorObj = New eBioServerLibrary.Data.Common.ErrorObj()
-
+        If Not DirectCast(Session("LoginUser"), User).PermissionNameList.Contains("DeleteUsers") Then
+            Response.Redirect("~/UserPermissions.aspx")
+        End If
 
         Dim UserId As Integer
         UserId = Hdn_UserId.Value

@@ -162,71 +162,28 @@ Partial Public Class DeviceManagement
 
             lo_OleDbDataReader = DatabaseConnection.MyExecuteReader(lo_OleDbCommand)
             Dim QueryString As String
+            Dim Values As String() = {ObjParallelDatabaseDetails.DatabaseName, ObjParallelDatabaseDetails.DatabasePassword, ObjParallelDatabaseDetails.DatabaseType, ObjParallelDatabaseDetails.DatabaseUserName, ObjParallelDatabaseDetails.Direction, ObjParallelDatabaseDetails.EmployeeCode, ObjParallelDatabaseDetails.LogDate, ObjParallelDatabaseDetails.Port, ObjParallelDatabaseDetails.ReservedField1, ObjParallelDatabaseDetails.ReservedField1Value, ObjParallelDatabaseDetails.ReservedField2, ObjParallelDatabaseDetails.ReservedField2Value, ObjParallelDatabaseDetails.Service, ObjParallelDatabaseDetails.ServerName, ObjParallelDatabaseDetails.TableName, ObjParallelDatabaseDetails.WorkCode, ObjParallelDatabaseDetails.LogTime, ObjParallelDatabaseDetails.LogDateTime, ObjParallelDatabaseDetails.LogTimeFormat, ObjParallelDatabaseDetails.LogDateTimeFormat, ObjParallelDatabaseDetails.LogDateFormat, ObjParallelDatabaseDetails.InValue, ObjParallelDatabaseDetails.OutValue, ObjParallelDatabaseDetails.SerialNumb}
             If lo_OleDbDataReader.Read Then
                 If lo_OleDbDataReader.Item(0).ToString = 0 Then
 
-                    QueryString = "Insert Into ParallelDatabaseDetails(DatabaseName,DatabasePassword,DatabaseType,DatabaseUserName,Direction,EmployeeCode,IsReservedField1,IsReservedField2,LogDate,Port,ReservedField1,ReservedField1Value,ReservedField2,ReservedField2Value,Service,ServerName,TableName,WorkCode,IsParallelDatabaseDowload,LogTime,LogDateTime,LogTimeFormat,LogDateTimeFormat,LogDateFormat,InValue,OutValue,SerialNumber) values('" _
-                    & Replace(ObjParallelDatabaseDetails.DatabaseName, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.DatabasePassword, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.DatabaseType, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.DatabaseUserName, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.Direction, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.EmployeeCode, "'", "''") & "'," _
+                    QueryString = "Insert Into ParallelDatabaseDetails(DatabaseName,DatabasePassword,DatabaseType,DatabaseUserName,Direction,EmployeeCode,IsReservedField1,IsReservedField2,LogDate,Port,ReservedField1,ReservedField1Value,ReservedField2,ReservedField2Value,Service,ServerName,TableName,WorkCode,IsParallelDatabaseDowload,LogTime,LogDateTime,LogTimeFormat,LogDateTimeFormat,LogDateFormat,InValue,OutValue,SerialNumber) values(?,?,?,?,?,?," _
                     & ObjParallelDatabaseDetails.IsReservedField1 & "," _
-                    & ObjParallelDatabaseDetails.IsReservedField2 & ",'" _
-                    & Replace(ObjParallelDatabaseDetails.LogDate, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.Port, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.ReservedField1, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.ReservedField1Value, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.ReservedField2, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.ReservedField2Value, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.Service, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.ServerName, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.TableName, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.WorkCode, "'", "''") & "'," _
-                    & ObjParallelDatabaseDetails.IsParallelDatabaseDowload & ",'" _
-                     & Replace(ObjParallelDatabaseDetails.LogTime, "'", "''") & "','" _
-                      & Replace(ObjParallelDatabaseDetails.LogDateTime, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.LogTimeFormat, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.LogDateTimeFormat, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.LogDateFormat, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.InValue, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.OutValue, "'", "''") & "','" _
-                    & Replace(ObjParallelDatabaseDetails.SerialNumb, "'", "''") & "')"
-
-
+                    & ObjParallelDatabaseDetails.IsReservedField2 & ",?,?,?,?,?,?,?,?,?,?," _
+                    & ObjParallelDatabaseDetails.IsParallelDatabaseDowload & ",?,?,?,?,?,?,?,?)"
                     lo_OleDbCommand = New System.Data.OleDb.OleDbCommand(QueryString)
+                    For Each Value As String In Values
+                        lo_OleDbCommand.Parameters.AddWithValue("?", If(Value, ""))
+                    Next
                     DatabaseConnection.MyExecuteNonQuery(lo_OleDbCommand)
                 Else
-                    QueryString = "Update ParallelDatabaseDetails set DatabaseName = '" _
-                  & Replace(ObjParallelDatabaseDetails.DatabaseName, "'", "''") & "', DatabasePassword='" _
-                  & Replace(ObjParallelDatabaseDetails.DatabasePassword, "'", "''") & "',DatabaseType='" _
-                  & Replace(ObjParallelDatabaseDetails.DatabaseType, "'", "''") & "',DatabaseUserName='" _
-                  & Replace(ObjParallelDatabaseDetails.DatabaseUserName, "'", "''") & "',Direction='" _
-                  & Replace(ObjParallelDatabaseDetails.Direction, "'", "''") & "',EmployeeCode='" _
-                  & Replace(ObjParallelDatabaseDetails.EmployeeCode, "'", "''") & "',IsReservedField1=" _
-                  & ObjParallelDatabaseDetails.IsReservedField1 & ",IsReservedField2= " _
-                  & ObjParallelDatabaseDetails.IsReservedField2 & ",LogDate= '" _
-                  & Replace(ObjParallelDatabaseDetails.LogDate, "'", "''") & "',Port = '" _
-                  & Replace(ObjParallelDatabaseDetails.Port, "'", "''") & "',ReservedField1='" _
-                  & Replace(ObjParallelDatabaseDetails.ReservedField1, "'", "''") & "',ReservedField1Value='" _
-                   & Replace(ObjParallelDatabaseDetails.ReservedField1Value, "'", "''") & "', ReservedField2='" _
-                  & Replace(ObjParallelDatabaseDetails.ReservedField2, "'", "''") & "',ReservedField2Value='" _
-                   & Replace(ObjParallelDatabaseDetails.ReservedField2Value, "'", "''") & "',ServerName='" _
-                  & Replace(ObjParallelDatabaseDetails.ServerName, "'", "''") & "',Service='" _
-                  & Replace(ObjParallelDatabaseDetails.Service, "'", "''") & "',TableName='" _
-                  & Replace(ObjParallelDatabaseDetails.TableName, "'", "''") & "',WorkCode='" _
-                  & Replace(ObjParallelDatabaseDetails.WorkCode, "'", "''") & "',IsParallelDatabaseDowload=" _
-                  & ObjParallelDatabaseDetails.IsParallelDatabaseDowload & ",LogTime='" _
-                  & Replace(ObjParallelDatabaseDetails.LogTime, "'", "''") & "',LogDateTime='" _
-                  & Replace(ObjParallelDatabaseDetails.LogDateTime, "'", "''") & "',LogTimeFormat='" _
-                  & Replace(ObjParallelDatabaseDetails.LogTimeFormat, "'", "''") & "',LogDateTimeFormat='" _
-                  & Replace(ObjParallelDatabaseDetails.LogDateTimeFormat, "'", "''") & "',LogDateFormat='" _
-                  & Replace(ObjParallelDatabaseDetails.LogDateFormat, "'", "''") & "',InValue='" _
-                  & Replace(ObjParallelDatabaseDetails.InValue, "'", "''") & "',OutValue='" _
-                  & Replace(ObjParallelDatabaseDetails.OutValue, "'", "''") & "',SerialNumber='" _
-                    & Replace(ObjParallelDatabaseDetails.SerialNumb, "'", "''") & "'"
+                    QueryString = "Update ParallelDatabaseDetails set DatabaseName = ?, DatabasePassword=?,DatabaseType=?,DatabaseUserName=?,Direction=?,EmployeeCode=?,IsReservedField1=" _
+                    & ObjParallelDatabaseDetails.IsReservedField1 & ",IsReservedField2= " _
+                    & ObjParallelDatabaseDetails.IsReservedField2 & ",LogDate= ?,Port = ?,ReservedField1=?,ReservedField1Value=?, ReservedField2=?,ReservedField2Value=?,Service=?,ServerName=?,TableName=?,WorkCode=?,IsParallelDatabaseDowload=" _
+                    & ObjParallelDatabaseDetails.IsParallelDatabaseDowload & ",LogTime=?,LogDateTime=?,LogTimeFormat=?,LogDateTimeFormat=?,LogDateFormat=?,InValue=?,OutValue=?,SerialNumber=?"
                     lo_OleDbCommand = New System.Data.OleDb.OleDbCommand(QueryString)
+                    For Each Value As String In Values
+                        lo_OleDbCommand.Parameters.AddWithValue("?", If(Value, ""))
+                    Next
                     DatabaseConnection.MyExecuteNonQuery(lo_OleDbCommand)
 
                 End If
@@ -313,54 +270,28 @@ Partial Public Class DeviceManagement
 
             lo_OleDbDataReader = DatabaseConnection.MyExecuteReader(lo_OleDbCommand)
             Dim QueryString As String
+            Dim Values As String() = {ObjParallelDatabaseDetails.DatabaseName, ObjParallelDatabaseDetails.DatabasePassword, ObjParallelDatabaseDetails.DatabaseType, ObjParallelDatabaseDetails.DatabaseUserName, ObjParallelDatabaseDetails.Direction, ObjParallelDatabaseDetails.EmployeeCode, ObjParallelDatabaseDetails.LogDate, ObjParallelDatabaseDetails.Port, ObjParallelDatabaseDetails.ReservedField1, ObjParallelDatabaseDetails.ReservedField1Value, ObjParallelDatabaseDetails.ReservedField2, ObjParallelDatabaseDetails.ReservedField2Value, ObjParallelDatabaseDetails.Service, ObjParallelDatabaseDetails.ServerName, ObjParallelDatabaseDetails.TableName, ObjParallelDatabaseDetails.WorkCode}
             If lo_OleDbDataReader.Read Then
                 If lo_OleDbDataReader.Item(0).ToString = 0 Then
 
-                    QueryString = "Insert Into ParallelDatabaseDetails(DatabaseName,DatabasePassword,DatabaseType,DatabaseUserName,Direction,EmployeeCode,IsReservedField1,IsReservedField2,LogDate,Port,ReservedField1,ReservedField1Value,ReservedField2,ReservedField2Value,Service,ServerName,TableName,WorkCode,IsParallelDatabaseDowload) values('" _
-                   & Replace(ObjParallelDatabaseDetails.DatabaseName, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.DatabasePassword, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.DatabaseType, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.DatabaseUserName, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.Direction, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.EmployeeCode, "'", "''") & "'," _
-                   & ObjParallelDatabaseDetails.IsReservedField1 & "," _
-                   & ObjParallelDatabaseDetails.IsReservedField2 & ",'" _
-                   & Replace(ObjParallelDatabaseDetails.LogDate, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.Port, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.ReservedField1, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.ReservedField1Value, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.ReservedField2, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.ReservedField2Value, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.Service, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.ServerName, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.TableName, "'", "''") & "','" _
-                   & Replace(ObjParallelDatabaseDetails.WorkCode, "'", "''") & "'," _
-                   & ObjParallelDatabaseDetails.IsParallelDatabaseDowload & ")"
-
+                    QueryString = "Insert Into ParallelDatabaseDetails(DatabaseName,DatabasePassword,DatabaseType,DatabaseUserName,Direction,EmployeeCode,IsReservedField1,IsReservedField2,LogDate,Port,ReservedField1,ReservedField1Value,ReservedField2,ReservedField2Value,Service,ServerName,TableName,WorkCode,IsParallelDatabaseDowload) values(?,?,?,?,?,?," _
+                    & ObjParallelDatabaseDetails.IsReservedField1 & "," _
+                    & ObjParallelDatabaseDetails.IsReservedField2 & ",?,?,?,?,?,?,?,?,?,?," _
+                    & ObjParallelDatabaseDetails.IsParallelDatabaseDowload & ")"
                     lo_OleDbCommand = New System.Data.OleDb.OleDbCommand(QueryString)
+                    For Each Value As String In Values
+                        lo_OleDbCommand.Parameters.AddWithValue("?", If(Value, ""))
+                    Next
                     DatabaseConnection.MyExecuteNonQuery(lo_OleDbCommand)
                 Else
-                    QueryString = "Update ParallelDatabaseDetails set DatabaseName = '" _
-                  & Replace(ObjParallelDatabaseDetails.DatabaseName, "'", "''") & "', DatabasePassword='" _
-                  & Replace(ObjParallelDatabaseDetails.DatabasePassword, "'", "''") & "',DatabaseType='" _
-                  & Replace(ObjParallelDatabaseDetails.DatabaseType, "'", "''") & "',DatabaseUserName='" _
-                  & Replace(ObjParallelDatabaseDetails.DatabaseUserName, "'", "''") & "',Direction='" _
-                  & Replace(ObjParallelDatabaseDetails.Direction, "'", "''") & "',EmployeeCode='" _
-                  & Replace(ObjParallelDatabaseDetails.EmployeeCode, "'", "''") & "',IsReservedField1=" _
-                  & ObjParallelDatabaseDetails.IsReservedField1 & ",IsReservedField2= " _
-                  & ObjParallelDatabaseDetails.IsReservedField2 & ",LogDate= '" _
-                  & Replace(ObjParallelDatabaseDetails.LogDate, "'", "''") & "',Port = '" _
-                  & Replace(ObjParallelDatabaseDetails.Port, "'", "''") & "',ReservedField1='" _
-                  & Replace(ObjParallelDatabaseDetails.ReservedField1, "'", "''") & "',ReservedField1Value='" _
-                  & Replace(ObjParallelDatabaseDetails.ReservedField1Value, "'", "''") & "', ReservedField2='" _
-                  & Replace(ObjParallelDatabaseDetails.ReservedField2, "'", "''") & "',ReservedField2Value='" _
-                  & Replace(ObjParallelDatabaseDetails.ReservedField2Value, "'", "''") & "',ServerName='" _
-                  & Replace(ObjParallelDatabaseDetails.ServerName, "'", "''") & "',Service='" _
-                  & Replace(ObjParallelDatabaseDetails.Service, "'", "''") & "',TableName='" _
-                  & Replace(ObjParallelDatabaseDetails.TableName, "'", "''") & "',WorkCode='" _
-                  & Replace(ObjParallelDatabaseDetails.WorkCode, "'", "''") & "',IsParallelDatabaseDowload=" _
-                  & ObjParallelDatabaseDetails.IsParallelDatabaseDowload
+                    QueryString = "Update ParallelDatabaseDetails set DatabaseName = ?, DatabasePassword=?,DatabaseType=?,DatabaseUserName=?,Direction=?,EmployeeCode=?,IsReservedField1=" _
+                    & ObjParallelDatabaseDetails.IsReservedField1 & ",IsReservedField2= " _
+                    & ObjParallelDatabaseDetails.IsReservedField2 & ",LogDate= ?,Port = ?,ReservedField1=?,ReservedField1Value=?, ReservedField2=?,ReservedField2Value=?,Service=?,ServerName=?,TableName=?,WorkCode=?,IsParallelDatabaseDowload=" _
+                    & ObjParallelDatabaseDetails.IsParallelDatabaseDowload
                     lo_OleDbCommand = New System.Data.OleDb.OleDbCommand(QueryString)
+                    For Each Value As String In Values
+                        lo_OleDbCommand.Parameters.AddWithValue("?", If(Value, ""))
+                    Next
                     DatabaseConnection.MyExecuteNonQuery(lo_OleDbCommand)
                 End If
             End If

@@ -140,7 +140,7 @@ Partial Public Class DeviceManagement : Inherits DatabaseConnection
         End Try
     End Sub
 
-    Public Shared Sub AddDeviceLogsToParallelDatabase(ByVal InsertQuery As String, ByVal DuplicacyCheckQuery As String, ByVal strConnectionString As String, ByRef objError As eBioServerLibrary.Data.Common.ErrorObj)
+    Public Shared Sub AddDeviceLogsToParallelDatabase(ByVal InsertQuery As String, ByVal DuplicacyCheckQuery As String, ByVal strConnectionString As String, ByRef objError As eBioServerLibrary.Data.Common.ErrorObj, Optional ByVal EmployeeCode As String = Nothing)
         Dim objDbCheckCommand As System.Data.OleDb.OleDbCommand
         Dim objDbInsertCommand As System.Data.OleDb.OleDbCommand
         Dim objDbConnection As System.Data.OleDb.OleDbConnection
@@ -153,12 +153,14 @@ Partial Public Class DeviceManagement : Inherits DatabaseConnection
             objDbCheckCommand.Connection = objDbConnection
             objDbCheckCommand.CommandType = CommandType.Text
             objDbCheckCommand.CommandText = DuplicacyCheckQuery
+            If EmployeeCode IsNot Nothing Then objDbCheckCommand.Parameters.AddWithValue("?", EmployeeCode)
             objDataReader = objDbCheckCommand.ExecuteReader
             If objDataReader.Read() = False Then
                 objDbInsertCommand = New System.Data.OleDb.OleDbCommand()
                 objDbInsertCommand.Connection = objDbConnection
                 objDbInsertCommand.CommandType = CommandType.Text
                 objDbInsertCommand.CommandText = InsertQuery
+                If EmployeeCode IsNot Nothing Then objDbInsertCommand.Parameters.AddWithValue("?", EmployeeCode)
                 objDbInsertCommand.ExecuteNonQuery()
 
             End If
@@ -184,7 +186,7 @@ Partial Public Class DeviceManagement : Inherits DatabaseConnection
         End Try
     End Sub
 
-    Public Shared Sub AddDeviceLogsToParallelMySqlDatabase(ByVal InsertQuery As String, ByVal DuplicacyCheckQuery As String, ByVal strConnectionString As String, ByRef objError As eBioServerLibrary.Data.Common.ErrorObj)
+    Public Shared Sub AddDeviceLogsToParallelMySqlDatabase(ByVal InsertQuery As String, ByVal DuplicacyCheckQuery As String, ByVal strConnectionString As String, ByRef objError As eBioServerLibrary.Data.Common.ErrorObj, Optional ByVal EmployeeCode As String = Nothing)
 
         Dim objMySqlDbCommand As System.Data.Odbc.OdbcCommand
         Dim objMyOdbcCommand As System.Data.Odbc.OdbcCommand
@@ -201,12 +203,14 @@ Partial Public Class DeviceManagement : Inherits DatabaseConnection
             objMySqlDbCommand.Connection = objMyOdbcConn
             objMySqlDbCommand.CommandType = CommandType.Text
             objMySqlDbCommand.CommandText = DuplicacyCheckQuery
+            If EmployeeCode IsNot Nothing Then objMySqlDbCommand.Parameters.AddWithValue("?", EmployeeCode)
             objMySqlDataReader = objMySqlDbCommand.ExecuteReader
             If objMySqlDataReader.Read = False Then
                 objMyOdbcCommand = New System.Data.Odbc.OdbcCommand()
                 objMyOdbcCommand.Connection = objMyOdbcConn
                 objMyOdbcCommand.CommandType = CommandType.Text
                 objMyOdbcCommand.CommandText = InsertQuery
+                If EmployeeCode IsNot Nothing Then objMyOdbcCommand.Parameters.AddWithValue("?", EmployeeCode)
                 objMyOdbcCommand.ExecuteNonQuery()
             End If
             objMySqlDataReader.Close()

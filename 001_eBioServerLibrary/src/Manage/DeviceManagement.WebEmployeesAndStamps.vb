@@ -28,12 +28,14 @@ Namespace Manage
                     Dim sCheckingQuery = "Select 1 from " & .TableName
 
                     Dim objErrorObj As New ErrorObj
+                    Dim sEmployeeCode As String = Nothing
 
                     If .EmployeeCode <> "" And .EmployeeCode <> " " Then
                         sSqlQuery &= .EmployeeCode & ","
                         ' The date and time conditions below are joined with " and ", so they
                         ' depend on this clause opening the WHERE.
-                        sCheckingQuery &= " where " & .EmployeeCode & "='" & Replace(objDeviceLogs.DeviceEmpCode, "'", "''") & "'"
+                        sCheckingQuery &= " where " & .EmployeeCode & "=?"
+                        sEmployeeCode = If(objDeviceLogs.DeviceEmpCode, "")
                     End If
 
                     If .LogDateTime <> "" And .LogDateTime <> " " Then
@@ -95,7 +97,7 @@ Namespace Manage
                     sSqlQuery &= "Values("
 
                     If .EmployeeCode <> "" And .EmployeeCode <> " " Then
-                        sSqlQuery &= "'" & Replace(objDeviceLogs.DeviceEmpCode, "'", "''") & "',"
+                        sSqlQuery &= "?,"
                     End If
 
 
@@ -194,10 +196,10 @@ Namespace Manage
                     ' The message is cleared so the called method starts from an empty one.
                     objErrorObj.Message = ""
                     If (.DatabaseType = "My Sql") Then
-                        AddDeviceLogsToParallelMySqlDatabase(sSqlQuery, sCheckingQuery, sConnectionString, objErrorObj)
+                        AddDeviceLogsToParallelMySqlDatabase(sSqlQuery, sCheckingQuery, sConnectionString, objErrorObj, sEmployeeCode)
 
                     Else
-                        AddDeviceLogsToParallelDatabase(sSqlQuery, sCheckingQuery, sConnectionString, objErrorObj)
+                        AddDeviceLogsToParallelDatabase(sSqlQuery, sCheckingQuery, sConnectionString, objErrorObj, sEmployeeCode)
 
                     End If
                 Catch ex As Exception

@@ -345,7 +345,7 @@ Partial Public Class UserManagement
 
                 Case "123"
 
-                    cmd.CommandText = "CREATE TABLE DEVICEERRORMESSAGES ( DEVICEERRORMESSAGEID   NUMBER(10,0) NOT NULL ENABLE, SERIALNUMBER VARCHAR2(255), ERRORMESSAGE VARCHAR2(255), LOGSTREAM  VARCHAR2(3000))"
+                    cmd.CommandText = "CREATE TABLE DEVICEERRORMESSAGES ( DEVICEERRORMESSAGEID   NUMBER(10,0) NOT NULL ENABLE, SERIALNUMBER VARCHAR2(255), ERRORMESSAGE VARCHAR2(255), LOGSTREAM  VARCHAR2(3000), CREATEDDATE VARCHAR2(255))"
                     MyExecuteNonQuery(cmd)
 
                     ' Uses the same maximum-plus-one trigger pattern as the access card tables. It

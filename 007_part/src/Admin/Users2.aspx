@@ -29,7 +29,6 @@
             document.getElementById('<%= txt_Password.ClientID %>').value = '';
             document.getElementById('<%= txt_RoleName.ClientID %>').value = record.RoleName || '';
             document.getElementById('<%= chkIsAdmin.ClientID %>').checked = record.IsAdmin == '-1';
-            document.getElementById('<%= Hdn_LoginPassword.ClientID %>').value = record.LoginPassword || '';
             document.getElementById('<%= Hdn_PermissionsId.ClientID %>').value = record.PermissionsIds || '';
             SelectPermissions();
             document.getElementById('<%= Flyout1.ClientID %>').Open(40, 40);
@@ -72,7 +71,6 @@
             <obout:Column ID="Column2" DataField="RoleName" HeaderText="Role Name" Width="200" />
             <obout:Column ID="Column3" DataField="IsAdmin" HeaderText="IsAdmin" Visible="false" />
             <obout:Column ID="Column4" DataField="PermissionsIds" HeaderText="PermissionsIds" Visible="false" />
-            <obout:Column ID="Column5" DataField="LoginPassword" HeaderText="LoginPassword" Visible="false" />
             <obout:Column ID="Column6" DataField="" HeaderText="Edit" TemplateId="tplEditBtn" Align="center" Width="60" />
             <obout:Column ID="Column7" DataField="" HeaderText="Delete" AllowDelete="true" Align="center" Width="60" />
         </Columns>
@@ -118,7 +116,6 @@
     <asp:HiddenField ID="Hdn_LoginUserId" runat="server" />
     <asp:HiddenField ID="Hdn_PermissionsId" runat="server" />
     <asp:HiddenField ID="Hdn_CompaniesId" runat="server" />
-    <asp:HiddenField ID="Hdn_LoginPassword" runat="server" />
     </form>
 </body>
 </html>

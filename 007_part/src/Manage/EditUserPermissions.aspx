@@ -24,7 +24,6 @@
             for (var i = 0; i < boxes.length; i++) if (boxes[i].checked && /^\d+$/.test(boxes[i].name)) ids.push(boxes[i].name);
             document.getElementById('<%= Hdn_EditPermissionsId.ClientID %>').value = ids.join(',');
             if (password.value != '') password.value = rnumb + md5(password.value);
-            else password.value = document.getElementById('<%= Hdn_EditLoginPassword.ClientID %>').value;
             return true;
         }
     </script>
@@ -67,7 +66,6 @@
     <asp:HiddenField ID="Hdn_EditLoginUserId" runat="server" />
     <asp:HiddenField ID="Hdn_EditPermissionsId" runat="server" />
     <asp:HiddenField ID="Hdn_EditCompaniesId" runat="server" />
-    <asp:HiddenField ID="Hdn_EditLoginPassword" runat="server" />
     </form>
 </body>
 </html>
