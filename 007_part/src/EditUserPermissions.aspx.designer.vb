@@ -136,15 +136,6 @@ Partial Public Class Manage_EditUserPermissions
     Protected WithEvents Hdn_EditCompaniesId As Global.System.Web.UI.WebControls.HiddenField
 
     '''<summary>
-    '''Hdn_EditLoginPassword control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents Hdn_EditLoginPassword As Global.System.Web.UI.WebControls.HiddenField
-
-    '''<summary>
     '''form1 control.
     '''</summary>
     '''<remarks>

@@ -17,7 +17,6 @@ Public Class Admin_Users2
     Protected Column2 As Obout.Grid.Column
     Protected Column3 As Obout.Grid.Column
     Protected Column4 As Obout.Grid.Column
-    Protected Column5 As Obout.Grid.Column
     Protected Column6 As Obout.Grid.Column
     Protected Column7 As Obout.Grid.Column
     Protected WithEvents tplEditBtn As Obout.Grid.GridTemplate
@@ -38,7 +37,6 @@ Public Class Admin_Users2
     Protected WithEvents Hdn_LoginUserId As System.Web.UI.WebControls.HiddenField
     Protected WithEvents Hdn_PermissionsId As System.Web.UI.WebControls.HiddenField
     Protected WithEvents Hdn_CompaniesId As System.Web.UI.WebControls.HiddenField
-    Protected WithEvents Hdn_LoginPassword As System.Web.UI.WebControls.HiddenField
     Protected WithEvents Flyout1 As OboutInc.Flyout2.Flyout
     Protected WithEvents form1 As System.Web.UI.HtmlControls.HtmlForm
 
@@ -142,7 +140,6 @@ Public Class Admin_Users2
         dt.Columns.Add("AccessI")
         dt.Columns.Add("CompaniesIds")
         dt.Columns.Add("PermissionsIds")
-        dt.Columns.Add("LoginPassword")
         Dim list As New ArrayList
         Dim UIDt As Integer
         If objdataview.Table IsNot Nothing Then
